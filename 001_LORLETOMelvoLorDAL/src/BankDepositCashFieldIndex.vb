@@ -1,0 +1,53 @@
+''' <summary>Enumeration which defines the various indexes for the fields in BankDepositCash. </summary>
+Public Enum BankDepositCashFieldIndex
+	''' <summary>CntId. </summary>
+	CntId
+	''' <summary>StrBankDepositCashId. </summary>
+	StrBankDepositCashId
+	''' <summary>DtmDate. </summary>
+	DtmDate
+	''' <summary>StrCurrencyId. </summary>
+	StrCurrencyId
+	''' <summary>DecExchangeRate. </summary>
+	DecExchangeRate
+	''' <summary>DecAmountRate. </summary>
+	DecAmountRate
+	''' <summary>DecAmount. </summary>
+	DecAmount
+	''' <summary>StrCashAccountId. </summary>
+	StrCashAccountId
+	''' <summary>StrBankAccountId. </summary>
+	StrBankAccountId
+	''' <summary>StrRemarks. </summary>
+	StrRemarks
+	''' <summary>IntMaxLineNoDetail. </summary>
+	IntMaxLineNoDetail
+	''' <summary>BlnPosted. </summary>
+	BlnPosted
+	''' <summary>DtmPostedDate. </summary>
+	DtmPostedDate
+	''' <summary>StrGeneralLedgerId. </summary>
+	StrGeneralLedgerId
+	''' <summary>BlnReconciled. </summary>
+	BlnReconciled
+	''' <summary>DecAmountReconciled. </summary>
+	DecAmountReconciled
+	''' <summary>BlnAllocated. </summary>
+	BlnAllocated
+	''' <summary>DecAmountAllocated. </summary>
+	DecAmountAllocated
+	''' <summary>BlnVoid. </summary>
+	BlnVoid
+	''' <summary>SintRecVer. </summary>
+	SintRecVer
+	''' <summary>DtmDateEntered. </summary>
+	DtmDateEntered
+	''' <summary>StrUserName. </summary>
+	StrUserName
+	''' <summary>StrTerminalName. </summary>
+	StrTerminalName
+	''' <summary>StrVer. </summary>
+	StrVer
+	''' <summary>The number of elements in this enum</summary>
+	AmountOfFields
+End Enum

@@ -1,0 +1,51 @@
+''' <summary>Enumeration which defines the various indexes for the fields in CustomerCreditMemo. </summary>
+Public Enum CustomerCreditMemoFieldIndex
+	''' <summary>CntId. </summary>
+	CntId
+	''' <summary>StrCustomerCreditMemoId. </summary>
+	StrCustomerCreditMemoId
+	''' <summary>DtmDate. </summary>
+	DtmDate
+	''' <summary>StrCustomerId. </summary>
+	StrCustomerId
+	''' <summary>StrCreditMemoPurposeId. </summary>
+	StrCreditMemoPurposeId
+	''' <summary>StrCurrencyId. </summary>
+	StrCurrencyId
+	''' <summary>DecExchangeRate. </summary>
+	DecExchangeRate
+	''' <summary>DecAmountRate. </summary>
+	DecAmountRate
+	''' <summary>DecAmount. </summary>
+	DecAmount
+	''' <summary>StrRemarks. </summary>
+	StrRemarks
+	''' <summary>BlnPosted. </summary>
+	BlnPosted
+	''' <summary>DtmPostedDate. </summary>
+	DtmPostedDate
+	''' <summary>StrGeneralLedgerId. </summary>
+	StrGeneralLedgerId
+	''' <summary>BlnReconciled. </summary>
+	BlnReconciled
+	''' <summary>DecAmountReconciled. </summary>
+	DecAmountReconciled
+	''' <summary>BlnAllocated. </summary>
+	BlnAllocated
+	''' <summary>DecAmountAllocated. </summary>
+	DecAmountAllocated
+	''' <summary>BlnVoid. </summary>
+	BlnVoid
+	''' <summary>SintRecVer. </summary>
+	SintRecVer
+	''' <summary>DtmDateEntered. </summary>
+	DtmDateEntered
+	''' <summary>StrUserName. </summary>
+	StrUserName
+	''' <summary>StrTerminalName. </summary>
+	StrTerminalName
+	''' <summary>StrVer. </summary>
+	StrVer
+	''' <summary>The number of elements in this enum</summary>
+	AmountOfFields
+End Enum

@@ -1,0 +1,138 @@
+Imports LORLETO.MelvoLor.DAL.FactoryClasses
+Imports LORLETO.MelvoLor.DAL.HelperClasses
+Imports LORLETO.MelvoLor.DAL.EntityClasses
+
+Namespace DaoClasses
+
+	''' <summary>
+	''' Data Access Object class for fetching and saving entities of type 'StockWasteDetail'. 
+	''' </summary>
+	Public Class StockWasteDetailDAO
+		Inherits SD.LLBLGen.Pro.ORMSupportClasses.DaoBase
+
+		''' <summary>
+		''' CTor
+		''' </summary>
+		Public Sub New()
+			' Uses the Access query engine with no inheritance hierarchy. The entity name string
+			' and the factory must both refer to StockWasteDetail.
+			MyBase.New(InheritanceInfoProviderSingleton.GetInstance(), New SD.LLBLGen.Pro.DQE.Access.DynamicQueryEngine(), SD.LLBLGen.Pro.ORMSupportClasses.InheritanceHierarchyType.None, "StockWasteDetailEntity", New LORLETO.MelvoLor.DAL.FactoryClasses.StockWasteDetailEntityFactory())
+		End Sub
+
+		''' <summary>
+		''' CTor, using the specified parameters, being a concrete inheritance super entity factory and the inherit HierarchyType.
+		''' </summary>
+		Friend Sub New(inheritanceInfoProviderToUse As SD.LLBLGen.Pro.ORMSupportClasses.IInheritanceInfoProvider, dqeToUse As SD.LLBLGen.Pro.ORMSupportClasses.DynamicQueryEngineBase, typeOfInheritance As SD.LLBLGen.Pro.ORMSupportClasses.InheritanceHierarchyType, entityName As String, entityFactory As SD.LLBLGen.Pro.ORMSupportClasses.IEntityFactory)
+			' Lets code in this assembly supply its own inheritance provider, query engine or
+			' factory.
+			MyBase.New(inheritanceInfoProviderToUse, dqeToUse, typeOfInheritance, entityName, entityFactory)
+		End Sub
+
+		''' <summary>Retrieves multiple entities, with the filter given specified or all entities of the type specified if no filter is specified.</summary>
+		''' <param name="containingTransaction">A transaction object which is used to execute the query. containingTransaction.StorageProviderInstance is used to get a proper starting object for the specified entity type. Object has to contain a physical connection to a database.</param>
+		''' <param name="collectionToFill">Collection to fill with the entity objects retrieved.</param>
+		''' <param name="maxNumberOfItemsToReturn">The maximum number of items to return with this retrieval query. If 0, all items will be returned.</param>
+		''' <param name="sortClauses">Sort clauses to sort the  resultset.</param>
+		''' <param name="entityFactoryToUse">Factory to use to produce a single entity to add to the collection. </param>
+		''' <param name="Filter">predicate expression used as the where clause</param>
+		''' <param name="inventoryItemInstance">foreign key instance relating to field: "InventoryItem" - default value is NULL.</param>
+		''' <param name="stockWasteInstance">foreign key instance relating to field: "StockWaste" - default value is NULL.</param>
+		''' <param name="pageNumber">Page number of the dataset to load</param>
+		''' <param name="pageSize">Number of rows in each page</param>
+		Public Overloads Function GetMulti(containingTransaction As SD.LLBLGen.Pro.ORMSupportClasses.ITransaction, collectionToFill As SD.LLBLGen.Pro.ORMSupportClasses.IEntityCollection, maxNumberOfItemsToReturn As Int64, sortClauses As SD.LLBLGen.Pro.ORMSupportClasses.ISortExpression, entityFactoryToUse As SD.LLBLGen.Pro.ORMSupportClasses.IEntityFactory, Filter As SD.LLBLGen.Pro.ORMSupportClasses.IPredicateExpression, inventoryItemInstance As SD.LLBLGen.Pro.ORMSupportClasses.IEntity, stockWasteInstance As SD.LLBLGen.Pro.ORMSupportClasses.IEntity, pageNumber As Integer, pageSize As Integer) As Boolean
+			' Assigned before the fetch so the rows are built by the caller's factory rather than
+			' the constructor's.
+			Me.EntityFactoryToUse = entityFactoryToUse
+			Dim _fields As SD.LLBLGen.Pro.ORMSupportClasses.IEntityFields = LORLETO.MelvoLor.DAL.FactoryClasses.EntityFieldsFactory.CreateEntityFieldsObject(EntityType.StockWasteDetailEntity)
+			' A Nothing instance adds no predicate. With both Nothing, the filter starts empty and
+			' only the caller's Filter narrows the result.
+			Dim _filter As SD.LLBLGen.Pro.ORMSupportClasses.IPredicateExpression = CreateFilterUsingForeignKeys(inventoryItemInstance, stockWasteInstance, _fields)
+			If Filter IsNot Nothing Then
+				' The caller's filter is ANDed onto the foreign-key predicates, so it can only
+				' narrow the result.
+				_filter.AddWithAnd(Filter)
+			End If
+			' No relations are passed, so Filter must only reference StockWasteDetail fields.
+			Return PerformGetMultiAction(containingTransaction, collectionToFill, maxNumberOfItemsToReturn, sortClauses, _filter, Nothing, Nothing, Nothing, pageNumber, pageSize)
+		End Function
+
+		''' <summary> Creates the datatable for the entity and creates a predicate expression to filter out the entities to load. </summary>
+		''' <param name="maxNumberOfItemsToReturn">The maximum number of items to return with this retrieval query.</param>
+		''' <param name="sortClauses">Sort clauses to sort the query result.</param>
+		''' <param name="selectFilter">predicate expression which should be used as the where clause.</param>
+		''' <param name="relations">The set of relations to walk to construct the required JOINs.</param>
+		''' <param name="pageNumber">Page number of the dataset to load</param>
+		''' <param name="pageSize">Number of rows in each page</param>
+		Public Overridable Overloads Function GetMultiAsDataTable(maxNumberOfItemsToReturn As Int64, sortClauses As SD.LLBLGen.Pro.ORMSupportClasses.ISortExpression, selectFilter As SD.LLBLGen.Pro.ORMSupportClasses.IPredicate, relations As SD.LLBLGen.Pro.ORMSupportClasses.IRelationCollection, pageNumber As Integer, pageSize As Integer) As DataTable
+			' Passes straight through to the base, returning a DataTable and adding no foreign-key
+			' filter.
+			Return MyBase.PerformGetMultiAsDataTableAction(maxNumberOfItemsToReturn, sortClauses, selectFilter, relations, pageNumber, pageSize)
+		End Function
+
+
+		''' <summary>Deletes entities, using the filter given.</summary>
+		''' <param name="containingTransaction">A transaction object which is used to execute the query. containingTransaction.StorageProviderInstance is used to get a proper starting object for the specified entity type.</param>
+		''' <param name="inventoryItemInstance">foreign key instance relating to field: "InventoryItem" - default value is NULL.</param>
+		''' <param name="stockWasteInstance">foreign key instance relating to field: "StockWaste" - default value is NULL.</param>
+		''' <returns>the amount of entities deleted</returns>
+		Public Overloads Function DeleteMulti(containingTransaction As SD.LLBLGen.Pro.ORMSupportClasses.ITransaction, inventoryItemInstance As SD.LLBLGen.Pro.ORMSupportClasses.IEntity, stockWasteInstance As SD.LLBLGen.Pro.ORMSupportClasses.IEntity) As Integer
+
+			Dim _fields As SD.LLBLGen.Pro.ORMSupportClasses.IEntityFields = LORLETO.MelvoLor.DAL.FactoryClasses.EntityFieldsFactory.CreateEntityFieldsObject(EntityType.StockWasteDetailEntity)
+			' With both instances Nothing no predicate is added, so nothing limits the delete to
+			' one item or one waste record.
+			Dim _filter As SD.LLBLGen.Pro.ORMSupportClasses.IPredicateExpression = CreateFilterUsingForeignKeys(inventoryItemInstance, stockWasteInstance, _fields)
+			Return MyBase.DeleteMulti(containingTransaction, _filter)
+
+		End Function
+
+		''' <summary>Updates entities by a single foreign key field using the filter given.</summary>
+		''' <param name="entityWithNewValues">Entity with the new values.</param>
+		''' <param name="containingTransaction">A transaction object which is used to execute the query. containingTransaction.StorageProviderInstance is used to get a proper starting object for the specified entity type.</param>
+		''' <param name="inventoryItemInstance">foreign key instance relating to field: "InventoryItem" - default value is NULL.</param>
+		''' <param name="stockWasteInstance">foreign key instance relating to field: "StockWaste" - default value is NULL.</param>
+		''' <returns>the amount of entities updated</returns>
+		Public Overloads Function UpdateMulti(entityWithNewValues As SD.LLBLGen.Pro.ORMSupportClasses.IEntity, containingTransaction As SD.LLBLGen.Pro.ORMSupportClasses.ITransaction, inventoryItemInstance As SD.LLBLGen.Pro.ORMSupportClasses.IEntity, stockWasteInstance As SD.LLBLGen.Pro.ORMSupportClasses.IEntity) As Integer
+			Dim _fields As SD.LLBLGen.Pro.ORMSupportClasses.IEntityFields = LORLETO.MelvoLor.DAL.FactoryClasses.EntityFieldsFactory.CreateEntityFieldsObject(EntityType.StockWasteDetailEntity)
+			Dim _filter As SD.LLBLGen.Pro.ORMSupportClasses.IPredicateExpression = CreateFilterUsingForeignKeys(inventoryItemInstance, stockWasteInstance, _fields)
+			' Every row matching the foreign-key filter receives the values of
+			' entityWithNewValues. Nothing for both instances leaves the filter without
+			' predicates.
+			Return MyBase.UpdateMulti(entityWithNewValues, containingTransaction, _filter)
+		End Function
+
+
+		''' <summary>
+		''' Both hooks delegate to DbUtils, as in every DAO here, so connection and adapter
+		''' selection is kept in one place.
+		''' </summary>
+		Protected Overrides Function DetermineConnectionToUse(transactionToUse As SD.LLBLGen.Pro.ORMSupportClasses.ITransaction) As IDbConnection
+			Return LORLETO.MelvoLor.DAL.HelperClasses.DbUtils.DetermineConnectionToUse(transactionToUse)
+		End Function
+
+		Protected Overrides Function CreateDataAdapter() As System.Data.Common.DbDataAdapter
+			Return LORLETO.MelvoLor.DAL.HelperClasses.DbUtils.CreateDataAdapter()
+		End Function
+
+		''' <summary>
+		''' Builds an AND of equality predicates, one per non-Nothing instance, using
+		''' StockWasteDetail fields from fieldsToReturn.
+		''' </summary>
+		Private Function CreateFilterUsingForeignKeys(inventoryItemInstance As SD.LLBLGen.Pro.ORMSupportClasses.IEntity, stockWasteInstance As SD.LLBLGen.Pro.ORMSupportClasses.IEntity, fieldsToReturn As SD.LLBLGen.Pro.ORMSupportClasses.IEntityFields) As SD.LLBLGen.Pro.ORMSupportClasses.IPredicateExpression
+			Dim _filter As SD.LLBLGen.Pro.ORMSupportClasses.IPredicateExpression = New SD.LLBLGen.Pro.ORMSupportClasses.PredicateExpression()
+
+			If (inventoryItemInstance IsNot Nothing) Then
+				' fkInventoryItemId is matched against the item's StrProductId. A
+				' non-InventoryItemEntity instance throws on the cast.
+				_filter.Add(New SD.LLBLGen.Pro.ORMSupportClasses.FieldCompareValuePredicate(fieldsToReturn(StockWasteDetailFieldIndex.fkInventoryItemId), SD.LLBLGen.Pro.ORMSupportClasses.ComparisonOperator.Equal, CType(CType(inventoryItemInstance, InventoryItemEntity).StrProductId, String)))
+			End If
+			If (stockWasteInstance IsNot Nothing) Then
+				' fkStockId here holds the parent waste record's StrStockWasteId, not a transfer
+				' id. A non-StockWasteEntity instance throws on the cast.
+				_filter.Add(New SD.LLBLGen.Pro.ORMSupportClasses.FieldCompareValuePredicate(fieldsToReturn(StockWasteDetailFieldIndex.fkStockId), SD.LLBLGen.Pro.ORMSupportClasses.ComparisonOperator.Equal, CType(CType(stockWasteInstance, StockWasteEntity).StrStockWasteId, String)))
+			End If
+
+			Return _filter
+		End Function
+
+	End Class
+End Namespace

@@ -1,0 +1,125 @@
+Imports SD.LLBLGen.Pro.ORMSupportClasses
+
+Imports LORLETO.MelvoLor.DAL.HelperClasses
+Imports LORLETO.MelvoLor.DAL.FactoryClasses
+Imports LORLETO.MelvoLor.DAL.CollectionClasses
+Imports LORLETO.MelvoLor.DAL.RelationClasses
+
+
+namespace EntityClasses
+	''' <summary>
+	''' Base class for the CashAccountEntity class.
+	''' </summary>
+	<Serializable()> _
+	Public MustInherit Partial Class CashAccountEntityBase
+		Inherits CommonEntityBase
+
+#Region "Class Member Declarations"
+		''' <summary>
+		''' Each relation is a WithEvents field followed by a line with its pair of Boolean flags.
+		''' Because the field is WithEvents, assigning a new collection to it detaches any
+		''' Handles-clause handlers from the old instance and attaches them to the new one. The
+		''' fourteen fields through _withdrawal are the directly related sets.
+		''' </summary>
+		Private WithEvents _bankDepositCash As LORLETO.MelvoLor.DAL.CollectionClasses.BankDepositCashCollection
+		''' <summary>
+		''' Both flags default to False, so a newly created entity marks no set as always-fetched
+		''' and none as already fetched. They are separate fields, so changing one leaves the other
+		''' as it was.
+		''' </summary>
+		Private _alwaysFetchBankDepositCash, _alreadyFetchedBankDepositCash As Boolean
+		Private _alwaysFetchCustomerAssetSale, _alreadyFetchedCustomerAssetSale As Boolean
+		Private _alwaysFetchCustomerPaymentVoucher, _alreadyFetchedCustomerPaymentVoucher As Boolean
+		Private _alwaysFetchCustomerReceiptVoucher, _alreadyFetchedCustomerReceiptVoucher As Boolean
+		Private _alwaysFetchCustomerSale, _alreadyFetchedCustomerSale As Boolean
+		Private _alwaysFetchCustomerServiceSale, _alreadyFetchedCustomerServiceSale As Boolean
+		Private _alwaysFetchEmployeePaymentVoucher, _alreadyFetchedEmployeePaymentVoucher As Boolean
+		Private _alwaysFetchEmployeeReceiptVoucher, _alreadyFetchedEmployeeReceiptVoucher As Boolean
+		Private _alwaysFetchEmployeeSalaryDetail, _alreadyFetchedEmployeeSalaryDetail As Boolean
+		Private _alwaysFetchMiscellaneousPayment, _alreadyFetchedMiscellaneousPayment As Boolean
+		Private _alwaysFetchMiscellaneousRevenue, _alreadyFetchedMiscellaneousRevenue As Boolean
+		Private _alwaysFetchVendorPaymentVoucher, _alreadyFetchedVendorPaymentVoucher As Boolean
+		Private _alwaysFetchVendorReceiptVoucher, _alreadyFetchedVendorReceiptVoucher As Boolean
+		Private _alwaysFetchWithdrawal, _alreadyFetchedWithdrawal As Boolean
+		Private _alwaysFetchAccountChequeCollectionViaWithdrawal, _alreadyFetchedAccountChequeCollectionViaWithdrawal As Boolean
+		Private _alwaysFetchAccountChequeCollectionViaCustomerPaymentVoucher, _alreadyFetchedAccountChequeCollectionViaCustomerPaymentVoucher As Boolean
+		Private _alwaysFetchAccountChequeCollectionViaEmployeePaymentVoucher, _alreadyFetchedAccountChequeCollectionViaEmployeePaymentVoucher As Boolean
+		Private _alwaysFetchAccountChequeCollectionViaMiscellaneousPayment, _alreadyFetchedAccountChequeCollectionViaMiscellaneousPayment As Boolean
+		Private _alwaysFetchAccountChequeCollectionViaVendorPaymentVoucher, _alreadyFetchedAccountChequeCollectionViaVendorPaymentVoucher As Boolean
+		Private _alwaysFetchAccountChequeCollectionViaEmployeeSalaryDetail, _alreadyFetchedAccountChequeCollectionViaEmployeeSalaryDetail As Boolean
+		Private _alwaysFetchBankCollectionViaMiscellaneousRevenue, _alreadyFetchedBankCollectionViaMiscellaneousRevenue As Boolean
+		Private _alwaysFetchBankCollectionViaCustomerReceiptVoucher, _alreadyFetchedBankCollectionViaCustomerReceiptVoucher As Boolean
+		Private _alwaysFetchBankCollectionViaVendorReceiptVoucher, _alreadyFetchedBankCollectionViaVendorReceiptVoucher As Boolean
+		Private _alwaysFetchBankCollectionViaVendorPaymentVoucher, _alreadyFetchedBankCollectionViaVendorPaymentVoucher As Boolean
+		Private _alwaysFetchBankCollectionViaEmployeeReceiptVoucher, _alreadyFetchedBankCollectionViaEmployeeReceiptVoucher As Boolean
+		Private _alwaysFetchBankAccountCollectionViaEmployeeSalaryDetail, _alreadyFetchedBankAccountCollectionViaEmployeeSalaryDetail As Boolean
+		Private _alwaysFetchBankAccountCollectionViaBankDepositCash, _alreadyFetchedBankAccountCollectionViaBankDepositCash As Boolean
+		Private _alwaysFetchBankAccountCollectionViaMiscellaneousPayment, _alreadyFetchedBankAccountCollectionViaMiscellaneousPayment As Boolean
+		Private _alwaysFetchBankAccountCollectionViaEmployeeReceiptVoucher, _alreadyFetchedBankAccountCollectionViaEmployeeReceiptVoucher As Boolean
+		Private _alwaysFetchBankAccountCollectionViaMiscellaneousRevenue, _alreadyFetchedBankAccountCollectionViaMiscellaneousRevenue As Boolean
+		Private _alwaysFetchBankAccountCollectionViaEmployeePaymentVoucher, _alreadyFetchedBankAccountCollectionViaEmployeePaymentVoucher As Boolean
+		Private _alwaysFetchBankAccountCollectionViaVendorReceiptVoucher, _alreadyFetchedBankAccountCollectionViaVendorReceiptVoucher As Boolean
+		Private _alwaysFetchBankAccountCollectionViaCustomerReceiptVoucher, _alreadyFetchedBankAccountCollectionViaCustomerReceiptVoucher As Boolean
+		Private _alwaysFetchBankAccountCollectionViaWithdrawal, _alreadyFetchedBankAccountCollectionViaWithdrawal As Boolean
+		Private _alwaysFetchBankAccountCollectionViaCustomerPaymentVoucher, _alreadyFetchedBankAccountCollectionViaCustomerPaymentVoucher As Boolean
+		Private _alwaysFetchBankAccountCollectionViaVendorPaymentVoucher, _alreadyFetchedBankAccountCollectionViaVendorPaymentVoucher As Boolean
+		Private _alwaysFetchCurrencyCollectionViaEmployeeReceiptVoucher, _alreadyFetchedCurrencyCollectionViaEmployeeReceiptVoucher As Boolean
+		Private _alwaysFetchCurrencyCollectionViaCustomerPaymentVoucher, _alreadyFetchedCurrencyCollectionViaCustomerPaymentVoucher As Boolean
+		Private _alwaysFetchCurrencyCollectionViaMiscellaneousPayment, _alreadyFetchedCurrencyCollectionViaMiscellaneousPayment As Boolean
+		Private _alwaysFetchCurrencyCollectionViaBankDepositCash, _alreadyFetchedCurrencyCollectionViaBankDepositCash As Boolean
+		Private _alwaysFetchCurrencyCollectionViaEmployeeSalaryDetail, _alreadyFetchedCurrencyCollectionViaEmployeeSalaryDetail As Boolean
+		Private _alwaysFetchCurrencyCollectionViaEmployeePaymentVoucher, _alreadyFetchedCurrencyCollectionViaEmployeePaymentVoucher As Boolean
+		Private _alwaysFetchCurrencyCollectionViaMiscellaneousRevenue, _alreadyFetchedCurrencyCollectionViaMiscellaneousRevenue As Boolean
+		Private _alwaysFetchCurrencyCollectionViaCustomerReceiptVoucher, _alreadyFetchedCurrencyCollectionViaCustomerReceiptVoucher As Boolean
+		Private _alwaysFetchCustomerCollectionViaCustomerPaymentVoucher, _alreadyFetchedCustomerCollectionViaCustomerPaymentVoucher As Boolean
+		Private _alwaysFetchCustomerCollectionViaCustomerAssetSale, _alreadyFetchedCustomerCollectionViaCustomerAssetSale As Boolean
+		Private _alwaysFetchCustomerCollectionViaCustomerSale, _alreadyFetchedCustomerCollectionViaCustomerSale As Boolean
+		Private _alwaysFetchCustomerCollectionViaCustomerReceiptVoucher, _alreadyFetchedCustomerCollectionViaCustomerReceiptVoucher As Boolean
+		Private _alwaysFetchCustomerCollectionViaCustomerServiceSale, _alreadyFetchedCustomerCollectionViaCustomerServiceSale As Boolean
+		Private _alwaysFetchEmployeeCollectionViaEmployeeSalaryDetail, _alreadyFetchedEmployeeCollectionViaEmployeeSalaryDetail As Boolean
+		Private _alwaysFetchEmployeeCollectionViaEmployeeReceiptVoucher, _alreadyFetchedEmployeeCollectionViaEmployeeReceiptVoucher As Boolean
+		Private _alwaysFetchEmployeeCollectionViaEmployeePaymentVoucher, _alreadyFetchedEmployeeCollectionViaEmployeePaymentVoucher As Boolean
+		Private _alwaysFetchEmployeeCollectionViaCustomerSale, _alreadyFetchedEmployeeCollectionViaCustomerSale As Boolean
+		Private _alwaysFetchEmployeeCollectionViaCustomerServiceSale, _alreadyFetchedEmployeeCollectionViaCustomerServiceSale As Boolean
+		Private _alwaysFetchEmployeeCollectionViaCustomerAssetSale, _alreadyFetchedEmployeeCollectionViaCustomerAssetSale As Boolean
+		Private _alwaysFetchEmployeePurposeCollectionViaEmployeePaymentVoucher, _alreadyFetchedEmployeePurposeCollectionViaEmployeePaymentVoucher As Boolean
+		Private _alwaysFetchEmployeePurposeCollectionViaEmployeeReceiptVoucher, _alreadyFetchedEmployeePurposeCollectionViaEmployeeReceiptVoucher As Boolean
+		Private _alwaysFetchEmployeeSalaryCollectionViaEmployeeSalaryDetail, _alreadyFetchedEmployeeSalaryCollectionViaEmployeeSalaryDetail As Boolean
+		Private _alwaysFetchPayeeCollectionViaMiscellaneousPayment, _alreadyFetchedPayeeCollectionViaMiscellaneousPayment As Boolean
+		Private _alwaysFetchPayeeCollectionViaWithdrawal, _alreadyFetchedPayeeCollectionViaWithdrawal As Boolean
+		Private _alwaysFetchPaymentTypeCollectionViaCustomerReceiptVoucher, _alreadyFetchedPaymentTypeCollectionViaCustomerReceiptVoucher As Boolean
+		Private _alwaysFetchPaymentTypeCollectionViaWithdrawal, _alreadyFetchedPaymentTypeCollectionViaWithdrawal As Boolean
+		Private _alwaysFetchPaymentTypeCollectionViaCustomerPaymentVoucher, _alreadyFetchedPaymentTypeCollectionViaCustomerPaymentVoucher As Boolean
+		Private _alwaysFetchPaymentTypeCollectionViaVendorReceiptVoucher, _alreadyFetchedPaymentTypeCollectionViaVendorReceiptVoucher As Boolean
+		Private _alwaysFetchPaymentTypeCollectionViaEmployeeSalaryDetail, _alreadyFetchedPaymentTypeCollectionViaEmployeeSalaryDetail As Boolean
+		Private _alwaysFetchPaymentTypeCollectionViaMiscellaneousRevenue, _alreadyFetchedPaymentTypeCollectionViaMiscellaneousRevenue As Boolean
+		Private _alwaysFetchPaymentTypeCollectionViaEmployeePaymentVoucher, _alreadyFetchedPaymentTypeCollectionViaEmployeePaymentVoucher As Boolean
+		Private _alwaysFetchPaymentTypeCollectionViaMiscellaneousPayment, _alreadyFetchedPaymentTypeCollectionViaMiscellaneousPayment As Boolean
+		Private _alwaysFetchPaymentTypeCollectionViaVendorPaymentVoucher, _alreadyFetchedPaymentTypeCollectionViaVendorPaymentVoucher As Boolean
+		Private _alwaysFetchPaymentTypeCollectionViaEmployeeReceiptVoucher, _alreadyFetchedPaymentTypeCollectionViaEmployeeReceiptVoucher As Boolean
+		Private _alwaysFetchVendorCollectionViaVendorPaymentVoucher, _alreadyFetchedVendorCollectionViaVendorPaymentVoucher As Boolean
+		Private _alwaysFetchVendorCollectionViaVendorReceiptVoucher, _alreadyFetchedVendorCollectionViaVendorReceiptVoucher As Boolean
+		Private _alwaysFetchWarehouseCollectionViaCustomerSale, _alreadyFetchedWarehouseCollectionViaCustomerSale As Boolean
+		Private _alwaysFetchWarehouseCollectionViaCustomerAssetSale, _alreadyFetchedWarehouseCollectionViaCustomerAssetSale As Boolean
+		''' <summary>
+		''' The account reference is the only relation here with a third flag,
+		''' _accountReturnsNewIfNotFound; no collection field has one, so that setting cannot apply
+		''' to a collection without adding a field. All three flags start as False.
+		''' </summary>
+		Private _alwaysFetchAccount, _alreadyFetchedAccount, _accountReturnsNewIfNotFound As Boolean
+		''' <summary>
+		''' Shared, so one dictionary serves every CashAccountEntityBase instance in the AppDomain
+		''' rather than one per entity; it stays Nothing until something assigns it, so reads made
+		''' before that point have nothing to look in.
+		''' </summary>
+		Private Shared _customProperties As Dictionary(Of String, String)
+		''' <summary>
+		''' Also Shared and per type: each outer key maps to its own inner dictionary, and a change
+		''' made through one entity is seen by all of them. Like the field above, it stays Nothing
+		''' until assigned.
+		''' </summary>
+		Private Shared _fieldsCustomProperties As Dictionary(Of String, Dictionary(Of String, String))
+#End Region
+
+	End Class
+End Namespace

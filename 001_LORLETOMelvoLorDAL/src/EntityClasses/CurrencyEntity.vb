@@ -1,0 +1,132 @@
+Imports LORLETO.MelvoLor.DAL.HelperClasses
+Imports LORLETO.MelvoLor.DAL.FactoryClasses
+Imports LORLETO.MelvoLor.DAL.RelationClasses
+Imports LORLETO.MelvoLor.DAL.CollectionClasses
+Imports LORLETO.MelvoLor.DAL.DaoClasses
+Imports System.Xml.Serialization
+
+Namespace EntityClasses
+	''' <summary>Entity base class which represents the base class for the entity 'Currency'.<br/><br/></summary>
+	<System.Serializable()> _
+	Partial Public MustInherit Class CurrencyEntityBase
+		Inherits CommonEntityBase
+
+
+#Region "Class Member Declarations"
+		''' <summary>
+		''' Both names in each flag declaration are Boolean, because VB applies the trailing As
+		''' clause to every name in the list. Boolean fields start as False. Until something sets
+		''' them, no related list is marked as always fetched or as already fetched. Every
+		''' collection field is followed by exactly one such pair, so adding or removing a
+		''' collection means adding or removing its pair too.
+		''' </summary>
+		Private _alwaysFetchAssetPurchase, _alreadyFetchedAssetPurchase As Boolean
+		Private _alwaysFetchBankDeposit, _alreadyFetchedBankDeposit As Boolean
+		Private _alwaysFetchBankDepositCash, _alreadyFetchedBankDepositCash As Boolean
+		Private _alwaysFetchCustomerCreditMemo, _alreadyFetchedCustomerCreditMemo As Boolean
+		Private _alwaysFetchCustomerDebitMemo, _alreadyFetchedCustomerDebitMemo As Boolean
+		Private _alwaysFetchCustomerPaymentVoucher, _alreadyFetchedCustomerPaymentVoucher As Boolean
+		Private _alwaysFetchCustomerReceiptVoucher, _alreadyFetchedCustomerReceiptVoucher As Boolean
+		Private _alwaysFetchEmployeeAddition, _alreadyFetchedEmployeeAddition As Boolean
+		Private _alwaysFetchEmployeeBenefitsCalculation, _alreadyFetchedEmployeeBenefitsCalculation As Boolean
+		Private _alwaysFetchEmployeeDeduction, _alreadyFetchedEmployeeDeduction As Boolean
+		Private _alwaysFetchEmployeePaymentVoucher, _alreadyFetchedEmployeePaymentVoucher As Boolean
+		Private _alwaysFetchEmployeeReceiptVoucher, _alreadyFetchedEmployeeReceiptVoucher As Boolean
+		Private _alwaysFetchEmployeeSalaryDetail, _alreadyFetchedEmployeeSalaryDetail As Boolean
+		Private _alwaysFetchJournal, _alreadyFetchedJournal As Boolean
+		Private _alwaysFetchMiscellaneousPayment, _alreadyFetchedMiscellaneousPayment As Boolean
+		Private _alwaysFetchMiscellaneousRevenue, _alreadyFetchedMiscellaneousRevenue As Boolean
+		Private _alwaysFetchPaymentVoucher, _alreadyFetchedPaymentVoucher As Boolean
+		Private _alwaysFetchPurchase, _alreadyFetchedPurchase As Boolean
+		Private _alwaysFetchPurchaseCost, _alreadyFetchedPurchaseCost As Boolean
+		Private _alwaysFetchPurchaseOrder, _alreadyFetchedPurchaseOrder As Boolean
+		Private _alwaysFetchPurchaseReturn, _alreadyFetchedPurchaseReturn As Boolean
+		Private _alwaysFetchReceiptVoucher, _alreadyFetchedReceiptVoucher As Boolean
+		Private _alwaysFetchServicePurchase, _alreadyFetchedServicePurchase As Boolean
+		Private _alwaysFetchVendor, _alreadyFetchedVendor As Boolean
+		Private _alwaysFetchAccountCollectionViaReceiptVoucher, _alreadyFetchedAccountCollectionViaReceiptVoucher As Boolean
+		Private _alwaysFetchAccountCollectionViaPaymentVoucher, _alreadyFetchedAccountCollectionViaPaymentVoucher As Boolean
+		Private _alwaysFetchAccountCollectionViaVendor, _alreadyFetchedAccountCollectionViaVendor As Boolean
+		Private _alwaysFetchAccountChequeCollectionViaCustomerPaymentVoucher, _alreadyFetchedAccountChequeCollectionViaCustomerPaymentVoucher As Boolean
+		Private _alwaysFetchAccountChequeCollectionViaEmployeeSalaryDetail, _alreadyFetchedAccountChequeCollectionViaEmployeeSalaryDetail As Boolean
+		Private _alwaysFetchAccountChequeCollectionViaMiscellaneousPayment, _alreadyFetchedAccountChequeCollectionViaMiscellaneousPayment As Boolean
+		Private _alwaysFetchAccountChequeCollectionViaEmployeePaymentVoucher, _alreadyFetchedAccountChequeCollectionViaEmployeePaymentVoucher As Boolean
+		Private _alwaysFetchBankCollectionViaMiscellaneousRevenue, _alreadyFetchedBankCollectionViaMiscellaneousRevenue As Boolean
+		Private _alwaysFetchBankCollectionViaCustomerReceiptVoucher, _alreadyFetchedBankCollectionViaCustomerReceiptVoucher As Boolean
+		Private _alwaysFetchBankCollectionViaReceiptVoucher, _alreadyFetchedBankCollectionViaReceiptVoucher As Boolean
+		Private _alwaysFetchBankCollectionViaEmployeeReceiptVoucher, _alreadyFetchedBankCollectionViaEmployeeReceiptVoucher As Boolean
+		Private _alwaysFetchBankCollectionViaPaymentVoucher, _alreadyFetchedBankCollectionViaPaymentVoucher As Boolean
+		Private _alwaysFetchBankAccountCollectionViaEmployeeReceiptVoucher, _alreadyFetchedBankAccountCollectionViaEmployeeReceiptVoucher As Boolean
+		Private _alwaysFetchBankAccountCollectionViaEmployeePaymentVoucher, _alreadyFetchedBankAccountCollectionViaEmployeePaymentVoucher As Boolean
+		Private _alwaysFetchBankAccountCollectionViaEmployeeSalaryDetail, _alreadyFetchedBankAccountCollectionViaEmployeeSalaryDetail As Boolean
+		Private _alwaysFetchBankAccountCollectionViaCustomerReceiptVoucher, _alreadyFetchedBankAccountCollectionViaCustomerReceiptVoucher As Boolean
+		Private _alwaysFetchBankAccountCollectionViaBankDeposit, _alreadyFetchedBankAccountCollectionViaBankDeposit As Boolean
+		Private _alwaysFetchBankAccountCollectionViaMiscellaneousRevenue, _alreadyFetchedBankAccountCollectionViaMiscellaneousRevenue As Boolean
+		Private _alwaysFetchBankAccountCollectionViaBankDepositCash, _alreadyFetchedBankAccountCollectionViaBankDepositCash As Boolean
+		Private _alwaysFetchBankAccountCollectionViaCustomerPaymentVoucher, _alreadyFetchedBankAccountCollectionViaCustomerPaymentVoucher As Boolean
+		Private _alwaysFetchBankAccountCollectionViaMiscellaneousPayment, _alreadyFetchedBankAccountCollectionViaMiscellaneousPayment As Boolean
+		Private _alwaysFetchBenefitTypeCollectionViaEmployeeBenefitsCalculation, _alreadyFetchedBenefitTypeCollectionViaEmployeeBenefitsCalculation As Boolean
+		Private _alwaysFetchCashAccountCollectionViaEmployeePaymentVoucher, _alreadyFetchedCashAccountCollectionViaEmployeePaymentVoucher As Boolean
+		Private _alwaysFetchCashAccountCollectionViaEmployeeReceiptVoucher, _alreadyFetchedCashAccountCollectionViaEmployeeReceiptVoucher As Boolean
+		Private _alwaysFetchCashAccountCollectionViaMiscellaneousPayment, _alreadyFetchedCashAccountCollectionViaMiscellaneousPayment As Boolean
+		Private _alwaysFetchCashAccountCollectionViaEmployeeSalaryDetail, _alreadyFetchedCashAccountCollectionViaEmployeeSalaryDetail As Boolean
+		Private _alwaysFetchCashAccountCollectionViaMiscellaneousRevenue, _alreadyFetchedCashAccountCollectionViaMiscellaneousRevenue As Boolean
+		Private _alwaysFetchCashAccountCollectionViaBankDepositCash, _alreadyFetchedCashAccountCollectionViaBankDepositCash As Boolean
+		Private _alwaysFetchCashAccountCollectionViaCustomerReceiptVoucher, _alreadyFetchedCashAccountCollectionViaCustomerReceiptVoucher As Boolean
+		Private _alwaysFetchCashAccountCollectionViaCustomerPaymentVoucher, _alreadyFetchedCashAccountCollectionViaCustomerPaymentVoucher As Boolean
+		Private _alwaysFetchCreditMemoPurposeCollectionViaCustomerCreditMemo, _alreadyFetchedCreditMemoPurposeCollectionViaCustomerCreditMemo As Boolean
+		Private _alwaysFetchCustomerCollectionViaCustomerReceiptVoucher, _alreadyFetchedCustomerCollectionViaCustomerReceiptVoucher As Boolean
+		Private _alwaysFetchCustomerCollectionViaCustomerDebitMemo, _alreadyFetchedCustomerCollectionViaCustomerDebitMemo As Boolean
+		Private _alwaysFetchCustomerCollectionViaCustomerPaymentVoucher, _alreadyFetchedCustomerCollectionViaCustomerPaymentVoucher As Boolean
+		Private _alwaysFetchCustomerCollectionViaCustomerCreditMemo, _alreadyFetchedCustomerCollectionViaCustomerCreditMemo As Boolean
+		Private _alwaysFetchDebitMemoPurposeCollectionViaCustomerDebitMemo, _alreadyFetchedDebitMemoPurposeCollectionViaCustomerDebitMemo As Boolean
+		Private _alwaysFetchEmployeeCollectionViaEmployeePaymentVoucher, _alreadyFetchedEmployeeCollectionViaEmployeePaymentVoucher As Boolean
+		Private _alwaysFetchEmployeeCollectionViaEmployeeSalaryDetail, _alreadyFetchedEmployeeCollectionViaEmployeeSalaryDetail As Boolean
+		Private _alwaysFetchEmployeeCollectionViaEmployeeDeduction, _alreadyFetchedEmployeeCollectionViaEmployeeDeduction As Boolean
+		Private _alwaysFetchEmployeeCollectionViaEmployeeReceiptVoucher, _alreadyFetchedEmployeeCollectionViaEmployeeReceiptVoucher As Boolean
+		Private _alwaysFetchEmployeeCollectionViaEmployeeBenefitsCalculation, _alreadyFetchedEmployeeCollectionViaEmployeeBenefitsCalculation As Boolean
+		Private _alwaysFetchEmployeeCollectionViaEmployeeAddition, _alreadyFetchedEmployeeCollectionViaEmployeeAddition As Boolean
+		Private _alwaysFetchEmployeeAdditionTypeCollectionViaEmployeeAddition, _alreadyFetchedEmployeeAdditionTypeCollectionViaEmployeeAddition As Boolean
+		Private _alwaysFetchEmployeeDeductionTypeCollectionViaEmployeeDeduction, _alreadyFetchedEmployeeDeductionTypeCollectionViaEmployeeDeduction As Boolean
+		Private _alwaysFetchEmployeePurposeCollectionViaEmployeePaymentVoucher, _alreadyFetchedEmployeePurposeCollectionViaEmployeePaymentVoucher As Boolean
+		Private _alwaysFetchEmployeePurposeCollectionViaEmployeeReceiptVoucher, _alreadyFetchedEmployeePurposeCollectionViaEmployeeReceiptVoucher As Boolean
+		Private _alwaysFetchEmployeeSalaryCollectionViaEmployeeSalaryDetail, _alreadyFetchedEmployeeSalaryCollectionViaEmployeeSalaryDetail As Boolean
+		Private _alwaysFetchPayeeCollectionViaMiscellaneousPayment, _alreadyFetchedPayeeCollectionViaMiscellaneousPayment As Boolean
+		Private _alwaysFetchPaymentTypeCollectionViaCustomerReceiptVoucher, _alreadyFetchedPaymentTypeCollectionViaCustomerReceiptVoucher As Boolean
+		Private _alwaysFetchPaymentTypeCollectionViaEmployeeReceiptVoucher, _alreadyFetchedPaymentTypeCollectionViaEmployeeReceiptVoucher As Boolean
+		Private _alwaysFetchPaymentTypeCollectionViaEmployeePaymentVoucher, _alreadyFetchedPaymentTypeCollectionViaEmployeePaymentVoucher As Boolean
+		Private _alwaysFetchPaymentTypeCollectionViaMiscellaneousRevenue, _alreadyFetchedPaymentTypeCollectionViaMiscellaneousRevenue As Boolean
+		Private _alwaysFetchPaymentTypeCollectionViaMiscellaneousPayment, _alreadyFetchedPaymentTypeCollectionViaMiscellaneousPayment As Boolean
+		Private _alwaysFetchPaymentTypeCollectionViaCustomerPaymentVoucher, _alreadyFetchedPaymentTypeCollectionViaCustomerPaymentVoucher As Boolean
+		Private _alwaysFetchPaymentTypeCollectionViaEmployeeSalaryDetail, _alreadyFetchedPaymentTypeCollectionViaEmployeeSalaryDetail As Boolean
+		Private _alwaysFetchPurchaseCollectionViaPurchaseCost, _alreadyFetchedPurchaseCollectionViaPurchaseCost As Boolean
+		Private _alwaysFetchPurchaseCostTypeCollectionViaPurchaseCost, _alreadyFetchedPurchaseCostTypeCollectionViaPurchaseCost As Boolean
+		Private _alwaysFetchVendorCollectionViaAssetPurchase, _alreadyFetchedVendorCollectionViaAssetPurchase As Boolean
+		Private _alwaysFetchVendorCollectionViaPurchase, _alreadyFetchedVendorCollectionViaPurchase As Boolean
+		Private _alwaysFetchVendorCollectionViaServicePurchase, _alreadyFetchedVendorCollectionViaServicePurchase As Boolean
+		Private _alwaysFetchVendorCollectionViaPurchaseReturn, _alreadyFetchedVendorCollectionViaPurchaseReturn As Boolean
+		Private _alwaysFetchVendorCollectionViaPurchaseOrder, _alreadyFetchedVendorCollectionViaPurchaseOrder As Boolean
+		Private _alwaysFetchVendorCollectionViaPurchaseCost, _alreadyFetchedVendorCollectionViaPurchaseCost As Boolean
+		Private _alwaysFetchWarehouseCollectionViaPurchase, _alreadyFetchedWarehouseCollectionViaPurchase As Boolean
+		Private _alwaysFetchWarehouseCollectionViaAssetPurchase, _alreadyFetchedWarehouseCollectionViaAssetPurchase As Boolean
+		Private _alwaysFetchWarehouseCollectionViaPurchaseReturn, _alreadyFetchedWarehouseCollectionViaPurchaseReturn As Boolean
+		Private _alwaysFetchWarehouseCollectionViaPurchaseOrder, _alreadyFetchedWarehouseCollectionViaPurchaseOrder As Boolean
+
+		''' <summary>
+		''' This field is Shared, so a single dictionary serves every instance of this class and its
+		''' subclasses. A change made through one entity is seen by all of them. Binary
+		''' serialization does not include Shared fields. An entity that is serialized and then
+		''' deserialized keeps its collections and flags, because they are instance fields. It does
+		''' not carry this dictionary with it.
+		''' </summary>
+		Private Shared _customProperties As Dictionary(Of String, String)
+		''' <summary>
+		''' This is also Shared. It holds an outer dictionary keyed by string, and each value is an
+		''' inner string-to-string dictionary. Both levels are shared by all instances. It is left
+		''' out of serialized instance state in the same way as the field above.
+		''' </summary>
+		Private Shared _fieldsCustomProperties As Dictionary(Of String, Dictionary(Of String, String))
+#End Region
+
+	End Class
+End Namespace

@@ -1,0 +1,86 @@
+Imports System.Runtime.Serialization
+
+Namespace EntityClasses
+	''' <summary>
+	''' Entity class which represents the entity 'ReceiptVoucherDetail'.<br/><br/>
+	''' </summary>
+	<Serializable()> _
+	Public Class ReceiptVoucherDetailEntity
+		Inherits ReceiptVoucherDetailEntityBase
+#Region "Class Member Declarations"
+		#End Region
+
+
+		''' <summary>
+		''' CTor
+		''' </summary>
+		Public Sub New()
+			MyBase.New()
+		End Sub
+
+		''' <summary>
+		''' CTor
+		''' </summary>
+		''' <param name="strReceiptVoucherId">PK Value for ReceiptVoucherDetail which data should be fetched into this ReceiptVoucherDetail object</param>
+		''' <param name="intLineNo">PK Value for ReceiptVoucherDetail which data should be fetched into this ReceiptVoucherDetail object</param>
+		Public Sub New(ByVal strReceiptVoucherId As System.String, ByVal intLineNo As System.Int32)
+			' The key is the voucher id paired with a line number, so one receipt voucher can own
+			' many detail rows.
+			MyBase.New(strReceiptVoucherId, intLineNo)
+		End Sub
+
+		''' <summary>
+		''' CTor
+		''' </summary>
+		''' <param name="strReceiptVoucherId">PK Value for ReceiptVoucherDetail which data should be fetched into this ReceiptVoucherDetail object</param>
+		''' <param name="intLineNo">PK Value for ReceiptVoucherDetail which data should be fetched into this ReceiptVoucherDetail object</param>
+		''' <param name="prefetchPathToUse">Prefetch path to use</param>
+		Public Sub New(ByVal strReceiptVoucherId As System.String, ByVal intLineNo As System.Int32, ByVal prefetchPathToUse As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPath)
+			MyBase.New(strReceiptVoucherId, intLineNo, prefetchPathToUse)
+		End Sub
+
+		''' <summary>
+		''' CTor
+		''' </summary>
+		''' <param name="strReceiptVoucherId">PK Value for ReceiptVoucherDetail which data should be fetched into this ReceiptVoucherDetail object</param>
+		''' <param name="intLineNo">PK Value for ReceiptVoucherDetail which data should be fetched into this ReceiptVoucherDetail object</param>
+		''' <param name="validator">The custom validator object for this ReceiptVoucherDetailEntity</param>
+		Public Sub New(ByVal strReceiptVoucherId As System.String, ByVal intLineNo As System.Int32, ByVal validator As SD.LLBLGen.Pro.ORMSupportClasses.IValidator)
+			MyBase.New(strReceiptVoucherId, intLineNo, validator)
+		End Sub
+
+		''' <summary>
+		''' Protected CTor for deserialization
+		''' </summary>
+		''' <param name="info"></param>
+		''' <param name="context"></param>
+		Protected Sub New(ByVal info As SerializationInfo, ByVal context As StreamingContext)
+			' The serialization runtime finds this constructor by its signature, so keep it
+			' unchanged.
+			MyBase.New(info, context)
+
+
+		End Sub
+
+		''' <summary>
+		''' Returns "Account NOT Found!" when the English description is null or empty, or when the
+		''' account is main or inactive. A real main or inactive account therefore displays as
+		''' missing.
+		''' </summary>
+		Public ReadOnly Property StrDescriptionEn() As String
+			Get
+				If String.IsNullOrEmpty(Me.Account.StrDescriptionEn) Then
+					Return "Account NOT Found!"
+				Else
+					' OrElse short-circuits, so BlnActive is read only when BlnMain is not True.
+					If Me.Account.BlnMain = True OrElse Me.Account.BlnActive = False Then
+						Return "Account NOT Found!"
+					End If
+
+					Return Me.Account.StrDescriptionEn
+				End If
+			End Get
+		End Property
+
+	End Class
+End Namespace

@@ -1,0 +1,71 @@
+Imports LORLETO.MelvoLor.DAL.HelperClasses
+Imports SD.LLBLGen.Pro.ORMSupportClasses
+
+Namespace EntityClasses
+    ''' <summary>
+    ''' One line of a request for proposal. It adds item descriptions, read through the related
+    ''' InventoryItem, for display.
+    ''' </summary>
+    <Serializable()>
+    Public Class RequestForProposalDetailEntity
+        Inherits RequestForProposalDetailEntityBase
+#Region "Default Constructor"
+
+        Public Sub New()
+            MyBase.New()
+        End Sub
+#End Region
+
+#Region "Constructors"
+
+        ''' <summary>
+        ''' A line is addressed by the proposal id together with its line number.
+        ''' </summary>
+        Public Sub New(ByVal strRfpid As System.String, ByVal intLineNo As System.Int32)
+            MyBase.New(strRfpid, intLineNo)
+        End Sub
+
+        ''' <LfRp>
+        ''' Constructor which will fetch the Entity on creation, using the passed in PrefetchPath
+        ''' </LfRp>
+        Public Sub New(ByVal strRfpid As System.String, ByVal intLineNo As System.Int32, ByVal prefetchPathToUse As IPrefetchPath)
+            MyBase.New(strRfpid, intLineNo, prefetchPathToUse)
+        End Sub
+
+        Public Sub New(ByVal strRfpid As System.String, ByVal intLineNo As System.Int32, ByVal validator As IValidator)
+            MyBase.New(strRfpid, intLineNo, validator)
+        End Sub
+
+        Protected Sub New(ByVal info As Runtime.Serialization.SerializationInfo, ByVal context As Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+#End Region
+
+#Region "Fields"
+        Public ReadOnly Property StrDescriptionEn() As String
+            Get
+                ' Null or empty English text gives "Item NOT Found!", so a blank description never
+                ' shows as an empty cell.
+                If (String.IsNullOrEmpty(Me.InventoryItem.StrDescriptionEn)) Then
+                    Return "Item NOT Found!"
+                Else
+                    Return Me.InventoryItem.StrDescriptionEn
+                End If
+            End Get
+        End Property
+
+        Public ReadOnly Property StrDescriptionAr() As String
+            Get
+                ' The same rule applies to the Arabic text, and the fallback message stays in
+                ' English.
+                If (String.IsNullOrEmpty(Me.InventoryItem.StrDescriptionAr)) Then
+                    Return "Item NOT Found!"
+                Else
+                    Return Me.InventoryItem.StrDescriptionAr
+                End If
+            End Get
+        End Property
+#End Region
+
+    End Class
+End Namespace

@@ -1,0 +1,121 @@
+Option Strict Off
+Option Explicit On
+
+Imports System.Data.SqlTypes
+Imports SD.LLBLGen.Pro.DQE.Access
+Imports SD.LLBLGen.Pro.ORMSupportClasses
+Imports LORLETO.MelvoLor.DAL.FactoryClasses
+Imports LORLETO.MelvoLor.DAL.RelationClasses
+Imports LORLETO.MelvoLor.DAL.HelperClasses
+
+Namespace HelperClasses
+
+	''' <summary>
+	'''   Field Creation Class for entity EmployeeDepartmentEntity
+	''' </summary>
+	Public Class EmployeeDepartmentFields
+
+		#Region " Class Member Declarations "
+
+		''' <summary>
+		'''   CntId field
+		''' </summary>
+		Public Shared ReadOnly Property CntId() As EntityField
+			Get
+				' Each read calls EntityFieldFactory.Create with a member of
+				' EmployeeDepartmentFieldIndex. The class holds no state.
+				Return EntityFieldFactory.Create(EmployeeDepartmentFieldIndex.CntId)
+			End Get
+		End Property
+
+		''' <summary>
+		'''   IntSort field
+		''' </summary>
+		Public Shared ReadOnly Property IntSort() As EntityField
+			Get
+				' IntSort is only handed out as a field here. No ordering is applied by this
+				' class, so callers must add it to their own sort expression.
+				Return EntityFieldFactory.Create(EmployeeDepartmentFieldIndex.IntSort)
+			End Get
+		End Property
+
+		''' <summary>
+		'''   StrEmployeeDepartmentId field
+		''' </summary>
+		Public Shared ReadOnly Property StrEmployeeDepartmentId() As EntityField
+			Get
+				' This class has the same layout as EmployeeJobTitleFields and
+				' EmployeeNationalityFields and differs only in the id property and the index
+				' enum. When editing by analogy, keep every line on EmployeeDepartmentFieldIndex.
+				Return EntityFieldFactory.Create(EmployeeDepartmentFieldIndex.StrEmployeeDepartmentId)
+			End Get
+		End Property
+
+		''' <summary>
+		'''   StrDescriptionEn field
+		''' </summary>
+		Public Shared ReadOnly Property StrDescriptionEn() As EntityField
+			Get
+				' StrDescriptionEn and StrDescriptionAr are separate fields, so a filter or sort
+				' has to name the one it means.
+				Return EntityFieldFactory.Create(EmployeeDepartmentFieldIndex.StrDescriptionEn)
+			End Get
+		End Property
+
+		''' <summary>
+		'''   StrDescriptionAr field
+		''' </summary>
+		Public Shared ReadOnly Property StrDescriptionAr() As EntityField
+			Get
+				Return EntityFieldFactory.Create(EmployeeDepartmentFieldIndex.StrDescriptionAr)
+			End Get
+		End Property
+
+		''' <summary>
+		'''   SintRecVer field
+		''' </summary>
+		Public Shared ReadOnly Property SintRecVer() As EntityField
+			Get
+				Return EntityFieldFactory.Create(EmployeeDepartmentFieldIndex.SintRecVer)
+			End Get
+		End Property
+
+		''' <summary>
+		'''   DtmDateEntered field
+		''' </summary>
+		Public Shared ReadOnly Property DtmDateEntered() As EntityField
+			Get
+				Return EntityFieldFactory.Create(EmployeeDepartmentFieldIndex.DtmDateEntered)
+			End Get
+		End Property
+
+		''' <summary>
+		'''   StrUserName field
+		''' </summary>
+		Public Shared ReadOnly Property StrUserName() As EntityField
+			Get
+				Return EntityFieldFactory.Create(EmployeeDepartmentFieldIndex.StrUserName)
+			End Get
+		End Property
+
+		''' <summary>
+		'''   StrTerminalName field
+		''' </summary>
+		Public Shared ReadOnly Property StrTerminalName() As EntityField
+			Get
+				Return EntityFieldFactory.Create(EmployeeDepartmentFieldIndex.StrTerminalName)
+			End Get
+		End Property
+
+		''' <summary>
+		'''   StrVer field
+		''' </summary>
+		Public Shared ReadOnly Property StrVer() As EntityField
+			Get
+				Return EntityFieldFactory.Create(EmployeeDepartmentFieldIndex.StrVer)
+			End Get
+		End Property
+
+		#End Region
+	End Class
+End Namespace

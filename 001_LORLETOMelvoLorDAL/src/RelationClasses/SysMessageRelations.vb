@@ -1,0 +1,53 @@
+Imports LORLETO.MelvoLor.DAL.FactoryClasses
+Imports LORLETO.MelvoLor.DAL.HelperClasses
+
+Imports SD.LLBLGen.Pro.ORMSupportClasses
+
+Namespace RelationClasses
+	''' <summary>
+	''' Implements the relations factory for the entity: SysMessage. 
+	''' </summary>
+	Public Class SysMessageRelations
+
+		''' <summary>All relations of the SysMessageEntity as a list of IEntityRelation objects.</summary>
+		Public Overridable Function GetAllRelations() As List(Of IEntityRelation)
+			' Always returns an empty new list, never Nothing. Any relation added later must be
+			' listed here as well.
+			Return New List(Of IEntityRelation)()
+		End Function
+
+		' __LLBLGENPRO_USER_CODE_REGION_START CustomRelations
+		' __LLBLGENPRO_USER_CODE_REGION_END
+
+		#Region "Class Property Declarations"
+
+
+		#End Region
+
+		#Region "Custom Property Declarations"
+		' __LLBLGENPRO_USER_CODE_REGION_START CustomPropertyDeclarations
+		' __LLBLGENPRO_USER_CODE_REGION_END
+		#End Region
+
+		''' <summary>
+		''' Returns Nothing for every name, because this entity has no subtypes.
+		''' </summary>
+		Public Overridable Function GetSubTypeRelation(subTypeEntityName As String) As IEntityRelation
+			' __LLBLGENPRO_USER_CODE_REGION_START GetSubTypeRelations
+			Return Nothing
+			' __LLBLGENPRO_USER_CODE_REGION_END
+		End Function
+		
+		''' <summary>
+		''' Always Nothing, because no supertype relation exists.
+		''' </summary>
+		public Overridable Function GetSuperTypeRelation() As IEntityRelation
+			' __LLBLGENPRO_USER_CODE_REGION_START GetSuperTypeRelations
+			Return Nothing
+			' __LLBLGENPRO_USER_CODE_REGION_END
+		End Function
+
+		' __LLBLGENPRO_USER_CODE_REGION_START CustomRelationMethods
+		' __LLBLGENPRO_USER_CODE_REGION_END
+	End Class
+End Namespace
