@@ -43,7 +43,7 @@ Namespace CollectionClasses
 		#Region "Custom Collection Code"
 		''' <summary>Retrieves in this collection all entities which are related to the passed in related entities in a m:1 relation.</summary>
 		''' <remarks>If no related entity is passed in, all entities will be returned.</remarks>
-		Public Function GetMultiManyToOne(ByVal bankAccountInstance As IEntity, ByVal cashAccountInstance As IEntity, ByVal currencyInstance As IEntity) As Boolean
+		Public Overloads Function GetMultiManyToOne(ByVal bankAccountInstance As IEntity, ByVal cashAccountInstance As IEntity, ByVal currencyInstance As IEntity) As Boolean
 			' Takes the limit and sort from the collection's own MaxNumberOfItemsToReturn and
 			' SortClauses. The filter is Nothing, and Nothing for the two Int32 page arguments
 			' becomes 0.
@@ -52,7 +52,7 @@ Namespace CollectionClasses
 		''' <summary>Retrieves in this collection all entities which are related to the passed in related entities in a m:1 relation.</summary>
 		''' <param name="filter">Extra filter to limit the resultset.</param>
 		''' <remarks>If no related entity is passed in, all entities matching the filter will be returned.</remarks>
-		Public Function GetMultiManyToOne(ByVal bankAccountInstance As IEntity, ByVal cashAccountInstance As IEntity, ByVal currencyInstance As IEntity, ByVal filter As IPredicateExpression) As Boolean
+		Public Overloads Function GetMultiManyToOne(ByVal bankAccountInstance As IEntity, ByVal cashAccountInstance As IEntity, ByVal currencyInstance As IEntity, ByVal filter As IPredicateExpression) As Boolean
 			Return GetMultiManyToOne(bankAccountInstance, cashAccountInstance, currencyInstance, Me.MaxNumberOfItemsToReturn, Me.SortClauses, filter, Nothing, Nothing)
 		End Function
 		''' <summary>Retrieves in this collection all entities which are related to the passed in related entities in a m:1 relation.</summary>
@@ -60,7 +60,7 @@ Namespace CollectionClasses
 		''' <param name="sortClauses">The order by specifications for the sorting of the resultset. If left empty, no sorting is applied.</param>
 		''' <param name="filter">Extra filter to limit the resultset.</param>
 		''' <remarks>If no related entity is passed in, all entities matching the filter will be returned.</remarks>
-		Public Function GetMultiManyToOne(ByVal bankAccountInstance As IEntity, ByVal cashAccountInstance As IEntity, ByVal currencyInstance As IEntity, ByVal maxNumberOfItemsToReturn As Int64, ByVal sortClauses As ISortExpression, ByVal filter As IPredicateExpression) As Boolean
+		Public Overloads Function GetMultiManyToOne(ByVal bankAccountInstance As IEntity, ByVal cashAccountInstance As IEntity, ByVal currencyInstance As IEntity, ByVal maxNumberOfItemsToReturn As Int64, ByVal sortClauses As ISortExpression, ByVal filter As IPredicateExpression) As Boolean
 			Return GetMultiManyToOne(bankAccountInstance, cashAccountInstance, currencyInstance, maxNumberOfItemsToReturn, sortClauses, filter, Nothing, Nothing)
 		End Function
 

@@ -95,9 +95,8 @@ Namespace CollectionClasses
 			End If
 			dao = LORLETO.MelvoLor.DAL.FactoryClasses.DAOFactory.CreateJournalDAO()
 
-			' The DAO fills Me directly, and currencyInstance is never Nothing at this point. The
-			' CType changes only the static type of Filter; the same object is passed.
-			wasSuccesful = dao.GetMulti(MyBase.Transaction, Me, maxNumberOfItemsToReturn, sortClauses, MyBase.EntityFactoryToUse, CType(Filter, SD.LLBLGen.Pro.ORMSupportClasses.IPredicate), currencyInstance, pageNumber, pageSize)
+			' The DAO fills Me directly, and currencyInstance is never Nothing at this point.
+			wasSuccesful = dao.GetMulti(MyBase.Transaction, Me, maxNumberOfItemsToReturn, sortClauses, MyBase.EntityFactoryToUse, Filter, currencyInstance, pageNumber, pageSize)
 			Return wasSuccesful			
 
 		End Function

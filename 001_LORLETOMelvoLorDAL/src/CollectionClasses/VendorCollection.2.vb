@@ -16,15 +16,6 @@ Namespace CollectionClasses
 		
 		#Region "Constructors"
 		''' <summary>Initializes a new instance of the <see cref="VendorCollection"/> class.</summary>
-		Public Sub New()
-			' The factory handed to the base is what the collection uses to create VendorEntity
-			' instances when rows are fetched or new entities are needed.
-			MyBase.New(new VendorEntityFactory())
-			
-			
-		End Sub
-
-		''' <summary>Initializes a new instance of the <see cref="VendorCollection"/> class.</summary>
 		''' <param name="initialContents">The initial contents of this collection.</param>
 		Public Sub New(ByVal initialContents() As VendorEntity)
 			MyBase.New(new VendorEntityFactory())

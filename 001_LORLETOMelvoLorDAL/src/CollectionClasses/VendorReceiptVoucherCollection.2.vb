@@ -16,16 +16,6 @@ Namespace CollectionClasses
 		
 		#Region "Constructors"
 		''' <summary>Initializes a new instance of the <see cref="VendorReceiptVoucherCollection"/> class.</summary>
-		Public Sub New()
-			' The factory handed to the base is what the collection uses to create
-			' VendorReceiptVoucherEntity instances when rows are fetched or new entities are
-			' needed.
-			MyBase.New(new VendorReceiptVoucherEntityFactory())
-			
-			
-		End Sub
-
-		''' <summary>Initializes a new instance of the <see cref="VendorReceiptVoucherCollection"/> class.</summary>
 		''' <param name="initialContents">The initial contents of this collection.</param>
 		Public Sub New(ByVal initialContents() As VendorReceiptVoucherEntity)
 			MyBase.New(new VendorReceiptVoucherEntityFactory())

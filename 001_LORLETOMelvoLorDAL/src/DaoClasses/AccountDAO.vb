@@ -1742,9 +1742,9 @@ Namespace DaoClasses
 				' The cast accepts only a FinalAccountEntity; any other entity passed as IEntity
 				' throws InvalidCastException before a query exists. The compared field comes from
 				' fieldsToReturn, the Account field set, so the condition sits on Account's own
-				' IntFinalAccountId column. For example, a final account whose IntFinalAccountId
-				' is 7 yields the condition IntFinalAccountId = 7.
-				toReturn.Add(New FieldCompareValuePredicate(fieldsToReturn(AccountFieldIndex.IntFinalAccountId), ComparisonOperator.Equal, CType(finalAccountInstance, FinalAccountEntity).IntFinalAccountId))
+				' IntFinalAccount column. For example, a final account whose IntFinalAccountId
+				' is 7 yields the condition IntFinalAccount = 7.
+				toReturn.Add(New FieldCompareValuePredicate(fieldsToReturn(AccountFieldIndex.IntFinalAccount), ComparisonOperator.Equal, CType(finalAccountInstance, FinalAccountEntity).IntFinalAccountId))
 			End If
 
 			' A new expression is built on every call, because GetMulti adds the caller's filter

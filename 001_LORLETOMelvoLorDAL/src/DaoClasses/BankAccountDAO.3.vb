@@ -32,7 +32,7 @@ Namespace DaoClasses
 		''' <param name="cashAccountInstance">CashAccountEntity instance to be used as a filter in the WHERE clause of the query.</param>
 		''' <param name="prefetchPathToUse">The prefetch path to use, for prefetching the graph of related entities.</param>
 		''' <remarks>This method is most often used to eager load the part of the graph of related entities, reachable in collectionToFill. </remarks>
-		Public Function GetMultiUsingCashAccountCollectionViaEmployeeSalaryDetail(ByVal containingTransaction As ITransaction, ByVal collectionToFill As IEntityCollection, ByVal maxNumberOfItemsToReturn As Int64, ByVal sortClauses As ISortExpression, ByVal entityFactoryToUse As IEntityFactory, ByVal cashAccountInstance As IEntity, ByVal prefetchPathToUse As IPrefetchPath) As Boolean
+		Public Overloads Function GetMultiUsingCashAccountCollectionViaEmployeeSalaryDetail(ByVal containingTransaction As ITransaction, ByVal collectionToFill As IEntityCollection, ByVal maxNumberOfItemsToReturn As Int64, ByVal sortClauses As ISortExpression, ByVal entityFactoryToUse As IEntityFactory, ByVal cashAccountInstance As IEntity, ByVal prefetchPathToUse As IPrefetchPath) As Boolean
 
 			' This overload finds the bank accounts linked to one cash account through salary
 			' detail rows. It takes a prefetch path and does not page. Each linking table below

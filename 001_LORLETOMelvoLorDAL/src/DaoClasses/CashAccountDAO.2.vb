@@ -405,7 +405,7 @@ Namespace DaoClasses
 		''' <param name="pageNumber">Page number to load</param>
 		''' <param name="pageSize"> Page Size of the page to load</param>
 		''' <returns>True if succeeded, False otherwise</returns>
-		Public Function GetMultiUsingBankAccountCollectionViaBankDepositCash(ByVal containingTransaction As ITransaction, ByVal collectionToFill As IEntityCollection, ByVal maxNumberOfItemsToReturn As Int64, ByVal sortClauses As ISortExpression, ByVal entityFactoryToUse As IEntityFactory, ByVal bankAccountInstance As IEntity, ByVal pageNumber As Integer, ByVal pageSize As Integer) As Boolean
+		Public Overloads Function GetMultiUsingBankAccountCollectionViaBankDepositCash(ByVal containingTransaction As ITransaction, ByVal collectionToFill As IEntityCollection, ByVal maxNumberOfItemsToReturn As Int64, ByVal sortClauses As ISortExpression, ByVal entityFactoryToUse As IEntityFactory, ByVal bankAccountInstance As IEntity, ByVal pageNumber As Integer, ByVal pageSize As Integer) As Boolean
 
 			Dim fieldsInResultSet As IEntityFields = EntityFieldsFactory.CreateEntityFieldsObject(EntityType.CashAccountEntity)
 			Dim relations As RelationCollection = New RelationCollection()

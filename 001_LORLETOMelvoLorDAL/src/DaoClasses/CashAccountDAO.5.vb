@@ -25,7 +25,7 @@ Namespace DaoClasses
 		''' <param name="currencyInstance">An instance of a EntityType.CurrencyEntity object.</param>
 		''' <param name="prefetchPathToUse">The path to prefetch</param>
 		''' <returns>Returnes true if succeeded, false otherwise</returns>
-		Public Function GetMultiUsingCurrencyCollectionViaBankDepositCash(ByVal containingTransaction As ITransaction, ByVal collectionToFill As IEntityCollection, ByVal maxNumberOfItemsToReturn As Int64, ByVal sortClauses As ISortExpression, ByVal entityFactoryToUse As IEntityFactory, ByVal currencyInstance As IEntity, ByVal prefetchPathToUse As IPrefetchPath) As Boolean
+		Public Overloads Function GetMultiUsingCurrencyCollectionViaBankDepositCash(ByVal containingTransaction As ITransaction, ByVal collectionToFill As IEntityCollection, ByVal maxNumberOfItemsToReturn As Int64, ByVal sortClauses As ISortExpression, ByVal entityFactoryToUse As IEntityFactory, ByVal currencyInstance As IEntity, ByVal prefetchPathToUse As IPrefetchPath) As Boolean
 
 			Dim fieldsToTake As IEntityFields = EntityFieldsFactory.CreateEntityFieldsObject(EntityType.CashAccountEntity)
 			Dim relations As RelationCollection = New RelationCollection()

@@ -14,7 +14,7 @@ Namespace DaoClasses
 		''' <param name="entityFactoryToUse">The entityFactory to use in the GetMulti query.</param>
 		''' <param name="employeeInstance">The EmployeeEntity instance to be used as a filter in the m:n relation</param>
 		''' <param name="prefetchPathToUse">The prefetch path to use for this fetch query. Specifies which related entities or collections have to be fetched as well.</param>
-		Public Function GetMultiUsingEmployeeCollectionViaCustomerSale(ByVal containingTransaction As ITransaction, ByVal collectionToFill As IEntityCollection, ByVal maxNumberOfItemsToReturn As Int64, ByVal sortClauses As ISortExpression, ByVal entityFactoryToUse As IEntityFactory, ByVal employeeInstance As IEntity, ByVal prefetchPathToUse As IPrefetchPath) As Boolean
+		Public Overloads Function GetMultiUsingEmployeeCollectionViaCustomerSale(ByVal containingTransaction As ITransaction, ByVal collectionToFill As IEntityCollection, ByVal maxNumberOfItemsToReturn As Int64, ByVal sortClauses As ISortExpression, ByVal entityFactoryToUse As IEntityFactory, ByVal employeeInstance As IEntity, ByVal prefetchPathToUse As IPrefetchPath) As Boolean
 			'get the fields of the targetentity
 			Dim fieldsOfTargetEntity As IEntityFields = EntityFieldsFactory.CreateEntityFieldsObject(EntityType.CashAccountEntity)
 			'Create a bucket with the relations, so the dynamic query builder knows how to join

@@ -240,7 +240,7 @@ Namespace DaoClasses
 		''' Currencies reached through customer debit memos of the given customer. Only a paged form
 		''' is declared in this region.
 		''' </summary>
-		Public Function GetMultiUsingCustomerCollectionViaCustomerDebitMemo(ByVal containingTransaction As ITransaction, ByVal collectionToFill As IEntityCollection, ByVal maxNumberOfItemsToReturn As Int64, ByVal sortClauses As ISortExpression, ByVal entityFactoryToUse As IEntityFactory, ByVal customerInstance As IEntity, ByVal pageNumber As Integer, ByVal pageSize As Integer) As Boolean		
+		Public Overloads Function GetMultiUsingCustomerCollectionViaCustomerDebitMemo(ByVal containingTransaction As ITransaction, ByVal collectionToFill As IEntityCollection, ByVal maxNumberOfItemsToReturn As Int64, ByVal sortClauses As ISortExpression, ByVal entityFactoryToUse As IEntityFactory, ByVal customerInstance As IEntity, ByVal pageNumber As Integer, ByVal pageSize As Integer) As Boolean		
 			Dim _fields As IEntityFields = EntityFieldsFactory.CreateEntityFieldsObject(EntityType.CurrencyEntity)
 			
 			Dim _relations As RelationCollection = New RelationCollection

@@ -1846,7 +1846,7 @@ Namespace DaoClasses
             ' all the predicates are combined with AND. If every instance is Nothing, the
             ' expression holds no predicates and restricts nothing. Example: passing only
             ' accountSalaryInstance and employeeDepartmentInstance gives two predicates.
-            ' StrAccountSalaryId must equal that account's StrAccountId, and
+            ' StrSalaryAccountId must equal that account's StrAccountId, and
             ' StrEmployeeDepartmentId must equal that department's StrEmployeeDepartmentId. A row
             ' must satisfy both.
             Dim toReturn As IPredicateExpression = New PredicateExpression
@@ -1859,27 +1859,27 @@ Namespace DaoClasses
                 ' AccountEntity; no conversion is attempted. The predicate is built on the
                 ' Employee field taken from fieldsToReturn, not on the account's field, so it
                 ' compares an Employee column with the account's key value.
-                toReturn.Add(New FieldCompareValuePredicate(fieldsToReturn(EmployeeFieldIndex.StrAccountLeaveAllowanceId), ComparisonOperator.Equal, DirectCast(accountLeaveAllowanceInstance, LORLETO.MelvoLor.DAL.EntityClasses.AccountEntity).StrAccountId))
+                toReturn.Add(New FieldCompareValuePredicate(fieldsToReturn(EmployeeFieldIndex.StrLeaveAllowanceAccountId), ComparisonOperator.Equal, DirectCast(accountLeaveAllowanceInstance, LORLETO.MelvoLor.DAL.EntityClasses.AccountEntity).StrAccountId))
             End If
             If accountLoanInstance IsNot Nothing Then
                 ' Same rule as above: the instance must be an AccountEntity, and its StrAccountId
-                ' is matched against StrAccountLoanId.
-                toReturn.Add(New FieldCompareValuePredicate(fieldsToReturn(EmployeeFieldIndex.StrAccountLoanId), ComparisonOperator.Equal, DirectCast(accountLoanInstance, LORLETO.MelvoLor.DAL.EntityClasses.AccountEntity).StrAccountId))
+                ' is matched against StrLoanAccountId.
+                toReturn.Add(New FieldCompareValuePredicate(fieldsToReturn(EmployeeFieldIndex.StrLoanAccountId), ComparisonOperator.Equal, DirectCast(accountLoanInstance, LORLETO.MelvoLor.DAL.EntityClasses.AccountEntity).StrAccountId))
             End If
             If accountSalaryInstance IsNot Nothing Then
                 ' The instance must be an AccountEntity; its StrAccountId is matched against
-                ' StrAccountSalaryId.
-                toReturn.Add(New FieldCompareValuePredicate(fieldsToReturn(EmployeeFieldIndex.StrAccountSalaryId), ComparisonOperator.Equal, DirectCast(accountSalaryInstance, LORLETO.MelvoLor.DAL.EntityClasses.AccountEntity).StrAccountId))
+                ' StrSalaryAccountId.
+                toReturn.Add(New FieldCompareValuePredicate(fieldsToReturn(EmployeeFieldIndex.StrSalaryAccountId), ComparisonOperator.Equal, DirectCast(accountSalaryInstance, LORLETO.MelvoLor.DAL.EntityClasses.AccountEntity).StrAccountId))
             End If
             If accountSocialSecurityInstance IsNot Nothing Then
                 ' The instance must be an AccountEntity; its StrAccountId is matched against
-                ' StrAccountSocialSecurityId.
-                toReturn.Add(New FieldCompareValuePredicate(fieldsToReturn(EmployeeFieldIndex.StrAccountSocialSecurityId), ComparisonOperator.Equal, DirectCast(accountSocialSecurityInstance, LORLETO.MelvoLor.DAL.EntityClasses.AccountEntity).StrAccountId))
+                ' StrSocialSecurityAccountId.
+                toReturn.Add(New FieldCompareValuePredicate(fieldsToReturn(EmployeeFieldIndex.StrSocialSecurityAccountId), ComparisonOperator.Equal, DirectCast(accountSocialSecurityInstance, LORLETO.MelvoLor.DAL.EntityClasses.AccountEntity).StrAccountId))
             End If
             If accountIndemnityAllowanceInstance IsNot Nothing Then
                 ' The instance must be an AccountEntity; its StrAccountId is matched against
-                ' StrAccountIndemnityAllowanceId.
-                toReturn.Add(New FieldCompareValuePredicate(fieldsToReturn(EmployeeFieldIndex.StrAccountIndemnityAllowanceId), ComparisonOperator.Equal, DirectCast(accountIndemnityAllowanceInstance, LORLETO.MelvoLor.DAL.EntityClasses.AccountEntity).StrAccountId))
+                ' StrIndemnityAllowanceAccountId.
+                toReturn.Add(New FieldCompareValuePredicate(fieldsToReturn(EmployeeFieldIndex.StrIndemnityAllowanceAccountId), ComparisonOperator.Equal, DirectCast(accountIndemnityAllowanceInstance, LORLETO.MelvoLor.DAL.EntityClasses.AccountEntity).StrAccountId))
             End If
             If employeeDepartmentInstance IsNot Nothing Then
                 ' This instance must be an EmployeeDepartmentEntity, otherwise DirectCast throws.

@@ -41,7 +41,7 @@ Namespace DaoClasses
 		''' <param name="pageNumber">Page number to retrieve.</param>
 		''' <param name="pageSize">Page size of the result page.</param>
 		''' <returns>True if succeeded, false otherwise</returns>
-		Public Function [GetMulti]( _
+		Public Overloads Function [GetMulti]( _
 						ByVal containingTransaction As ITransaction, _
 						ByVal collectionToFill As IEntityCollection, _
 						ByVal maxNumberOfItemsToReturn As Int64, _

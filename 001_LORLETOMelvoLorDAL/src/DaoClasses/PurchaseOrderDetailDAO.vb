@@ -83,10 +83,9 @@ Namespace DaoClasses
 		Private Function CreateFilterUsingForeignKeys(ByVal inventoryItemInstance As IEntity, ByVal purchaseOrderInstance As IEntity, ByVal fieldsToReturn As IEntityFields) As IPredicateExpression
 			Dim toReturn As IPredicateExpression = New PredicateExpression()
 			If (Not inventoryItemInstance Is Nothing) Then
-				' The item's StrProductId is compared against this table's StrInventoryItemId; the
-				' names differ but they hold the same key. DirectCast throws InvalidCastException
-				' if the instance is not an InventoryItemEntity.
-				toReturn.Add(New FieldCompareValuePredicate(fieldsToReturn(PurchaseOrderDetailFieldIndex.StrInventoryItemId), ComparisonOperator.Equal, DirectCast(inventoryItemInstance, InventoryItemEntity).StrProductId))
+				' The item's StrProductId is compared against this table's StrProductId. DirectCast
+				' throws InvalidCastException if the instance is not an InventoryItemEntity.
+				toReturn.Add(New FieldCompareValuePredicate(fieldsToReturn(PurchaseOrderDetailFieldIndex.StrProductId), ComparisonOperator.Equal, DirectCast(inventoryItemInstance, InventoryItemEntity).StrProductId))
 			End If
 			If (Not purchaseOrderInstance Is Nothing) Then
 				' DirectCast throws InvalidCastException for anything but a PurchaseOrderEntity.

@@ -122,14 +122,14 @@ Namespace DaoClasses
 			Dim _filter As SD.LLBLGen.Pro.ORMSupportClasses.IPredicateExpression = New SD.LLBLGen.Pro.ORMSupportClasses.PredicateExpression()
 
 			If (inventoryItemInstance IsNot Nothing) Then
-				' The detail's fkInventoryItemId is matched against the item's StrProductId. The
+				' The detail's StrProductId is matched against the item's StrProductId. The
 				' instance must be an InventoryItemEntity or the cast throws InvalidCastException.
-				_filter.Add(New SD.LLBLGen.Pro.ORMSupportClasses.FieldCompareValuePredicate(fieldsToReturn(StockTransferDetailFieldIndex.fkInventoryItemId), SD.LLBLGen.Pro.ORMSupportClasses.ComparisonOperator.Equal, CType(CType(inventoryItemInstance, InventoryItemEntity).StrProductId, String)))
+				_filter.Add(New SD.LLBLGen.Pro.ORMSupportClasses.FieldCompareValuePredicate(fieldsToReturn(StockTransferDetailFieldIndex.StrProductId), SD.LLBLGen.Pro.ORMSupportClasses.ComparisonOperator.Equal, CType(CType(inventoryItemInstance, InventoryItemEntity).StrProductId, String)))
 			End If
 			If (stockTransferInstance IsNot Nothing) Then
-				' fkStockId is matched against the parent's StrStockTransferId. Passing any entity
+				' StrStockTransferId is matched against the parent's StrStockTransferId. Passing any entity
 				' other than a StockTransferEntity throws on the cast.
-				_filter.Add(New SD.LLBLGen.Pro.ORMSupportClasses.FieldCompareValuePredicate(fieldsToReturn(StockTransferDetailFieldIndex.fkStockId), SD.LLBLGen.Pro.ORMSupportClasses.ComparisonOperator.Equal, CType(CType(stockTransferInstance, StockTransferEntity).StrStockTransferId, String)))
+				_filter.Add(New SD.LLBLGen.Pro.ORMSupportClasses.FieldCompareValuePredicate(fieldsToReturn(StockTransferDetailFieldIndex.StrStockTransferId), SD.LLBLGen.Pro.ORMSupportClasses.ComparisonOperator.Equal, CType(CType(stockTransferInstance, StockTransferEntity).StrStockTransferId, String)))
 			End If
 
 			Return _filter

@@ -182,9 +182,9 @@ Namespace DaoClasses
 			Dim _filter As SD.LLBLGen.Pro.ORMSupportClasses.IPredicateExpression = New SD.LLBLGen.Pro.ORMSupportClasses.PredicateExpression()
 
 			If (warehouseInstance IsNot Nothing) Then
-				' fkWarehouseId is matched against the warehouse's StrWarehouseId. The instance
+				' StrWarehouseFromId is matched against the warehouse's StrWarehouseId. The instance
 				' must be a WarehouseEntity or the cast throws InvalidCastException.
-				_filter.Add(New SD.LLBLGen.Pro.ORMSupportClasses.FieldCompareValuePredicate(fieldsToReturn(StockWasteFieldIndex.fkWarehouseId), SD.LLBLGen.Pro.ORMSupportClasses.ComparisonOperator.Equal, CType(CType(warehouseInstance, WarehouseEntity).StrWarehouseId, String)))
+				_filter.Add(New SD.LLBLGen.Pro.ORMSupportClasses.FieldCompareValuePredicate(fieldsToReturn(StockWasteFieldIndex.StrWarehouseFromId), SD.LLBLGen.Pro.ORMSupportClasses.ComparisonOperator.Equal, CType(CType(warehouseInstance, WarehouseEntity).StrWarehouseId, String)))
 			End If
 
 			Return _filter

@@ -121,14 +121,14 @@ Namespace DaoClasses
 			Dim _filter As SD.LLBLGen.Pro.ORMSupportClasses.IPredicateExpression = New SD.LLBLGen.Pro.ORMSupportClasses.PredicateExpression()
 
 			If (inventoryItemInstance IsNot Nothing) Then
-				' fkInventoryItemId is matched against the item's StrProductId. A
+				' StrProductId is matched against the item's StrProductId. A
 				' non-InventoryItemEntity instance throws on the cast.
-				_filter.Add(New SD.LLBLGen.Pro.ORMSupportClasses.FieldCompareValuePredicate(fieldsToReturn(StockWasteDetailFieldIndex.fkInventoryItemId), SD.LLBLGen.Pro.ORMSupportClasses.ComparisonOperator.Equal, CType(CType(inventoryItemInstance, InventoryItemEntity).StrProductId, String)))
+				_filter.Add(New SD.LLBLGen.Pro.ORMSupportClasses.FieldCompareValuePredicate(fieldsToReturn(StockWasteDetailFieldIndex.StrProductId), SD.LLBLGen.Pro.ORMSupportClasses.ComparisonOperator.Equal, CType(CType(inventoryItemInstance, InventoryItemEntity).StrProductId, String)))
 			End If
 			If (stockWasteInstance IsNot Nothing) Then
-				' fkStockId here holds the parent waste record's StrStockWasteId, not a transfer
-				' id. A non-StockWasteEntity instance throws on the cast.
-				_filter.Add(New SD.LLBLGen.Pro.ORMSupportClasses.FieldCompareValuePredicate(fieldsToReturn(StockWasteDetailFieldIndex.fkStockId), SD.LLBLGen.Pro.ORMSupportClasses.ComparisonOperator.Equal, CType(CType(stockWasteInstance, StockWasteEntity).StrStockWasteId, String)))
+				' StrStockWasteId is matched against the parent waste record's StrStockWasteId. A
+				' non-StockWasteEntity instance throws on the cast.
+				_filter.Add(New SD.LLBLGen.Pro.ORMSupportClasses.FieldCompareValuePredicate(fieldsToReturn(StockWasteDetailFieldIndex.StrStockWasteId), SD.LLBLGen.Pro.ORMSupportClasses.ComparisonOperator.Equal, CType(CType(stockWasteInstance, StockWasteEntity).StrStockWasteId, String)))
 			End If
 
 			Return _filter

@@ -16,12 +16,6 @@ Namespace EntityClasses
 		Private _alwaysFetchFinalAccount As Boolean
 		Private _finalAccountReturnsNewIfNotFound As Boolean
 
-		''' <summary>
-		''' Foreign key to the final account; GetSingleFinalAccount uses it as the primary key to
-		''' fetch.
-		''' </summary>
-		Public Overridable Property IntFinalAccount As Integer
-
 		Public Overridable Overloads Function GetSingleFinalAccount(ByVal forceFetch As Boolean) As FinalAccountEntity
 			' Fetches only when not yet fetched, when forced, or when always-fetch is set. During
 			' serialization, deserialization or design mode no query runs, and the cached

@@ -498,7 +498,7 @@ Namespace EntityClasses
 
 		''' <summary>Retrieves the single related entity of type 'FinalAccountEntity' using a relation of type 1:1</summary>
 		''' <returns>A fetched entity of type 'FinalAccountEntity' which is related to this entity.</returns>
-		Public Overridable Function GetSingleFinalAccount() As FinalAccountEntity
+		Public Overridable Overloads Function GetSingleFinalAccount() As FinalAccountEntity
 			' Passes False, so an already loaded final account is returned without a new query.
 			Return GetSingleFinalAccount(False)
 		End Function

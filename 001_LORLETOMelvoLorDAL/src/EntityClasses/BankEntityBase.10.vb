@@ -281,7 +281,7 @@ Namespace EntityClasses
 				' field name GetRelationsForField knows, or the lookup does not yield the
 				' bank-to-account relation. The element describes a one-to-many fetch from the
 				' bank to its accounts.
-				Return New PrefetchPathElement(New BankAccountCollection(), CType(GetRelationsForField("BankAccount")(0), IEntityRelation), CInt(EntityType.BankEntityType), CInt(EntityType.BankAccountEntityType), 0, Nothing, Nothing, Nothing, "BankAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
+				Return New PrefetchPathElement(New BankAccountCollection(), CType(GetRelationsForField("BankAccount")(0), IEntityRelation), CInt(EntityType.BankEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, Nothing, "BankAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
 			End Get
 		End Property
 
@@ -293,7 +293,7 @@ Namespace EntityClasses
 			Get
 				' Built the same way as the bank account path. The relation name and the entity
 				' type must both refer to CustomerReceiptVoucher.
-				Return New PrefetchPathElement(New CustomerReceiptVoucherCollection(), CType(GetRelationsForField("CustomerReceiptVoucher")(0), IEntityRelation), CInt(EntityType.BankEntityType), CInt(EntityType.CustomerReceiptVoucherEntityType), 0, Nothing, Nothing, Nothing, "CustomerReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
+				Return New PrefetchPathElement(New CustomerReceiptVoucherCollection(), CType(GetRelationsForField("CustomerReceiptVoucher")(0), IEntityRelation), CInt(EntityType.BankEntity), CInt(EntityType.CustomerReceiptVoucherEntity), 0, Nothing, Nothing, Nothing, "CustomerReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
 			End Get
 		End Property
 
@@ -303,7 +303,7 @@ Namespace EntityClasses
 		''</summary>
 		Public Shared ReadOnly Property PrefetchPathEmployeeReceiptVoucher() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New EmployeeReceiptVoucherCollection(), CType(GetRelationsForField("EmployeeReceiptVoucher")(0), IEntityRelation), CInt(EntityType.BankEntityType), CInt(EntityType.EmployeeReceiptVoucherEntityType), 0, Nothing, Nothing, Nothing, "EmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
+				Return New PrefetchPathElement(New EmployeeReceiptVoucherCollection(), CType(GetRelationsForField("EmployeeReceiptVoucher")(0), IEntityRelation), CInt(EntityType.BankEntity), CInt(EntityType.EmployeeReceiptVoucherEntity), 0, Nothing, Nothing, Nothing, "EmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
 			End Get
 		End Property
 
@@ -313,7 +313,7 @@ Namespace EntityClasses
 		''</summary>
 		Public Shared ReadOnly Property PrefetchPathMiscellaneousRevenue() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New MiscellaneousRevenueCollection(), CType(GetRelationsForField("MiscellaneousRevenue")(0), IEntityRelation), CInt(EntityType.BankEntityType), CInt(EntityType.MiscellaneousRevenueEntityType), 0, Nothing, Nothing, Nothing, "MiscellaneousRevenue", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
+				Return New PrefetchPathElement(New MiscellaneousRevenueCollection(), CType(GetRelationsForField("MiscellaneousRevenue")(0), IEntityRelation), CInt(EntityType.BankEntity), CInt(EntityType.MiscellaneousRevenueEntity), 0, Nothing, Nothing, Nothing, "MiscellaneousRevenue", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
 			End Get
 		End Property
 
@@ -323,7 +323,7 @@ Namespace EntityClasses
 		''</summary>
 		Public Shared ReadOnly Property PrefetchPathPaymentVoucher() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New PaymentVoucherCollection(), CType(GetRelationsForField("PaymentVoucher")(0), IEntityRelation), CInt(EntityType.BankEntityType), CInt(EntityType.PaymentVoucherEntityType), 0, Nothing, Nothing, Nothing, "PaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
+				Return New PrefetchPathElement(New PaymentVoucherCollection(), CType(GetRelationsForField("PaymentVoucher")(0), IEntityRelation), CInt(EntityType.BankEntity), CInt(EntityType.PaymentVoucherEntity), 0, Nothing, Nothing, Nothing, "PaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
 			End Get
 		End Property
 
@@ -333,7 +333,7 @@ Namespace EntityClasses
 		''</summary>
 		Public Shared ReadOnly Property PrefetchPathReceiptVoucher() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New ReceiptVoucherCollection(), CType(GetRelationsForField("ReceiptVoucher")(0), IEntityRelation), CInt(EntityType.BankEntityType), CInt(EntityType.ReceiptVoucherEntityType), 0, Nothing, Nothing, Nothing, "ReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
+				Return New PrefetchPathElement(New ReceiptVoucherCollection(), CType(GetRelationsForField("ReceiptVoucher")(0), IEntityRelation), CInt(EntityType.BankEntity), CInt(EntityType.ReceiptVoucherEntity), 0, Nothing, Nothing, Nothing, "ReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
 			End Get
 		End Property
 
@@ -343,7 +343,7 @@ Namespace EntityClasses
 		''</summary>
 		Public Shared ReadOnly Property PrefetchPathVendorPaymentVoucher() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New VendorPaymentVoucherCollection(), CType(GetRelationsForField("VendorPaymentVoucher")(0), IEntityRelation), CInt(EntityType.BankEntityType), CInt(EntityType.VendorPaymentVoucherEntityType), 0, Nothing, Nothing, Nothing, "VendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
+				Return New PrefetchPathElement(New VendorPaymentVoucherCollection(), CType(GetRelationsForField("VendorPaymentVoucher")(0), IEntityRelation), CInt(EntityType.BankEntity), CInt(EntityType.VendorPaymentVoucherEntity), 0, Nothing, Nothing, Nothing, "VendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
 			End Get
 		End Property
 
@@ -353,7 +353,7 @@ Namespace EntityClasses
 		''</summary>
 		Public Shared ReadOnly Property PrefetchPathVendorReceiptVoucher() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New VendorReceiptVoucherCollection(), CType(GetRelationsForField("VendorReceiptVoucher")(0), IEntityRelation), CInt(EntityType.BankEntityType), CInt(EntityType.VendorReceiptVoucherEntityType), 0, Nothing, Nothing, Nothing, "VendorReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
+				Return New PrefetchPathElement(New VendorReceiptVoucherCollection(), CType(GetRelationsForField("VendorReceiptVoucher")(0), IEntityRelation), CInt(EntityType.BankEntity), CInt(EntityType.VendorReceiptVoucherEntity), 0, Nothing, Nothing, Nothing, "VendorReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
 			End Get
 		End Property
 
@@ -369,7 +369,7 @@ Namespace EntityClasses
 				relationToAccountFromSide.SetAliases(String.Empty, "PaymentVoucher_")
 				' The entity collection is new on every access, so each caller gets its own
 				' element. Changing one path element does not affect another.
-				Return New PrefetchPathElement(New AccountCollection(), relationToAccountFromSide, CInt(EntityType.BankEntityType), 0, 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaPaymentVoucher"), "AccountCollectionViaPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New AccountCollection(), relationToAccountFromSide, CInt(EntityType.BankEntity), 0, 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaPaymentVoucher"), "AccountCollectionViaPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -383,7 +383,7 @@ Namespace EntityClasses
 				' Same as the payment voucher path, with the receipt voucher as the aliased
 				' intermediate entity.
 				relationToAccountFromSide.SetAliases(String.Empty, "ReceiptVoucher_")
-				Return New PrefetchPathElement(New AccountCollection(), relationToAccountFromSide, CInt(EntityType.BankEntityType), 0, 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaReceiptVoucher"), "AccountCollectionViaReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New AccountCollection(), relationToAccountFromSide, CInt(EntityType.BankEntity), 0, 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaReceiptVoucher"), "AccountCollectionViaReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 

@@ -12,29 +12,6 @@ Namespace EntityClasses
 	Partial Public MustInherit Class BankEntityBase
 		Inherits CommonEntityBase
 
-		''' <summary>
-		''' These auto-implemented properties hold the cached related collections. Each stays
-		''' Nothing until something assigns it, which is why every AlreadyFetched setter checks for
-		''' Nothing before calling Clear.
-		''' </summary>
-		Private Property _currencyCollectionViaEmployeeReceiptVoucher As LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection
-		Private Property _currencyCollectionViaMiscellaneousRevenue As LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection
-		Private Property _currencyCollectionViaCustomerReceiptVoucher As LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection
-		Private Property _customerCollectionViaCustomerReceiptVoucher As LORLETO.MelvoLor.DAL.CollectionClasses.CustomerCollection
-		Private Property _employeeCollectionViaEmployeeReceiptVoucher As LORLETO.MelvoLor.DAL.CollectionClasses.EmployeeCollection
-		Private Property _employeePurposeCollectionViaEmployeeReceiptVoucher As LORLETO.MelvoLor.DAL.CollectionClasses.EmployeePurposeCollection
-		''' <summary>
-		''' Five separate payment type collections exist, one per linking entity, so the same
-		''' payment type can sit in more than one of them.
-		''' </summary>
-		Private Property _paymentTypeCollectionViaVendorReceiptVoucher As LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection
-		Private Property _paymentTypeCollectionViaVendorPaymentVoucher As LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection
-		Private Property _paymentTypeCollectionViaMiscellaneousRevenue As LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection
-		Private Property _paymentTypeCollectionViaCustomerReceiptVoucher As LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection
-		Private Property _paymentTypeCollectionViaEmployeeReceiptVoucher As LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection
-		Private Property _vendorCollectionViaVendorReceiptVoucher As LORLETO.MelvoLor.DAL.CollectionClasses.VendorCollection
-		Private Property _vendorCollectionViaVendorPaymentVoucher As LORLETO.MelvoLor.DAL.CollectionClasses.VendorCollection
-
 		''' <summary>Gets/sets the flag on the entity whether or not to force a refetch instead of using the cache in subsequent requests of a NON-EMPTY EntityCollection 
 		''' </summary>
 		<System.ComponentModel.Browsable(False)>

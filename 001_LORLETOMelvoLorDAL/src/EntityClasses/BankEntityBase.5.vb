@@ -444,7 +444,7 @@ Namespace EntityClasses
 		''' <summary> Retrieves all related entities of type 'CustomerReceiptVoucherEntity' using a relation of type '1:n'. Uses eager loading which therefore always hits the database.</summary>
 		''' <param name="forceFetch">if true, it will discard any changes currently in the currently loaded related entity collection and will refetch the collection from the persistent storage. If false and the collection is already populated, it will be left as-is.</param>
 		''' <returns>Collection containing the related entities, or an empty collection if no related entities were found.</returns>
-        Public Function GetMultiCustomerReceiptVoucher(ByVal forceFetch As Boolean) As CustomerReceiptVoucherCollection
+        Public Overloads Function GetMultiCustomerReceiptVoucher(ByVal forceFetch As Boolean) As CustomerReceiptVoucherCollection
 			' This uses the collection's current factory and no extra filter, the same as the
 			' short BankAccount overload.
 			Return GetMultiCustomerReceiptVoucher(forceFetch, Me._customerReceiptVoucher.EntityFactoryToUse, Nothing)

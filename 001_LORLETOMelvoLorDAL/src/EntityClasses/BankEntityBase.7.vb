@@ -15,7 +15,7 @@ Namespace EntityClasses
 
 		' Methods handling the lazy loading of releated entities and collections, related to 'BankEntity'
 
-		Public Overridable Function GetMultiAccountChequeCollectionViaVendorPaymentVoucher(forceFetch As Boolean, entityFactoryToUse As IEntityFactory) As AccountChequeCollection
+		Public Overridable Overloads Function GetMultiAccountChequeCollectionViaVendorPaymentVoucher(forceFetch As Boolean, entityFactoryToUse As IEntityFactory) As AccountChequeCollection
 			' A query runs only when the collection has not been fetched yet, when forceFetch is
 			' True, or when the always-fetch flag is set. While the entity is being serialized,
 			' deserialized or used in design mode, no query runs and the collection is returned as

@@ -430,7 +430,7 @@ Namespace EntityClasses
 		''' <summary>
 		''' Keeps the collection's current factory and applies no filter.
 		''' </summary>
-		Public Function GetMultiCustomerCreditMemo(ByVal forceFetch As Boolean) As  LORLETO.MelvoLor.DAL.CollectionClasses.CustomerCreditMemoCollection
+		Public Overloads Function GetMultiCustomerCreditMemo(ByVal forceFetch As Boolean) As  LORLETO.MelvoLor.DAL.CollectionClasses.CustomerCreditMemoCollection
 			return GetMultiCustomerCreditMemo(forceFetch, _customerCreditMemo.EntityFactoryToUse, nothing)
 		End Function
 #End Region

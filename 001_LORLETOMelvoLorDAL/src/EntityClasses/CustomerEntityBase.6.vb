@@ -16,22 +16,6 @@ Namespace EntityClasses
 		Inherits CommonEntityBase
 
 
-		''' <summary>
-		''' The GetMulti and SetCollectionParameters methods below change these collections in place
-		''' and never assign them. The instance a caller receives therefore stays the one held here.
-		''' </summary>
-		Private Property _customerAssetSale() As CustomerAssetSaleCollection
-		Private Property _customerCreditMemo() As CustomerCreditMemoCollection
-		Private Property _customerDebitMemo() As CustomerDebitMemoCollection
-		Private Property _customerDeliveryNote() As CustomerDeliveryNoteCollection
-		Private Property _customerPaymentVoucher() As CustomerPaymentVoucherCollection
-		Private Property _customerQuotation() As CustomerQuotationCollection
-		Private Property _customerReceiptVoucher() As CustomerReceiptVoucherCollection
-		Private Property _customerReturn() As CustomerReturnCollection
-		Private Property _customerSale() As CustomerSaleCollection
-		Private Property _customerServiceSale() As CustomerServiceSaleCollection
-		Private Property _pos() As PosCollection
-
 
         Public Function GetMultiCustomerAssetSale(ByVal forceFetch As Boolean) As CustomerAssetSaleCollection
             ' Reads _customerAssetSale before any fetch, so the collection must already exist. The

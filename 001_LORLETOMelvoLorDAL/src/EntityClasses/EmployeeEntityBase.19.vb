@@ -12,12 +12,6 @@ Namespace EntityClasses
 
 		
 #Region "Class Property Declarations"
-		''' <summary>
-		''' The cached collection behind PaymentTypeCollectionViaEmployeeSalaryDetail. Its
-		''' already-fetched flag follows.
-		''' </summary>
-		Private Property _paymentTypeCollectionViaEmployeeSalaryDetail As PaymentTypeCollection
-
 		''' <summary>Gets / sets whether the related entities of type 'PaymentTypeEntity' are already fetched. When set to False the collection is cleared.</summary>		
 		<Browsable(False)>
 		Public Property AlreadyFetchedPaymentTypeCollectionViaEmployeeSalaryDetail() As Boolean
@@ -38,13 +32,6 @@ Namespace EntityClasses
 			End Set
 		End Property
 
-		''' <summary>
-		''' Each collection relation keeps three members: the cached collection, the always-fetch
-		''' flag and the already-fetched flag. The Booleans start False, so by default the relation
-		''' is lazy and not yet fetched.
-		''' </summary>
-		Private Property _paymentTypeCollectionViaEmployeeReceiptVoucher As PaymentTypeCollection
-		
 		''' <summary>Gets the collection of related entities of type 'PaymentTypeEntity'</summary>
 		Public Overridable ReadOnly Property PaymentTypeCollectionViaEmployeeReceiptVoucher() As PaymentTypeCollection
 			Get
@@ -83,8 +70,6 @@ Namespace EntityClasses
 			End Set
 		End Property
 
-		Private Property _paymentTypeCollectionViaEmployeePaymentVoucher As PaymentTypeCollection
-		
 		''' <summary>Gets the collection of related entities of type 'PaymentTypeEntity'</summary>
 		Public Overridable ReadOnly Property PaymentTypeCollectionViaEmployeePaymentVoucher() As PaymentTypeCollection
 			Get
@@ -121,8 +106,6 @@ Namespace EntityClasses
 			End Set
 		End Property
 
-		Private Property _warehouseCollectionViaCustomerSale As WarehouseCollection
-		
 		''' <summary>Gets the collection of related entities of type 'WarehouseEntity'</summary>
 		Public Overridable ReadOnly Property WarehouseCollectionViaCustomerSale() As WarehouseCollection
 			Get
@@ -159,8 +142,6 @@ Namespace EntityClasses
 			End Set
 		End Property
 
-		Private Property _warehouseCollectionViaCustomerAssetSale As WarehouseCollection
-		
 		''' <summary>Gets the collection of related entities of type 'WarehouseEntity'</summary>
 		Public Overridable ReadOnly Property WarehouseCollectionViaCustomerAssetSale() As WarehouseCollection
 			Get
@@ -195,8 +176,6 @@ Namespace EntityClasses
 			End Set
 		End Property
 
-		Private Property _warehouseCollectionViaCustomerQuotation As WarehouseCollection
-		
 		''' <summary>Gets the collection of related entities of type 'WarehouseEntity'</summary>
 		Public Overridable ReadOnly Property WarehouseCollectionViaCustomerQuotation() As WarehouseCollection
 			Get
@@ -231,12 +210,6 @@ Namespace EntityClasses
 			End Set
 		End Property
 
-		''' <summary>
-		''' Each single-entity relation keeps four members: the cached entity and three flags. All
-		''' start False, so by default a missing related row gives Nothing rather than a new empty
-		''' entity.
-		''' </summary>
-		Private Property _accountLeaveAllowance As AccountEntity
 		''' <summary>Gets / sets related entity of type 'AccountEntity' which has to be set using a fetch action earlier. If no related entity is set for this property, Nothing is returned.</summary>
 		<Browsable(False)>
 		Public Overridable Property AccountLeaveAllowance() As AccountEntity
@@ -319,7 +292,6 @@ Namespace EntityClasses
 			End Set
 		End Property
 		
-		Private Property _accountLoan As AccountEntity
 		''' <summary>Gets / sets related entity of type 'AccountEntity' which has to be set using a fetch action earlier. If no related entity is set for this property, Nothing is returned.</summary>
 		<Browsable(False)>
 		Public Overridable Property AccountLoan() As AccountEntity
@@ -386,7 +358,6 @@ Namespace EntityClasses
 			End Set
 		End Property
 		
-		Private Property _accountSalary As AccountEntity
 		''' <summary>Gets / sets related entity of type 'AccountEntity' which has to be set using a fetch action earlier. If no related entity is set for this property, Nothing is returned.</summary>
 		<Browsable(False)>
 		Public Overridable Property AccountSalary() As AccountEntity
@@ -451,7 +422,6 @@ Namespace EntityClasses
 			End Set
 		End Property
 		
-		Private Property _accountSocialSecurity As AccountEntity
 		''' <summary>Gets / sets related entity of type 'AccountEntity' which has to be set using a fetch action earlier. If no related entity is set for this property, Nothing is returned.</summary>
 		<Browsable(False)>
 		Public Overridable Property AccountSocialSecurity() As AccountEntity
@@ -517,7 +487,6 @@ Namespace EntityClasses
 			End Set
 		End Property
 		
-		Private Property _accountIndemnityAllowance As AccountEntity
 		''' <summary>Gets / sets related entity of type 'AccountEntity' which has to be set using a fetch action earlier. If no related entity is set for this property, Nothing is returned.</summary>
 		<Browsable(False)>
 		Public Overridable Property AccountIndemnityAllowance() As AccountEntity
@@ -582,7 +551,6 @@ Namespace EntityClasses
 			End Set
 		End Property
 		
-		Private Property _employeeDepartment As EmployeeDepartmentEntity
 		''' <summary>Gets / sets related entity of type 'EmployeeDepartmentEntity' which has to be set using a fetch action earlier. If no related entity is set for this property, Nothing is returned.</summary>
 		<Browsable(False)>
 		Public Overridable Property EmployeeDepartment() As EmployeeDepartmentEntity
@@ -650,7 +618,6 @@ Namespace EntityClasses
 			End Set
 		End Property
 		
-		Private Property _employeeJobTitle As EmployeeJobTitleEntity
 		''' <summary>Gets / sets related entity of type 'EmployeeJobTitleEntity' which has to be set using a fetch action earlier. If no related entity is set for this property, Nothing is returned.</summary>
 		<Browsable(False)>
 		Public Overridable Property EmployeeJobTitle() As EmployeeJobTitleEntity
@@ -715,7 +682,6 @@ Namespace EntityClasses
 			End Set
 		End Property
 		
-		Private Property _employeeNationality As EmployeeNationalityEntity
 		''' <summary>Gets / sets related entity of type 'EmployeeNationalityEntity' which has to be set using a fetch action earlier. If no related entity is set for this property, Nothing is returned.</summary>
 		<Browsable(False)>
 		Public Overridable Property EmployeeNationality() As EmployeeNationalityEntity

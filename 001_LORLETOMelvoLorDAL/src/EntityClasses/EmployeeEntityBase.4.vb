@@ -24,35 +24,35 @@ Namespace EntityClasses
 			' each one, the related entity is unhooked and its already-fetched flag is cleared, so
 			' that the next access loads the entity that matches the new key value.
 			Select Case fieldIndex
-				Case EmployeeFieldIndex.JobTitleID
+				Case EmployeeFieldIndex.StrEmployeeJobTitleId
 					DesetupSyncEmployeeJobTitle(True, False)
 					' The flag is cleared after the desync call. If it stayed True, the relation
-					' would still count as loaded and the entity from the old JobTitleID would
+					' would still count as loaded and the entity from the old StrEmployeeJobTitleId would
 					' keep being served.
 					_alreadyFetchedEmployeeJobTitle = False
-				Case EmployeeFieldIndex.DepartmentID
+				Case EmployeeFieldIndex.StrEmployeeDepartmentId
 					DesetupSyncEmployeeDepartment(True, False)
 					_alreadyFetchedEmployeeDepartment = False
-				Case EmployeeFieldIndex.NationalityID
+				Case EmployeeFieldIndex.StrEmployeeNationalityId
 					DesetupSyncEmployeeNationality(True, False)
 					_alreadyFetchedEmployeeNationality = False
 				' The five control account fields each map to their own AccountEntity reference.
-				' Changing, for example, LoanControlAccountID resets only the loan account and
+				' Changing, for example, StrLoanAccountId resets only the loan account and
 				' leaves the salary, social security, leave allowance and indemnity allowance
 				' accounts untouched.
-				Case EmployeeFieldIndex.SalaryControlAccountID
+				Case EmployeeFieldIndex.StrSalaryAccountId
 					Me.DesetupSyncAccountSalary(True, False)
 					Me._alreadyFetchedAccountSalary = False
-				Case EmployeeFieldIndex.LoanControlAccountID
+				Case EmployeeFieldIndex.StrLoanAccountId
 					Me.DesetupSyncAccountLoan(True, False)
 					Me._alreadyFetchedAccountLoan = False
-				Case EmployeeFieldIndex.SocialSecurityControlAccountID
+				Case EmployeeFieldIndex.StrSocialSecurityAccountId
 					Me.DesetupSyncAccountSocialSecurity(True, False)
 					Me._alreadyFetchedAccountSocialSecurity = False
-				Case EmployeeFieldIndex.LeaveAllowanceControlAccountID
+				Case EmployeeFieldIndex.StrLeaveAllowanceAccountId
 					Me.DesetupSyncAccountLeaveAllowance(True, False)
 					Me._alreadyFetchedAccountLeaveAllowance = False
-				Case EmployeeFieldIndex.IndemnityAllowanceControlAccountID
+				Case EmployeeFieldIndex.StrIndemnityAllowanceAccountId
 					Me.DesetupSyncAccountIndemnityAllowance(True, False)
 					Me._alreadyFetchedAccountIndemnityAllowance = False
 				' Any other field, including non-key fields, falls through to the base class, so a

@@ -11,7 +11,7 @@ Namespace EntityClasses
 	''' <summary>
 	''' Entity class which represents the entity 'EmployeePaymentVoucher'.<br/><br/>
 	''' </summary>
-	<Serializable(), System.ComponentModel.DesignerCategory("Code")> _
+	<System.ComponentModel.DesignerCategory("Code")> _
 	Partial Public Class EmployeePaymentVoucherEntity
 		Inherits EmployeePaymentVoucherEntityBase
 

@@ -91,13 +91,13 @@ Namespace EntityClasses
 		''' <param name="fieldIndex">The fieldindex.</param>
 		Protected Overrides Sub PerformDesyncSetupFKFieldChange(ByVal fieldIndex As Integer)
 			Select Case CType(fieldIndex, StockAdjustmentDetailFieldIndex)
-				Case StockAdjustmentDetailFieldIndex.StockAdjustmentId
+				Case StockAdjustmentDetailFieldIndex.StrStockAdjustmentId
 					' Setting the header key field drops the cached header and clears its fetched
 					' flag, so the next read loads the header for the new key. FK fields are not
 					' reset here, because that would undo the value just written.
 					DesetupSyncStockAdjustment(True, False)
 					_alreadyFetchedStockAdjustment = False
-				Case StockAdjustmentDetailFieldIndex.ProductId
+				Case StockAdjustmentDetailFieldIndex.StrProductId
 					' Same for the product key: the cached item is dropped and reloaded lazily for
 					' the new StrProductId.
 					DesetupSyncInventoryItem(True, False)
@@ -550,7 +550,7 @@ Namespace EntityClasses
 		''' <param name="resetFKFields">if set to true it will also reset the FK fields pointing to the related entity</param>
 		Private Sub DesetupSyncInventoryItem(ByVal signalRelatedEntity As Boolean, ByVal resetFKFields As Boolean)
 			' The ProductId index names the FK field to clear when resetFKFields is True.
-			Me.PerformDesetupSyncRelatedEntity(_inventoryItem, New PropertyChangedEventHandler(AddressOf OnInventoryItemPropertyChanged), "InventoryItem", Relations.InventoryItemEntityUsingStrProductId, True, signalRelatedEntity, "StockAdjustmentDetail", resetFKFields, New Integer() {CInt(StockAdjustmentDetailFieldIndex.ProductId)})
+			Me.PerformDesetupSyncRelatedEntity(_inventoryItem, New PropertyChangedEventHandler(AddressOf OnInventoryItemPropertyChanged), "InventoryItem", Relations.InventoryItemEntityUsingStrProductId, True, signalRelatedEntity, "StockAdjustmentDetail", resetFKFields, New Integer() {CInt(StockAdjustmentDetailFieldIndex.StrProductId)})
 			_inventoryItem = Nothing
 		End Sub
 
@@ -589,7 +589,7 @@ Namespace EntityClasses
 		''' <param name="resetFKFields">if set to true it will also reset the FK fields pointing to the related entity</param>
 		Private Sub DesetupSyncStockAdjustment(ByVal signalRelatedEntity As Boolean, ByVal resetFKFields As Boolean)
 			' The StockAdjustmentId index names the FK field to clear when resetFKFields is True.
-			Me.PerformDesetupSyncRelatedEntity(_stockAdjustment, New PropertyChangedEventHandler(AddressOf OnStockAdjustmentPropertyChanged), "StockAdjustment", Relations.StockAdjustmentEntityUsingStrStockAdjustmentId, True, signalRelatedEntity, "StockAdjustmentDetail", resetFKFields, New Integer() {CInt(StockAdjustmentDetailFieldIndex.StockAdjustmentId)})
+			Me.PerformDesetupSyncRelatedEntity(_stockAdjustment, New PropertyChangedEventHandler(AddressOf OnStockAdjustmentPropertyChanged), "StockAdjustment", Relations.StockAdjustmentEntityUsingStrStockAdjustmentId, True, signalRelatedEntity, "StockAdjustmentDetail", resetFKFields, New Integer() {CInt(StockAdjustmentDetailFieldIndex.StrStockAdjustmentId)})
 			_stockAdjustment = Nothing
 		End Sub
 
@@ -636,10 +636,10 @@ Namespace EntityClasses
 				Dim dao As SD.LLBLGen.Pro.ORMSupportClasses.IDao = Me.CreateDAOInstance()
 
 				' field index 1 : 'StrStockAdjustmentId' property
-				CType(Me.Fields(CInt(StockAdjustmentDetailFieldIndex.StockAdjustmentId)), SD.LLBLGen.Pro.ORMSupportClasses.IEntityFieldCore).ForcedCurrentValueWrite(strStockAdjustmentId)
+				CType(Me.Fields(CInt(StockAdjustmentDetailFieldIndex.StrStockAdjustmentId)), SD.LLBLGen.Pro.ORMSupportClasses.IEntityFieldCore).ForcedCurrentValueWrite(strStockAdjustmentId)
 
 				' field index 2 : 'IntLineNo' property
-				CType(Me.Fields(CInt(StockAdjustmentDetailFieldIndex.LineNo)), SD.LLBLGen.Pro.ORMSupportClasses.IEntityFieldCore).ForcedCurrentValueWrite(intLineNo)
+				CType(Me.Fields(CInt(StockAdjustmentDetailFieldIndex.IntLineNo)), SD.LLBLGen.Pro.ORMSupportClasses.IEntityFieldCore).ForcedCurrentValueWrite(intLineNo)
 
 				' Fetch writes the composite key (StockAdjustmentId, LineNo) directly into the
 				' fields just above, because the DAO reads the key from this entity's fields.
@@ -862,87 +862,87 @@ Namespace EntityClasses
 		Public Overridable ReadOnly Property CntId() As Integer
 			Get
 				' Read-only: no setter, so this field cannot be changed through this class.
-				Return CType(MyBase.GetValue(StockAdjustmentDetailFieldIndex.ClinicId, True), Integer)
+				Return CType(MyBase.GetValue(StockAdjustmentDetailFieldIndex.CntId, True), Integer)
 			End Get
 		End Property
 
         ''' <summary>Sets / Gets the value of the field StrStockAdjustmentId.</summary>
 		Public Overridable Property StrStockAdjustmentId() As String
 			Get
-				Return CType(MyBase.GetValue(StockAdjustmentDetailFieldIndex.StockAdjustmentId, True), String)
+				Return CType(MyBase.GetValue(StockAdjustmentDetailFieldIndex.StrStockAdjustmentId, True), String)
 			End Get
 			Set(ByVal value As String)
-				MyBase.SetValue(StockAdjustmentDetailFieldIndex.StockAdjustmentId, value, True)
+				MyBase.SetValue(StockAdjustmentDetailFieldIndex.StrStockAdjustmentId, value, True)
 			End Set
 		End Property
 
         ''' <summary>Sets / Gets the value of the field IntLineNo.</summary>
 		Public Overridable Property IntLineNo() As Integer
 			Get
-				Return CType(MyBase.GetValue(StockAdjustmentDetailFieldIndex.LineNo, True), Integer)
+				Return CType(MyBase.GetValue(StockAdjustmentDetailFieldIndex.IntLineNo, True), Integer)
 			End Get
 			Set(ByVal value As Integer)
-				MyBase.SetValue(StockAdjustmentDetailFieldIndex.LineNo, value, True)
+				MyBase.SetValue(StockAdjustmentDetailFieldIndex.IntLineNo, value, True)
 			End Set
 		End Property
 
         ''' <summary>Sets / Gets the value of the field IntSort.</summary>
 		Public Overridable Property IntSort() As Integer
 			Get
-				Return CType(MyBase.GetValue(StockAdjustmentDetailFieldIndex.SortNo, True), Integer)
+				Return CType(MyBase.GetValue(StockAdjustmentDetailFieldIndex.IntSort, True), Integer)
 			End Get
 			Set(ByVal value As Integer)
-				MyBase.SetValue(StockAdjustmentDetailFieldIndex.SortNo, value, True)
+				MyBase.SetValue(StockAdjustmentDetailFieldIndex.IntSort, value, True)
 			End Set
 		End Property
 
         ''' <summary>Sets / Gets the value of the field StrProductId.</summary>
 		Public Overridable Property StrProductId() As String
 			Get
-				Return CType(MyBase.GetValue(StockAdjustmentDetailFieldIndex.ProductId, True), String)
+				Return CType(MyBase.GetValue(StockAdjustmentDetailFieldIndex.StrProductId, True), String)
 			End Get
 			Set(ByVal value As String)
-				MyBase.SetValue(StockAdjustmentDetailFieldIndex.ProductId, value, True)
+				MyBase.SetValue(StockAdjustmentDetailFieldIndex.StrProductId, value, True)
 			End Set
 		End Property
 
         ''' <summary>Sets / Gets the value of the field StrUnitAbbreviation.</summary>
 		Public Overridable Property StrUnitAbbreviation() As String
 			Get
-				Return CType(MyBase.GetValue(StockAdjustmentDetailFieldIndex.UnitAbbreviation, True), String)
+				Return CType(MyBase.GetValue(StockAdjustmentDetailFieldIndex.StrUnitAbbreviation, True), String)
 			End Get
 			Set(ByVal value As String)
-				MyBase.SetValue(StockAdjustmentDetailFieldIndex.UnitAbbreviation, value, True)
+				MyBase.SetValue(StockAdjustmentDetailFieldIndex.StrUnitAbbreviation, value, True)
 			End Set
 		End Property
 
         ''' <summary>Sets / Gets the value of the field DecBookQty.</summary>
 		Public Overridable Property DecBookQty() As Double
 			Get
-				Return CType(MyBase.GetValue(StockAdjustmentDetailFieldIndex.BookQty, True), Double)
+				Return CType(MyBase.GetValue(StockAdjustmentDetailFieldIndex.DecBookQty, True), Double)
 			End Get
 			Set(ByVal value As Double)
-				MyBase.SetValue(StockAdjustmentDetailFieldIndex.BookQty, value, True)
+				MyBase.SetValue(StockAdjustmentDetailFieldIndex.DecBookQty, value, True)
 			End Set
 		End Property
 
         ''' <summary>Sets / Gets the value of the field DecActualQty.</summary>
 		Public Overridable Property DecActualQty() As Double
 			Get
-				Return CType(MyBase.GetValue(StockAdjustmentDetailFieldIndex.ActualQty, True), Double)
+				Return CType(MyBase.GetValue(StockAdjustmentDetailFieldIndex.DecActualQty, True), Double)
 			End Get
 			Set(ByVal value As Double)
-				MyBase.SetValue(StockAdjustmentDetailFieldIndex.ActualQty, value, True)
+				MyBase.SetValue(StockAdjustmentDetailFieldIndex.DecActualQty, value, True)
 			End Set
 		End Property
 
         ''' <summary>Sets / Gets the value of the field DecCostPrice.</summary>
 		Public Overridable Property DecCostPrice() As Double
 			Get
-				Return CType(MyBase.GetValue(StockAdjustmentDetailFieldIndex.CostPrice, True), Double)
+				Return CType(MyBase.GetValue(StockAdjustmentDetailFieldIndex.DecCostPrice, True), Double)
 			End Get
 			Set(ByVal value As Double)
-				MyBase.SetValue(StockAdjustmentDetailFieldIndex.CostPrice, value, True)
+				MyBase.SetValue(StockAdjustmentDetailFieldIndex.DecCostPrice, value, True)
 			End Set
 		End Property
 

@@ -177,16 +177,16 @@ Namespace EntityClasses
 				' After the foreign key changes, the cached manufacturer no longer matches the
 				' field value. It is detached, and its fetched flag is cleared so the next read
 				' loads the entity for the new key.
-				Case InventoryItemFieldIndex.ManufacturerId
+				Case InventoryItemFieldIndex.StrManufacturerId
 					DesetupSyncManufacturer(True, False)
 					_alreadyFetchedManufacturer = False
 				' Same reset as for the manufacturer. Without it, the old category would keep
-				' being returned after CategoryId changed.
-				Case InventoryItemFieldIndex.CategoryId
+				' being returned after StrProductCategory changed.
+				Case InventoryItemFieldIndex.StrProductCategory
 					DesetupSyncCategory(True, False)
 					_alreadyFetchedCategory = False
-				' Same reset for the unit of measurement, tied to UnitOfMeasurementId.
-				Case InventoryItemFieldIndex.UnitOfMeasurementId
+				' Same reset for the unit of measurement, tied to StrUnitOfMeasurement.
+				Case InventoryItemFieldIndex.StrUnitOfMeasurement
 					DesetupSyncUnitOfMeasurement(True, False)
 					_alreadyFetchedUnitOfMeasurement = False
 				' Indices for fields that are not foreign keys of this entity are left to the base

@@ -10,7 +10,6 @@ Namespace EntityClasses
 
 
 	''' <summary>Entity class which represents the entity 'PurchaseDetail'.</summary>
-	<Global.System.Serializable()> _
 	Partial Public Class PurchaseDetailEntity
 		Inherits PurchaseDetailEntityBase
 

@@ -60,6 +60,9 @@ Namespace EntityClasses
         End Property
 
 
+        ''' <summary>The user which acts as the 'owner' for the next save action; set through the collection's UserOfCollection.</summary>
+        Public Property UserOfEntity() As IUser
+
 #End Region
     End Class
 End Namespace

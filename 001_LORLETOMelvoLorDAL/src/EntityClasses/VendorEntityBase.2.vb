@@ -206,14 +206,14 @@ Namespace EntityClasses
 				' The old currency is unhooked from this entity first. Its fetched flag is then
 				' cleared so that it counts as not yet loaded and is not taken as matching the new
 				' CurrencyId.
-				Case VendorFieldIndex.CurrencyId
+				Case VendorFieldIndex.StrCurrencyId
 					DesetupSyncCurrency(True, False)
 					_alreadyFetchedCurrency = False
 
 				' The account follows the same order as the currency. It is unhooked first, and
 				' then marked as not fetched so the new AccountId is not paired with the old
 				' account.
-				Case VendorFieldIndex.AccountId
+				Case VendorFieldIndex.StrAccountId
 					DesetupSyncAccount(True, False)
 					_alreadyFetchedAccount = False
 

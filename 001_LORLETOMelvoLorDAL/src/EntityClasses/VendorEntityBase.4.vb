@@ -385,7 +385,7 @@ Namespace EntityClasses
 		''' Any unpersisted changes in the contents of this entity are lost.</summary>
 		''' <param name="strVendorId">PK value for Vendor which data should be fetched into this Vendor object</param>
 		''' <returns>True if the fetch succeeded, false otherwise. If the fetch failed due to a PK not found in the database, no exception is raised.</returns>
-		Public Function FetchUsingPK(ByVal strVendorId As System.String) As Boolean
+		Public Overloads Function FetchUsingPK(ByVal strVendorId As System.String) As Boolean
 			' Without a prefetch path or context, only the vendor row itself is loaded by this
 			' call.
 			Return FetchUsingPK(strVendorId, Nothing, Nothing, Nothing)
@@ -397,7 +397,7 @@ Namespace EntityClasses
 		''' <param name="prefetchPathToUse">The path to prefetch data of an additional set of related entities, currently related with this entity. If not empty, these entities</param>
 		''' <param name="strVendorId">PK value for Vendor which data should be fetched into this Vendor object</param>
 		''' <returns>True if the fetch succeeded, false otherwise. If the fetch failed due to a PK not found in the database, no exception is raised.</returns>
-		Public Function FetchUsingPK(ByVal strVendorId As System.String, ByVal prefetchPathToUse As IPrefetchPath) As Boolean
+		Public Overloads Function FetchUsingPK(ByVal strVendorId As System.String, ByVal prefetchPathToUse As IPrefetchPath) As Boolean
 			' The prefetch path is passed on, and the context and the last Fetch argument stay
 			' Nothing.
 			Return FetchUsingPK(strVendorId, prefetchPathToUse, Nothing, Nothing)
@@ -410,7 +410,7 @@ Namespace EntityClasses
 		''' <param name="contextToUse">Context to use for fetch. If empty, the context will be created automatically</param>
 		''' <param name="strVendorId">PK value for Vendor which data should be fetched into this Vendor object</param>
 		''' <returns>True if the fetch succeeded, false otherwise. If the fetch failed due to a PK not found in the database, no exception is raised.</returns>
-		Public Function FetchUsingPK(ByVal strVendorId As System.String, ByVal prefetchPathToUse As IPrefetchPath, ByVal contextToUse As Context) As Boolean
+		Public Overloads Function FetchUsingPK(ByVal strVendorId As System.String, ByVal prefetchPathToUse As IPrefetchPath, ByVal contextToUse As Context) As Boolean
 			' All three public overloads end here. The fourth Fetch argument is always Nothing
 			' from these overloads.
 			Return Fetch(strVendorId, prefetchPathToUse, contextToUse, Nothing)

@@ -62,15 +62,6 @@ Inherits CommonEntityBase
 			Return New VendorRelations().GetAllRelations()
 		End Function
 		
-	    ''' <summary> Gets a value indicating whether the AssetCollection for this entity was already fetched</summary>
-		Public Overridable ReadOnly Property AlreadyFetchedAsset() As Boolean		
-			Get
-				' True only after a GetMulti call for assets has run its fetch to the end. A
-				' skipped or failed load leaves it as it was.
-				Return _alreadyFetchedAsset
-			End Get
-		End Property
-		
 		''' <summary>Retrieves a AssetCollection object: AssetCollection(s) via VendorId.</summary>
 		''' <param name="forceFetch">if true it will discard any changes currently in the AssetCollection(s), otherwise these could be overwritten with the contents from db.</param>
 		Public Function GetMultiAsset(ByVal forceFetch As Boolean) As LORLETO.MelvoLor.DAL.CollectionClasses.AssetCollection
@@ -150,13 +141,6 @@ Inherits CommonEntityBase
 			_asset.MaxNumberOfItemsToReturn=maxNumberOfItemsToReturn
 		End Sub
 		
-	    ''' <summary> Gets a value indicating whether the AssetPurchaseCollection for this entity was already fetched</summary>
-		Public Overridable ReadOnly Property AlreadyFetchedAssetPurchase() As Boolean		
-			Get
-				Return _alreadyFetchedAssetPurchase
-			End Get
-		End Property
-		
 		''' <summary>Retrieves a AssetPurchaseCollection object: AssetPurchaseCollection(s) via VendorId.</summary>
 		''' <param name="forceFetch">if true it will discard any changes currently in the AssetPurchaseCollection(s), otherwise these could be overwritten with the contents from db.</param>
 		Public Function GetMultiAssetPurchase(ByVal forceFetch As Boolean) As LORLETO.MelvoLor.DAL.CollectionClasses.AssetPurchaseCollection
@@ -220,13 +204,6 @@ Inherits CommonEntityBase
 			_assetPurchase.MaxNumberOfItemsToReturn=maxNumberOfItemsToReturn
 		End Sub
 		
-	    ''' <summary> Gets a value indicating whether the PurchaseCollection for this entity was already fetched</summary>
-		Public Overridable ReadOnly Property AlreadyFetchedPurchase() As Boolean		
-			Get
-				Return _alreadyFetchedPurchase
-			End Get
-		End Property
-		
 		''' <summary>Retrieves a PurchaseCollection object: PurchaseCollection(s) via VendorId.</summary>
 		''' <param name="forceFetch">if true it will discard any changes currently in the PurchaseCollection(s), otherwise these could be overwritten with the contents from db.</param>
 		Public Function GetMultiPurchase(ByVal forceFetch As Boolean) As LORLETO.MelvoLor.DAL.CollectionClasses.PurchaseCollection
@@ -286,13 +263,6 @@ Inherits CommonEntityBase
 			_purchase.MaxNumberOfItemsToReturn=maxNumberOfItemsToReturn
 		End Sub
 		
-	    ''' <summary> Gets a value indicating whether the PurchaseCostCollection for this entity was already fetched</summary>
-		Public Overridable ReadOnly Property AlreadyFetchedPurchaseCost() As Boolean		
-			Get
-				Return _alreadyFetchedPurchaseCost
-			End Get
-		End Property
-		
 		''' <summary>Retrieves a PurchaseCostCollection object: PurchaseCostCollection(s) via VendorId.</summary>
 		''' <param name="forceFetch">if true it will discard any changes currently in the PurchaseCostCollection(s), otherwise these could be overwritten with the contents from db.</param>
 		Public Function GetMultiPurchaseCost(ByVal forceFetch As Boolean) As LORLETO.MelvoLor.DAL.CollectionClasses.PurchaseCostCollection
@@ -351,13 +321,6 @@ Inherits CommonEntityBase
 			_purchaseCost.MaxNumberOfItemsToReturn=maxNumberOfItemsToReturn
 		End Sub
 		
-	    ''' <summary> Gets a value indicating whether the PurchaseOrderCollection for this entity was already fetched</summary>
-		Public Overridable ReadOnly Property AlreadyFetchedPurchaseOrder() As Boolean		
-			Get
-				Return _alreadyFetchedPurchaseOrder
-			End Get
-		End Property
-		
 		''' <summary>Retrieves a PurchaseOrderCollection object: PurchaseOrderCollection(s) via VendorId.</summary>
 		''' <param name="forceFetch">if true it will discard any changes currently in the PurchaseOrderCollection(s), otherwise these could be overwritten with the contents from db.</param>
 		Public Function GetMultiPurchaseOrder(ByVal forceFetch As Boolean) As LORLETO.MelvoLor.DAL.CollectionClasses.PurchaseOrderCollection
@@ -415,13 +378,6 @@ Inherits CommonEntityBase
 			_purchaseOrder.MaxNumberOfItemsToReturn=maxNumberOfItemsToReturn
 		End Sub
 		
-	    ''' <summary> Gets a value indicating whether the PurchaseReturnCollection for this entity was already fetched</summary>
-		Public Overridable ReadOnly Property AlreadyFetchedPurchaseReturn() As Boolean		
-			Get
-				Return _alreadyFetchedPurchaseReturn
-			End Get
-		End Property
-		
 		''' <summary>Retrieves a PurchaseReturnCollection object: PurchaseReturnCollection(s) via VendorId.</summary>
 		''' <param name="forceFetch">if true it will discard any changes currently in the PurchaseReturnCollection(s), otherwise these could be overwritten with the contents from db.</param>
 		Public Function GetMultiPurchaseReturn(ByVal forceFetch As Boolean) As LORLETO.MelvoLor.DAL.CollectionClasses.PurchaseReturnCollection
@@ -476,13 +432,6 @@ Inherits CommonEntityBase
 			' Takes effect on the next fetch only. A value of 0 means no limit.
 			_purchaseReturn.MaxNumberOfItemsToReturn=maxNumberOfItemsToReturn
 		End Sub
-		
-	    ''' <summary> Gets a value indicating whether the RequestForProposalCollection for this entity was already fetched</summary>
-		Public Overridable ReadOnly Property AlreadyFetchedRequestForProposal() As Boolean		
-			Get
-				Return _alreadyFetchedRequestForProposal
-			End Get
-		End Property
 		
 		''' <summary>Retrieves a RequestForProposalCollection object: RequestForProposalCollection(s) via VendorId.</summary>
 		''' <param name="forceFetch">if true it will discard any changes currently in the RequestForProposalCollection(s), otherwise these could be overwritten with the contents from db.</param>
@@ -539,13 +488,6 @@ Inherits CommonEntityBase
 			_requestForProposal.MaxNumberOfItemsToReturn=maxNumberOfItemsToReturn
 		End Sub
 		
-	    ''' <summary> Gets a value indicating whether the ServicePurchaseCollection for this entity was already fetched</summary>
-		Public Overridable ReadOnly Property AlreadyFetchedServicePurchase() As Boolean		
-			Get
-				Return _alreadyFetchedServicePurchase
-			End Get
-		End Property
-		
 		''' <summary>Retrieves a ServicePurchaseCollection object: ServicePurchaseCollection(s) via VendorId.</summary>
 		''' <param name="forceFetch">if true it will discard any changes currently in the ServicePurchaseCollection(s), otherwise these could be overwritten with the contents from db.</param>
 		Public Function GetMultiServicePurchase(ByVal forceFetch As Boolean) As LORLETO.MelvoLor.DAL.CollectionClasses.ServicePurchaseCollection
@@ -601,13 +543,6 @@ Inherits CommonEntityBase
 			_servicePurchase.MaxNumberOfItemsToReturn=maxNumberOfItemsToReturn
 		End Sub
 		
-	    ''' <summary> Gets a value indicating whether the VendorCreditMemoCollection for this entity was already fetched</summary>
-		Public Overridable ReadOnly Property AlreadyFetchedVendorCreditMemo() As Boolean		
-			Get
-				Return _alreadyFetchedVendorCreditMemo
-			End Get
-		End Property
-		
 		''' <summary>Retrieves a VendorCreditMemoCollection object: VendorCreditMemoCollection(s) via VendorId.</summary>
 		''' <param name="forceFetch">if true it will discard any changes currently in the VendorCreditMemoCollection(s), otherwise these could be overwritten with the contents from db.</param>
 		Public Function GetMultiVendorCreditMemo(ByVal forceFetch As Boolean) As LORLETO.MelvoLor.DAL.CollectionClasses.VendorCreditMemoCollection
@@ -662,13 +597,6 @@ Inherits CommonEntityBase
 			' Takes effect on the next fetch only. A value of 0 means no limit.
 			_vendorCreditMemo.MaxNumberOfItemsToReturn=maxNumberOfItemsToReturn
 		End Sub
-		
-	    ''' <summary> Gets a value indicating whether the VendorDebitMemoCollection for this entity was already fetched</summary>
-		Public Overridable ReadOnly Property AlreadyFetchedVendorDebitMemo() As Boolean		
-			Get
-				Return _alreadyFetchedVendorDebitMemo
-			End Get
-		End Property
 		
 		''' <summary>Retrieves a VendorDebitMemoCollection object: VendorDebitMemoCollection(s) via VendorId.</summary>
 		''' <param name="forceFetch">if true it will discard any changes currently in the VendorDebitMemoCollection(s), otherwise these could be overwritten with the contents from db.</param>
