@@ -12,16 +12,13 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 	Public MustInherit Class DaoBase
 		Implements IDao
 
-		Private ReadOnly _inheritanceInfoProvider As IInheritanceInfoProvider
 		Private ReadOnly _dqe As DynamicQueryEngineBase
-		Private ReadOnly _typeOfInheritance As InheritanceHierarchyType
 		Private ReadOnly _entityName As String
 		Private _entityFactoryToUse As IEntityFactory
 
+		' Every DAO of the DAL passes InheritanceHierarchyType.None, so the inheritance arguments play no part.
 		Protected Sub New(inheritanceInfoProviderToUse As IInheritanceInfoProvider, dqeToUse As DynamicQueryEngineBase, typeOfInheritance As InheritanceHierarchyType, entityName As String, entityFactory As IEntityFactory)
-			_inheritanceInfoProvider = inheritanceInfoProviderToUse
 			_dqe = dqeToUse
-			_typeOfInheritance = typeOfInheritance
 			_entityName = entityName
 			_entityFactoryToUse = entityFactory
 		End Sub

@@ -177,7 +177,7 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 			Return _fields(fieldIndex).CurrentValue Is Nothing
 		End Function
 
-		Protected Overridable Sub OnPropertyChanged(propertyName As String)
+		Private Sub OnPropertyChanged(propertyName As String)
 			RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs(propertyName))
 		End Sub
 

@@ -54,7 +54,6 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 	<Serializable()> _
 	Public MustInherit Class TypedListBase(Of TRow As DataRow)
 		Inherits DataTable
-		Implements ITypedListLgp
 
 		Private _obeyWeakRelations As Boolean
 
