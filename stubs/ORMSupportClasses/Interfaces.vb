@@ -274,7 +274,7 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 		Property EntityFactoryToUse As IEntityFactory
 		Property SuppressClearInGetMulti As Boolean
 		''' <summary>Adds an entity fetched from the database (no containing-entity sync beyond the normal Add).</summary>
-		Function Add(entityToAdd As IEntity) As Integer
+		Overloads Function Add(entityToAdd As IEntity) As Integer
 		Function SaveMulti(recurse As Boolean) As Integer
 	End Interface
 
