@@ -62,6 +62,7 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 					End Using
 				End Function)
 			If Not found Then
+				fields.State = EntityState.[New]
 				Return False
 			End If
 			fields.State = EntityState.Fetched
@@ -441,15 +442,6 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 			End If
 			If target.IsInstanceOfType(value) Then
 				Return value
-			End If
-			If target.IsEnum Then
-				Return [Enum].ToObject(target, value)
-			End If
-			If target Is GetType(Guid) Then
-				If TypeOf value Is Byte() Then
-					Return New Guid(CType(value, Byte()))
-				End If
-				Return Guid.Parse(value.ToString())
 			End If
 			If target Is GetType(DateTime) AndAlso TypeOf value Is String Then
 				Return DateTime.Parse(CStr(value), CultureInfo.InvariantCulture)

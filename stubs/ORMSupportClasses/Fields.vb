@@ -456,7 +456,7 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 
 		''' <summary>Places a copy of the field at the index, named alias in the resultset, read from the table
 		''' (or derived table) known in the query as entityAlias, with the aggregate function applied.</summary>
-		Public Sub DefineField(fieldToDefine As IEntityField, fieldIndex As Integer, [alias] As String, entityAlias As String, aggregateFunctionToApply As AggregateFunction)
+		Public Sub DefineField(fieldToDefine As IEntityField, fieldIndex As Integer, [alias] As String, entityAlias As String, aggregateFunctionToApply As AggregateFunction) Implements IEntityFields.DefineField
 			Dim field As IEntityField = DirectCast(fieldToDefine.Clone(), IEntityField)
 			If Not String.IsNullOrEmpty([alias]) Then
 				field.Alias = [alias]

@@ -28,8 +28,8 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 	End Enum
 
 	Public Enum RelationType
-		OneToOne
 		OneToMany
+		OneToOne
 		ManyToOne
 		ManyToMany
 	End Enum
@@ -125,6 +125,7 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 		ReadOnly Property PrimaryKeyFields As List(Of IEntityField)
 		Sub AcceptChanges()
 		Function Clone() As IEntityFields
+		Sub DefineField(fieldToDefine As IEntityField, fieldIndex As Integer, [alias] As String, entityAlias As String, aggregateFunctionToApply As AggregateFunction)
 	End Interface
 
 	Public Interface ITypeDefaultValue
@@ -154,14 +155,12 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 
 	''' <summary>A filter. Predicate classes carry data; the query engine turns them into SQL.</summary>
 	Public Interface IPredicate
-		Property Negate As Boolean
 	End Interface
 
 	Public Interface IPredicateExpression
 		Inherits IPredicate
 		Function Add(predicateToAdd As IPredicate) As IPredicateExpression
 		Function AddWithAnd(predicateToAdd As IPredicate) As IPredicateExpression
-		Function AddWithOr(predicateToAdd As IPredicate) As IPredicateExpression
 		ReadOnly Property Count As Integer
 	End Interface
 
@@ -178,7 +177,6 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 	Public Interface IGroupByCollection
 		Inherits IEnumerable(Of IEntityFieldCore)
 		ReadOnly Property Count As Integer
-		Property HavingClause As IPredicateExpression
 	End Interface
 
 	Public Interface IEntityRelation

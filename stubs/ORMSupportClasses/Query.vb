@@ -8,14 +8,12 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 
 #Region "Predicates"
 
-	''' <summary>Predicates joined with AND / OR, evaluated left to right; empty means no restriction.</summary>
+	''' <summary>Predicates joined with AND; empty means no restriction.</summary>
 	<Serializable()>
 	Public Class PredicateExpression
 		Implements IPredicateExpression
 
 		Private ReadOnly _predicates As New List(Of IPredicate)()
-		Private ReadOnly _useOr As New List(Of Boolean)()
-		Private _negate As Boolean
 
 		Public Sub New()
 		End Sub
@@ -23,15 +21,6 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 		Public Sub New(predicateToAdd As IPredicate)
 			Add(predicateToAdd)
 		End Sub
-
-		Public Property Negate As Boolean Implements IPredicate.Negate
-			Get
-				Return _negate
-			End Get
-			Set(value As Boolean)
-				_negate = value
-			End Set
-		End Property
 
 		Public ReadOnly Property Count As Integer Implements IPredicateExpression.Count
 			Get
@@ -46,26 +35,12 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 
 		Public Function AddWithAnd(predicateToAdd As IPredicate) As IPredicateExpression Implements IPredicateExpression.AddWithAnd
 			_predicates.Add(predicateToAdd)
-			_useOr.Add(False)
-			Return Me
-		End Function
-
-		Public Function AddWithOr(predicateToAdd As IPredicate) As IPredicateExpression Implements IPredicateExpression.AddWithOr
-			_predicates.Add(predicateToAdd)
-			_useOr.Add(True)
 			Return Me
 		End Function
 
 		Friend ReadOnly Property Predicates As List(Of IPredicate)
 			Get
 				Return _predicates
-			End Get
-		End Property
-
-		''' <summary>True when the predicate at index is joined to the ones before it with OR.</summary>
-		Friend ReadOnly Property IsJoinedWithOr(index As Integer) As Boolean
-			Get
-				Return _useOr(index)
 			End Get
 		End Property
 	End Class
@@ -77,21 +52,11 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 
 		Private ReadOnly _field As IEntityFieldCore
 		Private ReadOnly _objectAlias As String
-		Private _negate As Boolean
 
 		Protected Sub New(field As IEntityFieldCore, objectAlias As String)
 			_field = field
 			_objectAlias = If(objectAlias, String.Empty)
 		End Sub
-
-		Public Property Negate As Boolean Implements IPredicate.Negate
-			Get
-				Return _negate
-			End Get
-			Set(value As Boolean)
-				_negate = value
-			End Set
-		End Property
 
 		Friend ReadOnly Property Field As IEntityFieldCore
 			Get
@@ -169,43 +134,6 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 				Return _values
 			End Get
 		End Property
-	End Class
-
-	''' <summary>field LIKE pattern (pattern with % and _ wildcards).</summary>
-	<Serializable()>
-	Public Class FieldLikePredicate
-		Inherits FieldPredicateBase
-
-		Private ReadOnly _pattern As String
-
-		Public Sub New(field As IEntityFieldCore, pattern As String)
-			Me.New(field, String.Empty, pattern)
-		End Sub
-
-		Public Sub New(field As IEntityFieldCore, objectAlias As String, pattern As String)
-			MyBase.New(field, objectAlias)
-			_pattern = pattern
-		End Sub
-
-		Friend ReadOnly Property Pattern As String
-			Get
-				Return _pattern
-			End Get
-		End Property
-	End Class
-
-	''' <summary>field IS NULL (IS NOT NULL when negated).</summary>
-	<Serializable()>
-	Public Class FieldCompareNullPredicate
-		Inherits FieldPredicateBase
-
-		Public Sub New(field As IEntityFieldCore)
-			Me.New(field, String.Empty)
-		End Sub
-
-		Public Sub New(field As IEntityFieldCore, objectAlias As String)
-			MyBase.New(field, objectAlias)
-		End Sub
 	End Class
 
 	''' <summary>field (op) otherField: compares two columns, for example in the ON clause of a dynamic relation.</summary>
@@ -323,13 +251,12 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 		End Function
 	End Class
 
-	''' <summary>The GROUP BY fields of a query, with an optional HAVING filter.</summary>
+	''' <summary>The GROUP BY fields of a query.</summary>
 	<Serializable()>
 	Public Class GroupByCollection
 		Implements IGroupByCollection
 
 		Private ReadOnly _fields As New List(Of IEntityFieldCore)()
-		Private _havingClause As IPredicateExpression
 
 		Public Sub New()
 		End Sub
@@ -347,15 +274,6 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 			Get
 				Return _fields.Count
 			End Get
-		End Property
-
-		Public Property HavingClause As IPredicateExpression Implements IGroupByCollection.HavingClause
-			Get
-				Return _havingClause
-			End Get
-			Set(value As IPredicateExpression)
-				_havingClause = value
-			End Set
 		End Property
 
 		Public Function GetEnumerator() As IEnumerator(Of IEntityFieldCore) Implements IEnumerable(Of IEntityFieldCore).GetEnumerator

@@ -162,10 +162,6 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 					groupFields.Add(FieldSql(context, field, String.Empty, False))
 				Next
 				sql.Append(" GROUP BY ").Append(String.Join(", ", groupFields))
-				Dim having As String = PredicateSql(context, groupBy.HavingClause)
-				If having.Length > 0 Then
-					sql.Append(" HAVING ").Append(having)
-				End If
 			End If
 			If sortClauses IsNot Nothing AndAlso sortClauses.Count > 0 Then
 				Dim sortParts As New List(Of String)()
@@ -430,11 +426,11 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 			If TypeOf predicate Is PredicateExpression Then
 				Dim expression As PredicateExpression = DirectCast(predicate, PredicateExpression)
 				Dim sql As New StringBuilder()
-				For i As Integer = 0 To expression.Predicates.Count - 1
-					Dim part As String = PredicateSql(context, expression.Predicates(i))
+				For Each inner As IPredicate In expression.Predicates
+					Dim part As String = PredicateSql(context, inner)
 					If part.Length > 0 Then
 						If sql.Length > 0 Then
-							sql.Append(If(expression.IsJoinedWithOr(i), " OR ", " AND "))
+							sql.Append(" AND ")
 						End If
 						sql.Append(part)
 					End If
@@ -464,20 +460,11 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 					Next
 					condition = FieldSql(context, range.Field, range.ObjectAlias, True) & " IN (" & String.Join(", ", parameters) & ")"
 				End If
-			ElseIf TypeOf predicate Is FieldLikePredicate Then
-				Dim likePredicate As FieldLikePredicate = DirectCast(predicate, FieldLikePredicate)
-				condition = FieldSql(context, likePredicate.Field, likePredicate.ObjectAlias, True) & " LIKE " & context.AddParameter(likePredicate.Pattern)
-			ElseIf TypeOf predicate Is FieldCompareNullPredicate Then
-				Dim nullPredicate As FieldCompareNullPredicate = DirectCast(predicate, FieldCompareNullPredicate)
-				condition = FieldSql(context, nullPredicate.Field, nullPredicate.ObjectAlias, True) & " IS NULL"
 			ElseIf TypeOf predicate Is FieldCompareFieldPredicate Then
 				Dim fieldPredicate As FieldCompareFieldPredicate = DirectCast(predicate, FieldCompareFieldPredicate)
 				condition = FieldSql(context, fieldPredicate.Field, fieldPredicate.ObjectAlias, True) & " " & OperatorSql(fieldPredicate.Operator) & " " & FieldSql(context, fieldPredicate.OtherField, fieldPredicate.OtherObjectAlias, True)
 			Else
 				Throw New NotSupportedException("Predicate type " & predicate.GetType().Name & " is not supported by this query engine.")
-			End If
-			If predicate.Negate Then
-				Return "NOT (" & condition & ")"
 			End If
 			Return condition
 		End Function

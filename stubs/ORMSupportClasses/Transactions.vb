@@ -184,26 +184,13 @@ End Namespace
 
 Namespace System.EnterpriseServices
 
-	''' <summary>Marks a class that must run in its caller's context. Carries the flag only.</summary>
+	''' <summary>Marks a class that must run in its caller's context. Nothing reads the flag.</summary>
 	<AttributeUsage(AttributeTargets.Class, Inherited:=True)> _
 	Public NotInheritable Class MustRunInClientContextAttribute
 		Inherits Attribute
 
-		Private ReadOnly _value As Boolean
-
-		Public Sub New()
-			Me.New(True)
-		End Sub
-
 		Public Sub New(val As Boolean)
-			_value = val
 		End Sub
-
-		Public ReadOnly Property Value() As Boolean
-			Get
-				Return _value
-			End Get
-		End Property
 
 	End Class
 

@@ -21,19 +21,9 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 	Public Class ORMEntityValidationException
 		Inherits Exception
 
-		Private ReadOnly _involvedEntity As IEntityCore
-
 		Public Sub New(message As String, entity As IEntityCore)
 			MyBase.New(message)
-			_involvedEntity = entity
 		End Sub
-
-		''' <summary>The entity that failed validation.</summary>
-		Public ReadOnly Property InvolvedEntity As IEntityCore
-			Get
-				Return _involvedEntity
-			End Get
-		End Property
 	End Class
 
 End Namespace

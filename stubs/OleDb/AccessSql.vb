@@ -2,7 +2,7 @@
 ' the Access SQL a command carries into SQL that SQLite runs. It changes only what SQLite lacks:
 ' SELECT [DISTINCT] TOP n (becomes LIMIT n), @@IDENTITY (the last counter value the connection
 ' inserted), the Access booleans True and False (-1 and 0), the text operator & (||), parameter
-' markers (@name or ?), and in CREATE TABLE the Access column types (COUNTER, TEXT(n), MEMO,
+' markers (@name), and in CREATE TABLE the Access column types (COUNTER, TEXT(n), MEMO,
 ' INTEGER).
 
 Imports System.Text
@@ -30,7 +30,6 @@ Namespace System.Data.OleDb
 			' Pending LIMITs: the parenthesis depth of their SELECT and the row count.
 			Dim limits As New Stack(Of KeyValuePair(Of Integer, String))()
 			Dim namedMarkers As New List(Of String)()
-			Dim positional As Integer = 0
 			Dim depth As Integer = 0
 			Dim i As Integer = 0
 			While i < sql.Length
@@ -74,10 +73,6 @@ Namespace System.Data.OleDb
 					End If
 					result.Append(Marker(index, parameters, used))
 					i += 1 + name.Length
-				ElseIf c = "?"c Then
-					result.Append(Marker(positional, parameters, used))
-					positional += 1
-					i += 1
 				ElseIf c = "&"c Then
 					result.Append("||")
 					i += 1
@@ -128,8 +123,8 @@ Namespace System.Data.OleDb
 			Dim i As Integer = SkipSpace(sql, start)
 			Dim word As String = ReadWord(sql, i)
 			Dim upper As String = word.ToUpperInvariant()
-			If upper = "DISTINCT" OrElse upper = "ALL" OrElse upper = "DISTINCTROW" Then
-				result.Append(sql, start, i - start).Append(If(upper = "DISTINCTROW", "DISTINCT", word))
+			If upper = "DISTINCT" OrElse upper = "ALL" Then
+				result.Append(sql, start, i - start).Append(word)
 				start = i + word.Length
 				i = SkipSpace(sql, start)
 				word = ReadWord(sql, i)
@@ -174,7 +169,7 @@ Namespace System.Data.OleDb
 			Dim counter As String = Nothing
 			For Each part As String In parts
 				Dim column As Match = ColumnPattern.Match(part.Trim())
-				If column.Success AndAlso IsCounter(column.Groups(2).Value) Then counter = column.Groups(1).Value
+				If column.Success AndAlso String.Equals(column.Groups(2).Value, "COUNTER", StringComparison.OrdinalIgnoreCase) Then counter = column.Groups(1).Value
 			Next
 			Dim result As New List(Of String)()
 			For Each part As String In parts
@@ -201,13 +196,13 @@ Namespace System.Data.OleDb
 				If counter IsNot Nothing Then rest = PrimaryKeyPattern.Replace(rest, If(name = counter, "", "UNIQUE"))
 				rest = rest.Trim()
 				Select Case type
-					Case "COUNTER", "AUTOINCREMENT", "IDENTITY"
+					Case "COUNTER"
 						type = "INTEGER PRIMARY KEY AUTOINCREMENT"
-					Case "TEXT", "VARCHAR", "CHAR", "CHARACTER", "NVARCHAR", "NCHAR", "STRING", "ALPHANUMERIC"
+					Case "TEXT"
 						type = "VARCHAR" & If(size.Length > 0, size, "(255)") & " COLLATE NOCASE"
-					Case "MEMO", "LONGTEXT", "LONGCHAR", "NOTE", "NTEXT"
+					Case "MEMO"
 						type = "LONGTEXT COLLATE NOCASE"
-					Case "INTEGER", "LONG", "INT"
+					Case "INTEGER"
 						type = "INT"
 					Case Else
 						type = column.Groups(2).Value & size
@@ -215,11 +210,6 @@ Namespace System.Data.OleDb
 				result.Add(name & " " & type & If(rest.Length > 0, " " & rest, ""))
 			Next
 			Return "CREATE TABLE " & table.Groups(1).Value & " (" & String.Join(", ", result) & ")"
-		End Function
-
-		Private Function IsCounter(ByVal type As String) As Boolean
-			Dim upper As String = type.ToUpperInvariant()
-			Return upper = "COUNTER" OrElse upper = "AUTOINCREMENT" OrElse upper = "IDENTITY"
 		End Function
 
 		''' <summary>Splits at the commas outside parentheses and brackets.</summary>

@@ -1,7 +1,7 @@
 ' Stand-in for System.Data.OleDb.OleDbDataReader (the Access OLE DB provider cannot run here): reads
 ' the rows of a SQLite result and gives each value the type the OleDb provider gives for the
 ' column's Access type: INTEGER/COUNTER Int32, SMALLINT Int16, BYTE Byte, DOUBLE Double, DATETIME
-' DateTime, BIT/YESNO Boolean, TEXT/MEMO String, LONGBINARY Byte(). A computed column (which has
+' DateTime, BIT Boolean, TEXT/MEMO String, LONGBINARY Byte(). A computed column (which has
 ' no declared type) takes the type of its first value: a whole number is an Int32 (Access's Long),
 ' and text in the stored date form, once a row has been read, is a DateTime.
 
@@ -121,26 +121,26 @@ Namespace System.Data.OleDb
 			Dim cut As Integer = declared.IndexOfAny(New Char() {"("c, " "c})
 			If cut >= 0 Then declared = declared.Substring(0, cut)
 			Select Case declared
-				Case "INT", "INTEGER", "LONG", "COUNTER", "AUTOINCREMENT"
+				Case "INT", "INTEGER"
 					Return GetType(Integer)
-				Case "SMALLINT", "SHORT"
+				Case "SMALLINT"
 					Return GetType(Short)
-				Case "BYTE", "TINYINT"
+				Case "BYTE"
 					Return GetType(Byte)
-				Case "DOUBLE", "FLOAT", "REAL", "NUMBER"
+				Case "DOUBLE", "REAL"
 					Return GetType(Double)
-				Case "DATETIME", "DATE", "TIME", "TIMESTAMP"
+				Case "DATETIME"
 					Return GetType(DateTime)
-				Case "BIT", "YESNO", "LOGICAL", "BOOLEAN"
+				Case "BIT"
 					Return GetType(Boolean)
-				Case "VARCHAR", "CHAR", "LONGTEXT", "MEMO"
+				Case "VARCHAR", "LONGTEXT"
 					Return GetType(String)
 				Case "TEXT"
 					' Declared text columns read as VARCHAR or LONGTEXT; TEXT is a computed value, whose
 					' value can be seen once a row is read.
 					If _onRow AndAlso StoredDate.IsMatch(_inner.GetString(ordinal)) Then Return GetType(DateTime)
 					Return GetType(String)
-				Case "LONGBINARY", "OLEOBJECT", "IMAGE", "BINARY", "VARBINARY"
+				Case "LONGBINARY"
 					Return GetType(Byte())
 				Case Else
 					' A computed value that is Null in the first row: its type is unknown.

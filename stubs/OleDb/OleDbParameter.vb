@@ -23,16 +23,6 @@ Namespace System.Data.OleDb
 		Public Sub New()
 		End Sub
 
-		Public Sub New(ByVal name As String, ByVal value As Object)
-			_name = name
-			_value = value
-		End Sub
-
-		Public Sub New(ByVal name As String, ByVal dataType As OleDbType)
-			_name = name
-			_oleDbType = dataType
-		End Sub
-
 		''' <summary>The type set for the parameter, or else the one its value implies.</summary>
 		Public Property OleDbType As OleDbType
 			Get

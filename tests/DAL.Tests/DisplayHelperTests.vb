@@ -1,4 +1,4 @@
-' Job 15: the hand-written display helpers on the entity classes.
+' The hand-written display helpers on the entity classes.
 Public Class DisplayHelperTests
 	Inherits DbTest
 

@@ -1,13 +1,14 @@
-' Jobs 1-3: fetch by key, save/change/delete, validation (issue 4: change tracking; issue 5: identity read back).
+' Entities: fetch by key, save/change/delete with change tracking and the identity read back, validation.
 Public Class EntityTests
 	Inherits DbTest
 
-	<Fact> Public Sub FetchByKey_MissingKeyGivesIsNew()
+	<Fact> Public Sub FetchByKey_MissingKeyGivesIsNew_OrFalseOnAFetchedEntity()
 		Saved(New CurrencyEntity(), "StrCurrencyId", "USD", "StrDescriptionEn", "Dollar")
 		Dim c As New CurrencyEntity("USD")
 		Assert.False(c.IsNew)
 		Assert.Equal("Dollar", c.StrDescriptionEn)
 		Assert.True(New CurrencyEntity("EUR").IsNew)
+		Assert.False(c.FetchUsingPK("EUR"))
 	End Sub
 
 	<Fact> Public Sub SaveNew_ReadsIdentity_ChangeAndSave_Delete()

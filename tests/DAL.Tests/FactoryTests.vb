@@ -1,4 +1,4 @@
-' Job 16 (issue 3: the 39 added entity factories) and issue 5: every mapped table and view exists in the schema.
+' The entity factories of every entity type, and every mapped table and view existing in the schema.
 Public Class FactoryTests
 	Inherits DbTest
 

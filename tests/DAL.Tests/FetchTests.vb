@@ -1,5 +1,5 @@
-' Jobs 4-9: lists, navigation, many-to-many, prefetch paths, scalars/counts, bulk update/delete
-' (issue 4: predicate/relation/sort/paging/aggregate fetch, prefetch path; issue 3: the two new collections).
+' Entity collections: filtered, sorted and paged lists, the many-to-one fetches (also of the two added collections),
+' lazy navigation, many-to-many, prefetch paths, scalars and counts, bulk update and delete.
 Public Class FetchTests
 	Inherits DbTest
 
@@ -19,21 +19,6 @@ Public Class FetchTests
 		Assert.Equal("C1,C2", Keys(cs))
 		cs.GetMulti(Nothing, 0, ById(SortOperator.Ascending), Nothing, 2, 3)
 		Assert.Equal("C4", Keys(cs))
-	End Sub
-
-	<Fact> Public Sub GetMulti_RelationAndLikeRangeNotOrPredicates()
-		Acc("A1", "Sales") : Acc("A2", "Loans") : Acc("A3", "Salaries")
-		Cust("C1", "A1") : Cust("C2", "A2") : Cust("C3", "A3") : Cust("C4", "A2")
-		Dim rel As New RelationCollection()
-		rel.Add(CustomerEntity.Relations.AccountEntityUsingStrAccountId)
-		' (account description LIKE 'Sal%' AND NOT id IN ('C3')) OR id IN ('C4')
-		Dim sal As New PredicateExpression(New FieldLikePredicate(AccountFields.StrDescriptionEn, "Sal%"))
-		sal.AddWithAnd(New FieldCompareRangePredicate(CustomerFields.StrCustomerId, "C3") With {.Negate = True})
-		Dim f As New PredicateExpression(sal)
-		f.AddWithOr(New FieldCompareRangePredicate(CustomerFields.StrCustomerId, "C4"))
-		Dim cs As New CustomerCollection()
-		Assert.True(cs.GetMulti(f, 0, ById(SortOperator.Ascending), rel, 0, 0))
-		Assert.Equal("C1,C4", Keys(cs))
 	End Sub
 
 	<Fact> Public Sub GetMultiManyToOne_RestrictsToTheParent_AllNothingRestrictsNothing()
@@ -91,14 +76,17 @@ Public Class FetchTests
 	End Sub
 
 	<Fact> Public Sub PrefetchPath_FillsTheRelatedCollection()
-		Cust("C1") : Cust("C2")
-		Sale("S1", "C1") : Sale("S2", "C1") : Sale("S3", "C2")
-		Dim path As New PrefetchPath(CInt(EntityType.CustomerEntity))
-		path.Add(CustomerEntity.PrefetchPathCustomerSale)
-		Dim c As New CustomerEntity("C1", path)
+		Saved(New AssetPurchaseEntity(), "StrAssetPurchaseId", "P1")
+		Saved(New AssetPurchaseEntity(), "StrAssetPurchaseId", "P2")
+		For Each line In {("P1", 1), ("P1", 2), ("P2", 1), ("P1", 3)}
+			Saved(New AssetPurchaseDetailEntity(), "StrAssetPurchaseId", line.Item1, "IntLineNo", line.Item2)
+		Next
+		Dim path As New PrefetchPath(CInt(EntityType.AssetPurchaseEntity))
+		path.Add(AssetPurchaseEntity.PrefetchPathAssetPurchaseDetail)
+		Dim p As New AssetPurchaseEntity("P1", path)
 		' Rows gone: what the entity holds now can only come from the prefetch.
-		Call New CustomerSaleCollection().DeleteMultiManyToOne(Nothing, Nothing, Nothing, Nothing)
-		Assert.Equal("S1,S2", String.Join(",", Keys(c.CustomerSale).Split(","c).OrderBy(Function(s) s)))
+		Call New AssetPurchaseDetailCollection().DeleteMulti()
+		Assert.Equal("1,2,3", String.Join(",", p.AssetPurchaseDetail.Cast(Of AssetPurchaseDetailEntity)().Select(Function(d) d.IntLineNo).OrderBy(Function(n) n)))
 	End Sub
 
 	<Fact> Public Sub GetScalar_Aggregate_And_GetDbCount()

@@ -1,4 +1,4 @@
-' Jobs 10-12: typed views, the StockQuery typed list and dynamic lists (issue 4: group-by/aggregate; issue 5: views).
+' Typed views (the views of Schema.sql), the StockQuery typed list and dynamic lists with group-by and aggregates.
 Public Class ListTests
 	Inherits DbTest
 

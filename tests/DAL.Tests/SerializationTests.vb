@@ -1,4 +1,4 @@
-' Job 18: binary serialization and the Vendor collections' UserOfCollection (issue 3).
+' Binary serialization, and the Vendor collections' UserOfCollection.
 Imports System.IO
 Imports System.Runtime.Serialization.Formatters.Binary
 

@@ -1,4 +1,4 @@
-' Job 14: transactions (issue 4: rollback leaves nothing; issue 3: the COM+ transaction through DbUtilsComPlus).
+' Transactions: commit, rollback leaving nothing, and the COM+ transaction through DbUtilsComPlus.
 Public Class TransactionTests
 	Inherits DbTest
 
