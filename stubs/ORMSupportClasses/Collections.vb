@@ -189,9 +189,7 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 			info.AddValue("_suppressClearInGetMulti", _suppressClearInGetMulti)
 			info.AddValue("_containingEntity", _containingEntity)
 			info.AddValue("_containingEntityFieldName", _containingEntityFieldName)
-			Dim items(Me.Count - 1) As TEntity
-			Me.CopyTo(items, 0)
-			info.AddValue("_items", items)
+			info.AddValue("_items", ToArray())
 		End Sub
 
 		Private Sub OnDeserialization(sender As Object) Implements IDeserializationCallback.OnDeserialization

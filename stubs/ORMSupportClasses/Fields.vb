@@ -18,9 +18,8 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 		Private ReadOnly _isReadOnly As Boolean
 		Private ReadOnly _isNullable As Boolean
 		Private ReadOnly _fieldIndex As Integer
-		Private ReadOnly _maxLength As Integer
 
-		Public Sub New(containingObjectName As String, name As String, dataType As Type, isPrimaryKey As Boolean, isForeignKey As Boolean, isReadOnly As Boolean, isNullable As Boolean, fieldIndex As Integer, maxLength As Integer)
+		Public Sub New(containingObjectName As String, name As String, dataType As Type, isPrimaryKey As Boolean, isForeignKey As Boolean, isReadOnly As Boolean, isNullable As Boolean, fieldIndex As Integer)
 			_containingObjectName = containingObjectName
 			_name = name
 			_dataType = dataType
@@ -29,7 +28,6 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 			_isReadOnly = isReadOnly
 			_isNullable = isNullable
 			_fieldIndex = fieldIndex
-			_maxLength = maxLength
 		End Sub
 
 		Public ReadOnly Property ContainingObjectName As String Implements IFieldInfo.ContainingObjectName
@@ -80,11 +78,6 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 			End Get
 		End Property
 
-		Public ReadOnly Property MaxLength As Integer Implements IFieldInfo.MaxLength
-			Get
-				Return _maxLength
-			End Get
-		End Property
 	End Class
 
 	''' <summary>Where a field lives in the database, as registered by a persistence info provider.</summary>
@@ -94,22 +87,12 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 
 		Private ReadOnly _sourceObjectName As String
 		Private ReadOnly _sourceColumnName As String
-		Private ReadOnly _sourceColumnIsNullable As Boolean
-		Private ReadOnly _sourceColumnDbType As Integer
-		Private ReadOnly _sourceColumnMaxLength As Integer
 		Private ReadOnly _isIdentity As Boolean
-		Private ReadOnly _identityValueSequenceName As String
-		Private ReadOnly _actualDotNetType As Type
 
-		Public Sub New(sourceObjectName As String, sourceColumnName As String, sourceColumnIsNullable As Boolean, sourceColumnDbType As Integer, sourceColumnMaxLength As Integer, isIdentity As Boolean, identityValueSequenceName As String, actualDotNetType As Type)
+		Public Sub New(sourceObjectName As String, sourceColumnName As String, isIdentity As Boolean)
 			_sourceObjectName = sourceObjectName
 			_sourceColumnName = sourceColumnName
-			_sourceColumnIsNullable = sourceColumnIsNullable
-			_sourceColumnDbType = sourceColumnDbType
-			_sourceColumnMaxLength = sourceColumnMaxLength
 			_isIdentity = isIdentity
-			_identityValueSequenceName = identityValueSequenceName
-			_actualDotNetType = actualDotNetType
 		End Sub
 
 		Public ReadOnly Property SourceObjectName As String Implements IFieldPersistenceInfo.SourceObjectName
@@ -124,41 +107,12 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 			End Get
 		End Property
 
-		Public ReadOnly Property SourceColumnIsNullable As Boolean Implements IFieldPersistenceInfo.SourceColumnIsNullable
-			Get
-				Return _sourceColumnIsNullable
-			End Get
-		End Property
-
-		Public ReadOnly Property SourceColumnDbType As Integer Implements IFieldPersistenceInfo.SourceColumnDbType
-			Get
-				Return _sourceColumnDbType
-			End Get
-		End Property
-
-		Public ReadOnly Property SourceColumnMaxLength As Integer Implements IFieldPersistenceInfo.SourceColumnMaxLength
-			Get
-				Return _sourceColumnMaxLength
-			End Get
-		End Property
-
 		Public ReadOnly Property IsIdentity As Boolean Implements IFieldPersistenceInfo.IsIdentity
 			Get
 				Return _isIdentity
 			End Get
 		End Property
 
-		Public ReadOnly Property IdentityValueSequenceName As String Implements IFieldPersistenceInfo.IdentityValueSequenceName
-			Get
-				Return _identityValueSequenceName
-			End Get
-		End Property
-
-		Public ReadOnly Property ActualDotNetType As Type Implements IFieldPersistenceInfo.ActualDotNetType
-			Get
-				Return _actualDotNetType
-			End Get
-		End Property
 	End Class
 
 	''' <summary>One field of an entity, typed view or resultset: its facts, its mapping and its values.</summary>
@@ -227,12 +181,6 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 		Public ReadOnly Property FieldIndex As Integer Implements IFieldInfo.FieldIndex
 			Get
 				Return _fieldInfo.FieldIndex
-			End Get
-		End Property
-
-		Public ReadOnly Property MaxLength As Integer Implements IFieldInfo.MaxLength
-			Get
-				Return _fieldInfo.MaxLength
 			End Get
 		End Property
 
@@ -496,7 +444,7 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 			While infos.Count <= fieldIndex
 				infos.Add(Nothing)
 			End While
-			infos(fieldIndex) = New FieldInfo(elementName, elementFieldName, dataType, isPrimaryKey, isForeignKey, isReadOnly, isNullable, fieldIndex, maxLength)
+			infos(fieldIndex) = New FieldInfo(elementName, elementFieldName, dataType, isPrimaryKey, isForeignKey, isReadOnly, isNullable, fieldIndex)
 		End Sub
 
 		''' <summary>Builds the name-to-index lookup of each element from the infos added so far.</summary>
@@ -604,7 +552,7 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 			If Not _targetPerElement.TryGetValue(elementName, target) Then
 				target = elementName
 			End If
-			mappings(elementFieldName) = New FieldPersistenceInfo(target, sourceColumnName, isSourceColumnNullable, sourceColumnDbType, sourceColumnMaxLength, isIdentity, identityValueSequenceName, actualDotNetType)
+			mappings(elementFieldName) = New FieldPersistenceInfo(target, sourceColumnName, isIdentity)
 		End Sub
 
 		''' <summary>The mapping of the field; Nothing when the element or field is not mapped.</summary>

@@ -8,7 +8,6 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 	Public Enum EntityState
 		[New]
 		Fetched
-		OutOfSync
 		Deleted
 	End Enum
 
@@ -67,19 +66,13 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 		ReadOnly Property IsReadOnly As Boolean
 		ReadOnly Property IsNullable As Boolean
 		ReadOnly Property FieldIndex As Integer
-		ReadOnly Property MaxLength As Integer
 	End Interface
 
 	''' <summary>Where a field lives in the database.</summary>
 	Public Interface IFieldPersistenceInfo
 		ReadOnly Property SourceObjectName As String
 		ReadOnly Property SourceColumnName As String
-		ReadOnly Property SourceColumnIsNullable As Boolean
-		ReadOnly Property SourceColumnDbType As Integer
-		ReadOnly Property SourceColumnMaxLength As Integer
 		ReadOnly Property IsIdentity As Boolean
-		ReadOnly Property IdentityValueSequenceName As String
-		ReadOnly Property ActualDotNetType As Type
 	End Interface
 
 	Public Interface IExpression

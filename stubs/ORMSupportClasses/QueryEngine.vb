@@ -126,14 +126,18 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 			Return toReturn
 		End Function
 
-		''' <summary>The table (or view) the fields are mapped on: that of the first mapped field.</summary>
-		Private Shared Function TargetTable(fields As IEntityFields) As String
+		''' <summary>The first mapped field; the fields are mapped on its table (or view).</summary>
+		Private Shared Function FirstMappedField(fields As IEntityFields) As IEntityField
 			For i As Integer = 0 To fields.Count - 1
 				If fields(i) IsNot Nothing AndAlso fields(i).PersistenceInfo IsNot Nothing Then
-					Return fields(i).PersistenceInfo.SourceObjectName
+					Return fields(i)
 				End If
 			Next
 			Throw New InvalidOperationException("The fields are not mapped on a table.")
+		End Function
+
+		Private Shared Function TargetTable(fields As IEntityFields) As String
+			Return FirstMappedField(fields).PersistenceInfo.SourceObjectName
 		End Function
 
 		Private Shared Function BuildSelect(context As QueryContext, fields As IEntityFields, filter As IPredicate, relations As IRelationCollection, sortClauses As ISortExpression, groupBy As IGroupByCollection, top As Long, allowDuplicates As Boolean) As String
@@ -196,13 +200,8 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 		''' <summary>The FROM clause: the table of the first field, or the join chain the relations describe.</summary>
 		Private Shared Function BuildFrom(context As QueryContext, fields As IEntityFields, relations As IRelationCollection) As String
 			If relations Is Nothing OrElse relations.Count = 0 Then
-				For i As Integer = 0 To fields.Count - 1
-					Dim field As IEntityField = fields(i)
-					If field IsNot Nothing AndAlso field.PersistenceInfo IsNot Nothing Then
-						Return TableSql(field.PersistenceInfo.SourceObjectName, field.ObjectAlias)
-					End If
-				Next
-				Throw New InvalidOperationException("The fields are not mapped on a table.")
+				Dim field As IEntityField = FirstMappedField(fields)
+				Return TableSql(field.PersistenceInfo.SourceObjectName, field.ObjectAlias)
 			End If
 
 			Dim known As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
@@ -422,51 +421,42 @@ Namespace SD.LLBLGen.Pro.ORMSupportClasses
 			If predicate Is Nothing Then
 				Return String.Empty
 			End If
-			Dim condition As String
 			If TypeOf predicate Is PredicateExpression Then
-				Dim expression As PredicateExpression = DirectCast(predicate, PredicateExpression)
-				Dim sql As New StringBuilder()
-				For Each inner As IPredicate In expression.Predicates
+				Dim parts As New List(Of String)()
+				For Each inner As IPredicate In DirectCast(predicate, PredicateExpression).Predicates
 					Dim part As String = PredicateSql(context, inner)
 					If part.Length > 0 Then
-						If sql.Length > 0 Then
-							sql.Append(" AND ")
-						End If
-						sql.Append(part)
+						parts.Add(part)
 					End If
 				Next
-				If sql.Length = 0 Then
+				If parts.Count = 0 Then
 					Return String.Empty
 				End If
-				condition = "(" & sql.ToString() & ")"
+				Return "(" & String.Join(" AND ", parts) & ")"
 			ElseIf TypeOf predicate Is FieldCompareValuePredicate Then
 				Dim compare As FieldCompareValuePredicate = DirectCast(predicate, FieldCompareValuePredicate)
 				Dim field As String = FieldSql(context, compare.Field, compare.ObjectAlias, True)
 				If (compare.Value Is Nothing OrElse TypeOf compare.Value Is DBNull) AndAlso compare.Operator = ComparisonOperator.Equal Then
-					condition = field & " IS NULL"
+					Return field & " IS NULL"
 				ElseIf (compare.Value Is Nothing OrElse TypeOf compare.Value Is DBNull) AndAlso compare.Operator = ComparisonOperator.NotEqual Then
-					condition = field & " IS NOT NULL"
-				Else
-					condition = field & " " & OperatorSql(compare.Operator) & " " & context.AddParameter(compare.Value)
+					Return field & " IS NOT NULL"
 				End If
+				Return field & " " & OperatorSql(compare.Operator) & " " & context.AddParameter(compare.Value)
 			ElseIf TypeOf predicate Is FieldCompareRangePredicate Then
 				Dim range As FieldCompareRangePredicate = DirectCast(predicate, FieldCompareRangePredicate)
 				If range.Values.Count = 0 Then
-					condition = "1 = 0"
-				Else
-					Dim parameters As New List(Of String)()
-					For Each value As Object In range.Values
-						parameters.Add(context.AddParameter(value))
-					Next
-					condition = FieldSql(context, range.Field, range.ObjectAlias, True) & " IN (" & String.Join(", ", parameters) & ")"
+					Return "1 = 0"
 				End If
+				Dim parameters As New List(Of String)()
+				For Each value As Object In range.Values
+					parameters.Add(context.AddParameter(value))
+				Next
+				Return FieldSql(context, range.Field, range.ObjectAlias, True) & " IN (" & String.Join(", ", parameters) & ")"
 			ElseIf TypeOf predicate Is FieldCompareFieldPredicate Then
 				Dim fieldPredicate As FieldCompareFieldPredicate = DirectCast(predicate, FieldCompareFieldPredicate)
-				condition = FieldSql(context, fieldPredicate.Field, fieldPredicate.ObjectAlias, True) & " " & OperatorSql(fieldPredicate.Operator) & " " & FieldSql(context, fieldPredicate.OtherField, fieldPredicate.OtherObjectAlias, True)
-			Else
-				Throw New NotSupportedException("Predicate type " & predicate.GetType().Name & " is not supported by this query engine.")
+				Return FieldSql(context, fieldPredicate.Field, fieldPredicate.ObjectAlias, True) & " " & OperatorSql(fieldPredicate.Operator) & " " & FieldSql(context, fieldPredicate.OtherField, fieldPredicate.OtherObjectAlias, True)
 			End If
-			Return condition
+			Throw New NotSupportedException("Predicate type " & predicate.GetType().Name & " is not supported by this query engine.")
 		End Function
 
 #End Region

@@ -32,7 +32,7 @@ Public Class ListTests
 
 	<Fact> Public Sub DynamicList_AggregateWithGroupBy()
 		Cust("C1", "A1", 10) : Cust("C2", "A1", 20) : Cust("C3", "A2", 5)
-		Dim fields As New ResultsetFields(2)
+		Dim fields As IEntityFields = New ElementCreator().CreateResultsetFields(2)
 		fields.DefineField(CustomerFields.StrAccountId, 0, "Account", "", AggregateFunction.None)
 		fields.DefineField(CustomerFields.DecAmountAllocated, 1, "Total", "", AggregateFunction.Sum)
 		Dim t As New DataTable()
