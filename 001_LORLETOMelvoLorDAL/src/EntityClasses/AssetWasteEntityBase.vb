@@ -866,7 +866,7 @@ Namespace EntityClasses
 		''' path was specified.</remarks>
 		Public Shared ReadOnly Property PrefetchPathWarehouse() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New WarehouseCollection(), GetRelationsForField("Warehouse")(0), CInt(EntityType.AssetWasteEntity), 120, 0, Nothing, Nothing, Nothing, "Warehouse", RelationType.OneToOne)
+				Return New PrefetchPathElement(New WarehouseCollection(), GetRelationsForField("Warehouse")(0), CInt(EntityType.AssetWasteEntity), 120, 0, Nothing, Nothing, Nothing, "Warehouse", RelationType.ManyToOne)
 			End Get
 		End Property
 
