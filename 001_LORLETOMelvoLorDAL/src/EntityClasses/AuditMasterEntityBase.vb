@@ -415,11 +415,11 @@ Namespace EntityClasses
         ''' <returns>a collection of type LORLETO.MelvoLor.DAL.CollectionClasses.AuditDetailCollection containing the related AuditDetailEntity objects, or an empty collection. When nothing causes an exception.</returns>
         Public Overridable Function GetMultiAuditDetail(ByVal forceFetch As Boolean, ByVal entityFactoryToUse As IEntityFactory, ByVal Filter As IPredicateExpression) As AuditDetailCollection
 
-            ' And and AndAlso bind tighter than Or, so this reads as: not yet fetched, Or forced,
-            ' Or (always-fetch AndAlso not serializing AndAlso not deserializing AndAlso not in
-            ' design mode). The serialization and design-mode checks therefore only gate the
-            ' always-fetch case. A first or forced fetch runs whatever the serialization state.
-            If Not _alreadyFetchedAuditDetail Or forceFetch Or _alwaysFetchAuditDetail AndAlso Not IsSerializing AndAlso Not IsDeserializing AndAlso Not InDesignMode Then
+            ' The Or terms are grouped, so this reads as: (not yet fetched, Or forced, Or
+            ' always-fetch) AndAlso not serializing AndAlso not deserializing AndAlso not in
+            ' design mode. The serialization and design-mode checks therefore gate every
+            ' case. No fetch runs while serializing, deserializing or in design mode.
+            If (Not _alreadyFetchedAuditDetail Or forceFetch Or _alwaysFetchAuditDetail) AndAlso Not IsSerializing AndAlso Not IsDeserializing AndAlso Not InDesignMode Then
                 ' Collection should be fetched because it hasn't been loaded yet, it's forced or it's always fetched because of the property setting.
                 ' fetch the collection, store it into the member collection.
                 If Me.ParticipatesInTransaction AndAlso Not _auditDetail.ParticipatesInTransaction Then
