@@ -579,10 +579,9 @@ Namespace EntityClasses
 		''' be fetched when the collection wasn't already retrieved from the database.</param>
 		''' <returns>Collection of related entities</returns>
 		Public Overridable Function GetMultiAsset(ByVal forceFetch As Boolean, ByVal entityFactoryToUse As IEntityFactory, ByVal Filter As IPredicateExpression) As AssetCollection
-			' AndAlso binds tighter than Or, so the serializing, deserializing and design-mode
-			' checks gate only the AlwaysFetchAsset term. A collection that was never fetched, or
-			' a forceFetch call, goes to the database even while serializing or in a designer.
-			If Not _alreadyFetchedAsset Or forceFetch Or _alwaysFetchAsset AndAlso Not Me.IsSerializing AndAlso Not Me.IsDeserializing AndAlso Not InDesignMode Then
+			' The Or terms are grouped, so the serializing, deserializing and design-mode checks
+			' gate every case: no fetch runs while serializing or in a designer.
+			If (Not _alreadyFetchedAsset Or forceFetch Or _alwaysFetchAsset) AndAlso Not Me.IsSerializing AndAlso Not Me.IsDeserializing AndAlso Not InDesignMode Then
 				' The related entities have to be refetched if not yet fetched or forced
 				If (Me.ParticipatesInTransaction AndAlso Not _asset.ParticipatesInTransaction) Then
 					' This enlists the collection in the entity's transaction, so its query runs
@@ -657,10 +656,9 @@ Namespace EntityClasses
 		''' be fetched when the collection wasn't already retrieved from the database.</param>
 		''' <returns>Collection of related entities</returns>
 		Public Overridable Function GetMultiInventoryItem(ByVal forceFetch As Boolean, ByVal entityFactoryToUse As IEntityFactory, ByVal Filter As IPredicateExpression) As InventoryItemCollection
-			' Same grouping as in GetMultiAsset: the serializing and design-mode checks apply only
-			' to AlwaysFetchInventoryItem, while the not-yet-fetched and forceFetch cases always
-			' query.
-			If Not _alreadyFetchedInventoryItem Or forceFetch Or _alwaysFetchInventoryItem AndAlso Not Me.IsSerializing AndAlso Not Me.IsDeserializing AndAlso Not InDesignMode Then
+			' Same grouping as in GetMultiAsset: the serializing and design-mode checks gate every
+			' case.
+			If (Not _alreadyFetchedInventoryItem Or forceFetch Or _alwaysFetchInventoryItem) AndAlso Not Me.IsSerializing AndAlso Not Me.IsDeserializing AndAlso Not InDesignMode Then
 				' The related entities have to be refetched if not yet fetched or forced
 				If (Me.ParticipatesInTransaction AndAlso Not _inventoryItem.ParticipatesInTransaction) Then
 					Transaction.Add(_inventoryItem)
@@ -708,9 +706,8 @@ Namespace EntityClasses
 		''' retrieved from the persistent storage and will return that, without going to the persistent storage.</summary>		
 		''' <returns>Collection of related entities</returns>
 		Public Overridable Function GetMultiAssetStatusCollectionViaAsset(ByVal forceFetch As Boolean, ByVal entityFactoryToUse As IEntityFactory) As AssetStatusCollection
-			' The serialization and design-mode checks guard only the always-fetch term here as
-			' well; a first access or a forced call always runs the join query.
-			If Not _alreadyFetchedAssetStatusCollectionViaAsset Or forceFetch Or _alwaysFetchAssetStatusCollectionViaAsset AndAlso Not Me.IsSerializing AndAlso Not Me.IsDeserializing AndAlso Not InDesignMode Then
+			' The serialization and design-mode checks gate every case here as well.
+			If (Not _alreadyFetchedAssetStatusCollectionViaAsset Or forceFetch Or _alwaysFetchAssetStatusCollectionViaAsset) AndAlso Not Me.IsSerializing AndAlso Not Me.IsDeserializing AndAlso Not InDesignMode Then
 				' The related entities have to be refetched if not yet fetched or forced
 				If (Me.ParticipatesInTransaction AndAlso Not _assetStatusCollectionViaAsset.ParticipatesInTransaction) Then
 					Transaction.Add(_assetStatusCollectionViaAsset)
@@ -758,9 +755,8 @@ Namespace EntityClasses
 		''' retrieved from the persistent storage and will return that, without going to the persistent storage.</summary>		
 		''' <returns>Collection of related entities</returns>
 		Public Overridable Function GetMultiAssetTypeCollectionViaAsset(ByVal forceFetch As Boolean, ByVal entityFactoryToUse As IEntityFactory) As AssetTypeCollection
-			' As above, only the always-fetch term is suppressed during serialization or design
-			' mode.
-			If Not _alreadyFetchedAssetTypeCollectionViaAsset Or forceFetch Or _alwaysFetchAssetTypeCollectionViaAsset AndAlso Not Me.IsSerializing AndAlso Not Me.IsDeserializing AndAlso Not InDesignMode Then
+			' As above, no fetch runs during serialization or in design mode.
+			If (Not _alreadyFetchedAssetTypeCollectionViaAsset Or forceFetch Or _alwaysFetchAssetTypeCollectionViaAsset) AndAlso Not Me.IsSerializing AndAlso Not Me.IsDeserializing AndAlso Not InDesignMode Then
 				' The related entities have to be refetched if not yet fetched or forced
 				If (Me.ParticipatesInTransaction AndAlso Not _assetTypeCollectionViaAsset.ParticipatesInTransaction) Then
 					Transaction.Add(_assetTypeCollectionViaAsset)
@@ -804,9 +800,8 @@ Namespace EntityClasses
 		''' retrieved from the persistent storage and will return that, without going to the persistent storage.</summary>		
 		''' <returns>Collection of related entities</returns>
 		Public Overridable Function GetMultiCategoryCollectionViaInventoryItem(ByVal forceFetch As Boolean, ByVal entityFactoryToUse As IEntityFactory) As CategoryCollection
-			' As above, only the always-fetch term is suppressed during serialization or design
-			' mode.
-			If Not _alreadyFetchedCategoryCollectionViaInventoryItem Or forceFetch Or _alwaysFetchCategoryCollectionViaInventoryItem AndAlso Not Me.IsSerializing AndAlso Not Me.IsDeserializing AndAlso Not InDesignMode Then
+			' As above, no fetch runs during serialization or in design mode.
+			If (Not _alreadyFetchedCategoryCollectionViaInventoryItem Or forceFetch Or _alwaysFetchCategoryCollectionViaInventoryItem) AndAlso Not Me.IsSerializing AndAlso Not Me.IsDeserializing AndAlso Not InDesignMode Then
 				' The related entities have to be refetched if not yet fetched or forced
 				If (Me.ParticipatesInTransaction AndAlso Not _categoryCollectionViaInventoryItem.ParticipatesInTransaction) Then
 					Transaction.Add(_categoryCollectionViaInventoryItem)
@@ -850,9 +845,8 @@ Namespace EntityClasses
 		''' retrieved from the persistent storage and will return that, without going to the persistent storage.</summary>		
 		''' <returns>Collection of related entities</returns>
 		Public Overridable Function GetMultiLocationCollectionViaAsset(ByVal forceFetch As Boolean, ByVal entityFactoryToUse As IEntityFactory) As LocationCollection
-			' As above, only the always-fetch term is suppressed during serialization or design
-			' mode.
-			If Not _alreadyFetchedLocationCollectionViaAsset Or forceFetch Or _alwaysFetchLocationCollectionViaAsset AndAlso Not Me.IsSerializing AndAlso Not Me.IsDeserializing AndAlso Not InDesignMode Then
+			' As above, no fetch runs during serialization or in design mode.
+			If (Not _alreadyFetchedLocationCollectionViaAsset Or forceFetch Or _alwaysFetchLocationCollectionViaAsset) AndAlso Not Me.IsSerializing AndAlso Not Me.IsDeserializing AndAlso Not InDesignMode Then
 				' The related entities have to be refetched if not yet fetched or forced
 				If (Me.ParticipatesInTransaction AndAlso Not _locationCollectionViaAsset.ParticipatesInTransaction) Then
 					Transaction.Add(_locationCollectionViaAsset)
@@ -896,9 +890,8 @@ Namespace EntityClasses
 		''' retrieved from the persistent storage and will return that, without going to the persistent storage.</summary>		
 		''' <returns>Collection of related entities</returns>
 		Public Overridable Function GetMultiUnitOfMeasurementCollectionViaInventoryItem(ByVal forceFetch As Boolean, ByVal entityFactoryToUse As IEntityFactory) As UnitOfMeasurementCollection
-			' As above, only the always-fetch term is suppressed during serialization or design
-			' mode.
-			If Not _alreadyFetchedUnitOfMeasurementCollectionViaInventoryItem Or forceFetch Or _alwaysFetchUnitOfMeasurementCollectionViaInventoryItem AndAlso Not Me.IsSerializing AndAlso Not Me.IsDeserializing AndAlso Not InDesignMode Then
+			' As above, no fetch runs during serialization or in design mode.
+			If (Not _alreadyFetchedUnitOfMeasurementCollectionViaInventoryItem Or forceFetch Or _alwaysFetchUnitOfMeasurementCollectionViaInventoryItem) AndAlso Not Me.IsSerializing AndAlso Not Me.IsDeserializing AndAlso Not InDesignMode Then
 				' The related entities have to be refetched if not yet fetched or forced
 				If (Me.ParticipatesInTransaction AndAlso Not _unitOfMeasurementCollectionViaInventoryItem.ParticipatesInTransaction) Then
 					Transaction.Add(_unitOfMeasurementCollectionViaInventoryItem)
@@ -942,9 +935,8 @@ Namespace EntityClasses
 		''' retrieved from the persistent storage and will return that, without going to the persistent storage.</summary>		
 		''' <returns>Collection of related entities</returns>
 		Public Overridable Function GetMultiVendorCollectionViaAsset(ByVal forceFetch As Boolean, ByVal entityFactoryToUse As IEntityFactory) As VendorCollection
-			' As above, only the always-fetch term is suppressed during serialization or design
-			' mode.
-			If Not _alreadyFetchedVendorCollectionViaAsset Or forceFetch Or _alwaysFetchVendorCollectionViaAsset AndAlso Not Me.IsSerializing AndAlso Not Me.IsDeserializing AndAlso Not InDesignMode Then
+			' As above, no fetch runs during serialization or in design mode.
+			If (Not _alreadyFetchedVendorCollectionViaAsset Or forceFetch Or _alwaysFetchVendorCollectionViaAsset) AndAlso Not Me.IsSerializing AndAlso Not Me.IsDeserializing AndAlso Not InDesignMode Then
 				' The related entities have to be refetched if not yet fetched or forced
 				If (Me.ParticipatesInTransaction AndAlso Not _vendorCollectionViaAsset.ParticipatesInTransaction) Then
 					Transaction.Add(_vendorCollectionViaAsset)
