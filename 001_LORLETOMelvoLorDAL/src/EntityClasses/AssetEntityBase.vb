@@ -1936,10 +1936,10 @@ Public MustInherit Class AssetEntityBase
 	''' 'AssetStatus'</summary>
 	Public Shared ReadOnly Property PrefetchPathAssetStatus() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 		Get
-		    ' The m:1 prefetch elements use RelationType.OneToOne and read element (0) of
+		    ' The m:1 prefetch elements use RelationType.ManyToOne and read element (0) of
 		    ' GetRelationsForField. The string "AssetStatus" must match that case label and the
 		    ' name SetRelatedEntityProperty handles.
-		    Dim toReturn as new SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.AssetStatusCollection(), DirectCast(GetRelationsForField("AssetStatus")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), CInt(LORLETO.MelvoLor.DAL.EntityType.AssetEntity), CInt(LORLETO.MelvoLor.DAL.EntityType.AssetStatusEntity), 0, Nothing, Nothing, Nothing, "AssetStatus", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToOne)
+		    Dim toReturn as new SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.AssetStatusCollection(), DirectCast(GetRelationsForField("AssetStatus")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), CInt(LORLETO.MelvoLor.DAL.EntityType.AssetEntity), CInt(LORLETO.MelvoLor.DAL.EntityType.AssetStatusEntity), 0, Nothing, Nothing, Nothing, "AssetStatus", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			return toReturn
 		End Get
 	End Property
@@ -1948,7 +1948,7 @@ Public MustInherit Class AssetEntityBase
 	''' 'AssetType'</summary>
 	Public Shared ReadOnly Property PrefetchPathAssetType() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 		Get
-		    Dim toReturn as new SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.AssetTypeCollection(), DirectCast(GetRelationsForField("AssetType")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), CInt(LORLETO.MelvoLor.DAL.EntityType.AssetEntity), CInt(LORLETO.MelvoLor.DAL.EntityType.AssetTypeEntity), 0, Nothing, Nothing, Nothing, "AssetType", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToOne)
+		    Dim toReturn as new SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.AssetTypeCollection(), DirectCast(GetRelationsForField("AssetType")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), CInt(LORLETO.MelvoLor.DAL.EntityType.AssetEntity), CInt(LORLETO.MelvoLor.DAL.EntityType.AssetTypeEntity), 0, Nothing, Nothing, Nothing, "AssetType", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			return toReturn
 		End Get
 	End Property
@@ -1957,7 +1957,7 @@ Public MustInherit Class AssetEntityBase
 	''' 'Location'</summary>
 	Public Shared ReadOnly Property PrefetchPathLocation() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 		Get
-		    Dim toReturn as new SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.LocationCollection(), DirectCast(GetRelationsForField("Location")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), CInt(LORLETO.MelvoLor.DAL.EntityType.AssetEntity), CInt(LORLETO.MelvoLor.DAL.EntityType.LocationEntity), 0, Nothing, Nothing, Nothing, "Location", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToOne)
+		    Dim toReturn as new SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.LocationCollection(), DirectCast(GetRelationsForField("Location")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), CInt(LORLETO.MelvoLor.DAL.EntityType.AssetEntity), CInt(LORLETO.MelvoLor.DAL.EntityType.LocationEntity), 0, Nothing, Nothing, Nothing, "Location", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			return toReturn
 		End Get
 	End Property
@@ -1966,7 +1966,7 @@ Public MustInherit Class AssetEntityBase
 	''' 'Manufacturer'</summary>
 	Public Shared ReadOnly Property PrefetchPathManufacturer() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 		Get
-		    Dim toReturn as new SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.ManufacturerCollection(), DirectCast(GetRelationsForField("Manufacturer")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), CInt(LORLETO.MelvoLor.DAL.EntityType.AssetEntity), CInt(LORLETO.MelvoLor.DAL.EntityType.ManufacturerEntity), 0, Nothing, Nothing, Nothing, "Manufacturer", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToOne)
+		    Dim toReturn as new SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.ManufacturerCollection(), DirectCast(GetRelationsForField("Manufacturer")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), CInt(LORLETO.MelvoLor.DAL.EntityType.AssetEntity), CInt(LORLETO.MelvoLor.DAL.EntityType.ManufacturerEntity), 0, Nothing, Nothing, Nothing, "Manufacturer", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			return toReturn
 		End Get
 	End Property
@@ -1975,7 +1975,7 @@ Public MustInherit Class AssetEntityBase
 	''' 'Vendor'</summary>
 	Public Shared ReadOnly Property PrefetchPathVendor() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 		Get
-		    Dim toReturn as new SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.VendorCollection(), DirectCast(GetRelationsForField("Vendor")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), CInt(LORLETO.MelvoLor.DAL.EntityType.AssetEntity), CInt(LORLETO.MelvoLor.DAL.EntityType.VendorEntity), 0, Nothing, Nothing, Nothing, "Vendor", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToOne)
+		    Dim toReturn as new SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.VendorCollection(), DirectCast(GetRelationsForField("Vendor")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), CInt(LORLETO.MelvoLor.DAL.EntityType.AssetEntity), CInt(LORLETO.MelvoLor.DAL.EntityType.VendorEntity), 0, Nothing, Nothing, Nothing, "Vendor", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			return toReturn
 		End Get
 	End Property

@@ -605,7 +605,7 @@ Namespace EntityClasses
 			Get
 				' Takes index 0 of GetRelationsForField("AuditMaster"), which holds exactly one
 				' relation. Renaming that case in GetRelationsForField would leave this empty.
-				Return New PrefetchPathElement(New AuditMasterCollection(), CType(GetRelationsForField("AuditMaster")(0), IEntityRelation), CInt(EntityType.AuditDetailEntity), CInt(EntityType.AuditMasterEntity), 0, Nothing, Nothing, Nothing, "AuditMaster", RelationType.OneToOne)
+				Return New PrefetchPathElement(New AuditMasterCollection(), CType(GetRelationsForField("AuditMaster")(0), IEntityRelation), CInt(EntityType.AuditDetailEntity), CInt(EntityType.AuditMasterEntity), 0, Nothing, Nothing, Nothing, "AuditMaster", RelationType.ManyToOne)
 			End Get
 		End Property
 

@@ -205,7 +205,7 @@ Namespace EntityClasses
 				' relation set and passes Nothing for the extra relations. No intermediate entity
 				' lies between. Indexing with (0) requires the field to resolve to at least one
 				' relation. The target type code here is 0.
-				Return New PrefetchPathElement(New AccountCollection(), CType(GetRelationsForField("Account")(0), IEntityRelation), 15, 0, 0, Nothing, Nothing, Nothing, "Account", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToOne)
+				Return New PrefetchPathElement(New AccountCollection(), CType(GetRelationsForField("Account")(0), IEntityRelation), 15, 0, 0, Nothing, Nothing, Nothing, "Account", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -214,7 +214,7 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathBank() As IPrefetchPathElement
 			Get
 				' This follows the Account path, but the target type code for Bank is 14.
-				Return New PrefetchPathElement(New BankCollection(), CType(GetRelationsForField("Bank")(0), IEntityRelation), 15, 14, 0, Nothing, Nothing, Nothing, "Bank", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToOne)
+				Return New PrefetchPathElement(New BankCollection(), CType(GetRelationsForField("Bank")(0), IEntityRelation), 15, 14, 0, Nothing, Nothing, Nothing, "Bank", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 

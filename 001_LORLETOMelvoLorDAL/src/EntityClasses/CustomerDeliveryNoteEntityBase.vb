@@ -762,14 +762,14 @@ Namespace EntityClasses
 		''' <summary>Returns a new IPrefetchPathElement object which contains in it the information to prefetch the related entities of type 'Customer' for this entity.</summary>
 		Public Shared ReadOnly Property PrefetchPathCustomer() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New CustomerCollection(), CType(CustomerDeliveryNoteEntityBase.GetRelationsForField("Customer")(0), IEntityRelation), CInt(EntityType.CustomerDeliveryNoteEntity), CInt(EntityType.CustomerEntity), 0, Nothing, Nothing, Nothing, "Customer", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToOne)
+				Return New PrefetchPathElement(New CustomerCollection(), CType(CustomerDeliveryNoteEntityBase.GetRelationsForField("Customer")(0), IEntityRelation), CInt(EntityType.CustomerDeliveryNoteEntity), CInt(EntityType.CustomerEntity), 0, Nothing, Nothing, Nothing, "Customer", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
 		''' <summary>Returns a new IPrefetchPathElement object which contains in it the information to prefetch the related entities of type 'Warehouse' for this entity.</summary>
 		Public Shared ReadOnly Property PrefetchPathWarehouse() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New WarehouseCollection(), CType(CustomerDeliveryNoteEntityBase.GetRelationsForField("Warehouse")(0), IEntityRelation), CInt(EntityType.CustomerDeliveryNoteEntity), CInt(EntityType.WarehouseEntity), 0, Nothing, Nothing, Nothing, "Warehouse", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToOne)
+				Return New PrefetchPathElement(New WarehouseCollection(), CType(CustomerDeliveryNoteEntityBase.GetRelationsForField("Warehouse")(0), IEntityRelation), CInt(EntityType.CustomerDeliveryNoteEntity), CInt(EntityType.WarehouseEntity), 0, Nothing, Nothing, Nothing, "Warehouse", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 

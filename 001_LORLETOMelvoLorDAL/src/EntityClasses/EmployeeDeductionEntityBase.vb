@@ -511,21 +511,21 @@ Namespace EntityClasses
 				' GetRelationsForField. Renaming the case there would make this throw
 				' ArgumentOutOfRangeException.
 				Return New PrefetchPathElement(New CurrencyCollection(), CType(EmployeeDeductionEntityBase.GetRelationsForField("Currency")(0), IEntityRelation),
-					CInt(EntityType.EmployeeDeductionEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, Nothing, "Currency", RelationType.OneToOne)
+					CInt(EntityType.EmployeeDeductionEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, Nothing, "Currency", RelationType.ManyToOne)
 			End Get
 		End Property
 		''' <summary>Returns prefetch path elements so with these elements related entities can be fetched in the same query as this entity.</summary>
 		Public Shared ReadOnly Property PrefetchPathEmployee() As IPrefetchPathElement
 			Get
 				Return New PrefetchPathElement(New EmployeeCollection(), CType(EmployeeDeductionEntityBase.GetRelationsForField("Employee")(0), IEntityRelation),
-					CInt(EntityType.EmployeeDeductionEntity), CInt(EntityType.EmployeeEntity), 0, Nothing, Nothing, Nothing, "Employee", RelationType.OneToOne)
+					CInt(EntityType.EmployeeDeductionEntity), CInt(EntityType.EmployeeEntity), 0, Nothing, Nothing, Nothing, "Employee", RelationType.ManyToOne)
 			End Get
 		End Property
 		''' <summary>Returns prefetch path elements so with these elements related entities can be fetched in the same query as this entity.</summary>
 		Public Shared ReadOnly Property PrefetchPathEmployeeDeductionType() As IPrefetchPathElement
 			Get
 				Return New PrefetchPathElement(New EmployeeDeductionTypeCollection(), CType(EmployeeDeductionEntityBase.GetRelationsForField("EmployeeDeductionType")(0), IEntityRelation),
-					CInt(EntityType.EmployeeDeductionEntity), CInt(EntityType.EmployeeDeductionTypeEntity), 0, Nothing, Nothing, Nothing, "EmployeeDeductionType", RelationType.OneToOne)
+					CInt(EntityType.EmployeeDeductionEntity), CInt(EntityType.EmployeeDeductionTypeEntity), 0, Nothing, Nothing, Nothing, "EmployeeDeductionType", RelationType.ManyToOne)
 			End Get
 		End Property
 

@@ -28,7 +28,7 @@ Namespace EntityClasses
 		''' </summary>
 		Public Shared ReadOnly Property PrefetchPathAccountLeaveAllowance() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountLeaveAllowance")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), 0, 0, Nothing, Nothing, Nothing,"AccountLeaveAllowance", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
+				Return New PrefetchPathElement(New CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountLeaveAllowance")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), 0, 0, Nothing, Nothing, Nothing,"AccountLeaveAllowance", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 		''' <summary>
@@ -37,7 +37,7 @@ Namespace EntityClasses
 		''' </summary>
 		Public Shared ReadOnly Property PrefetchPathAccountLoan() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountLoan")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), 0, 0, Nothing, Nothing, Nothing,"AccountLoan", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
+				Return New PrefetchPathElement(New CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountLoan")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), 0, 0, Nothing, Nothing, Nothing,"AccountLoan", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 		''' <summary>
@@ -46,7 +46,7 @@ Namespace EntityClasses
 		''' </summary>
 		Public Shared ReadOnly Property PrefetchPathAccountSalary() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountSalary")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), 0, 0, Nothing, Nothing, Nothing,"AccountSalary", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
+				Return New PrefetchPathElement(New CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountSalary")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), 0, 0, Nothing, Nothing, Nothing,"AccountSalary", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 		''' <summary>
@@ -54,7 +54,7 @@ Namespace EntityClasses
 		''' </summary>
 		Public Shared ReadOnly Property PrefetchPathAccountSocialSecurity() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountSocialSecurity")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), 0, 0, Nothing, Nothing, Nothing,"AccountSocialSecurity", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
+				Return New PrefetchPathElement(New CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountSocialSecurity")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), 0, 0, Nothing, Nothing, Nothing,"AccountSocialSecurity", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 		''' <summary>
@@ -62,7 +62,7 @@ Namespace EntityClasses
 		''' </summary>
 		Public Shared ReadOnly Property PrefetchPathAccountIndemnityAllowance() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountIndemnityAllowance")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), 0, 0, Nothing, Nothing, Nothing,"AccountIndemnityAllowance", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
+				Return New PrefetchPathElement(New CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountIndemnityAllowance")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), 0, 0, Nothing, Nothing, Nothing,"AccountIndemnityAllowance", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 		''' <summary>
@@ -71,7 +71,7 @@ Namespace EntityClasses
 		''' </summary>
 		Public Shared ReadOnly Property PrefetchPathEmployeeDepartment() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New CollectionClasses.EmployeeDepartmentCollection(), CType(GetRelationsForField("EmployeeDepartment")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), (CInt(EntityType.EmployeeDepartmentEntity)), 0, Nothing, Nothing, Nothing,"EmployeeDepartment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
+				Return New PrefetchPathElement(New CollectionClasses.EmployeeDepartmentCollection(), CType(GetRelationsForField("EmployeeDepartment")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), (CInt(EntityType.EmployeeDepartmentEntity)), 0, Nothing, Nothing, Nothing,"EmployeeDepartment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 		''' <summary>
@@ -80,7 +80,7 @@ Namespace EntityClasses
 		''' </summary>
 		Public Shared ReadOnly Property PrefetchPathEmployeeJobTitle() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New CollectionClasses.EmployeeJobTitleCollection(), CType(GetRelationsForField("EmployeeJobTitle")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), (CInt(EntityType.EmployeeJobTitleEntity)), 0, Nothing, Nothing, Nothing,"EmployeeJobTitle", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
+				Return New PrefetchPathElement(New CollectionClasses.EmployeeJobTitleCollection(), CType(GetRelationsForField("EmployeeJobTitle")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), (CInt(EntityType.EmployeeJobTitleEntity)), 0, Nothing, Nothing, Nothing,"EmployeeJobTitle", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 		''' <summary>
@@ -89,7 +89,7 @@ Namespace EntityClasses
 		''' </summary>
 		Public Shared ReadOnly Property PrefetchPathEmployeeNationality() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New CollectionClasses.EmployeeNationalityCollection(), CType(GetRelationsForField("EmployeeNationality")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), (CInt(EntityType.EmployeeNationalityEntity)), 0, Nothing, Nothing, Nothing,"EmployeeNationality", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
+				Return New PrefetchPathElement(New CollectionClasses.EmployeeNationalityCollection(), CType(GetRelationsForField("EmployeeNationality")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), (CInt(EntityType.EmployeeNationalityEntity)), 0, Nothing, Nothing, Nothing,"EmployeeNationality", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 

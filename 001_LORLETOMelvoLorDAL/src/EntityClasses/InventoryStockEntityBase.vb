@@ -716,7 +716,7 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathInventoryItem() as IPrefetchPathElement
 			Get
 				' 65 is the same value LLBLGenProEntityTypeValue returns for this entity.
-				return New PrefetchPathElement(New InventoryItemCollection(), CType(GetRelationsForField("InventoryItem")(0), IEntityRelation), 65, 64, 0, Nothing, Nothing, Nothing, "InventoryItem", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToOne)
+				return New PrefetchPathElement(New InventoryItemCollection(), CType(GetRelationsForField("InventoryItem")(0), IEntityRelation), 65, 64, 0, Nothing, Nothing, Nothing, "InventoryItem", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -724,7 +724,7 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathWarehouse() as IPrefetchPathElement
 			Get
 				' 65 is this entity's type value, as returned by LLBLGenProEntityTypeValue.
-				return New PrefetchPathElement(New WarehouseCollection(), CType(GetRelationsForField("Warehouse")(0), IEntityRelation), 65, 120, 0, Nothing, Nothing, Nothing, "Warehouse", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToOne)
+				return New PrefetchPathElement(New WarehouseCollection(), CType(GetRelationsForField("Warehouse")(0), IEntityRelation), 65, 120, 0, Nothing, Nothing, Nothing, "Warehouse", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
