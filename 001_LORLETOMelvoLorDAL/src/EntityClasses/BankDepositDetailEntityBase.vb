@@ -730,7 +730,7 @@ Namespace EntityClasses
 			Get
 				' 18 matches LLBLGenProEntityTypeValue of this entity. Element (0) exists because
 				' "BankDeposit" always adds one relation.
-				Return New PrefetchPathElement(New BankDepositCollection(), DirectCast(GetRelationsForField("BankDeposit")(0), IEntityRelation), CType(18, Int32), 16, 0, Nothing, Nothing, Nothing, "BankDeposit", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New BankDepositCollection(), DirectCast(GetRelationsForField("BankDeposit")(0), IEntityRelation), 18, 16, 0, Nothing, Nothing, Nothing, "BankDeposit", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -740,7 +740,7 @@ Namespace EntityClasses
 			Get
 				' 18 matches LLBLGenProEntityTypeValue. "PaymentType" always yields one relation,
 				' so index 0 is present.
-				Return New PrefetchPathElement(New PaymentTypeCollection(), DirectCast(GetRelationsForField("PaymentType")(0), IEntityRelation), CType(18, Int32), 78, 0, Nothing, Nothing, Nothing, "PaymentType", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New PaymentTypeCollection(), DirectCast(GetRelationsForField("PaymentType")(0), IEntityRelation), 18, 78, 0, Nothing, Nothing, Nothing, "PaymentType", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 

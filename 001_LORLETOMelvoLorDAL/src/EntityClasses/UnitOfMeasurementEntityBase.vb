@@ -797,7 +797,7 @@ Namespace EntityClasses
 				' change with it.
 				Dim toReturn As IPrefetchPathElement = new PrefetchPathElement(CType(new InventoryItemCollection(), IEntityCollection), _
 					CType(GetRelationsForField("InventoryItem")(0), IEntityRelation), _
-					CType(113, Int32), CType(64, Int32), CType(0, Int32), nothing, nothing, nothing, "InventoryItem", RelationType.OneToMany)
+					113, 64, 0, nothing, nothing, nothing, "InventoryItem", RelationType.OneToMany)
 				Return toReturn
 			End Get
 		End Property
@@ -814,7 +814,7 @@ Namespace EntityClasses
 				relation.SetAliases(String.Empty, "InventoryItem_")
 				Dim toReturn As IPrefetchPathElement = new PrefetchPathElement(CType(new CategoryCollection(), IEntityCollection), _
 					relation, _
-					CType(113, Int32), CType(21, Int32), CType(0, Int32), nothing, nothing, GetRelationsForField("CategoryCollectionViaInventoryItem"), "CategoryCollectionViaInventoryItem", RelationType.ManyToMany)
+					113, 21, 0, nothing, nothing, GetRelationsForField("CategoryCollectionViaInventoryItem"), "CategoryCollectionViaInventoryItem", RelationType.ManyToMany)
 				Return toReturn
 			End Get
 		End Property
@@ -831,7 +831,7 @@ Namespace EntityClasses
 				relation.SetAliases(String.Empty, "InventoryItem_")
 				Dim toReturn As IPrefetchPathElement = new PrefetchPathElement(CType(new ManufacturerCollection(), IEntityCollection), _
 					relation, _
-					CType(113, Int32), CType(70, Int32), CType(0, Int32), nothing, nothing, GetRelationsForField("ManufacturerCollectionViaInventoryItem"), "ManufacturerCollectionViaInventoryItem", RelationType.ManyToMany)
+					113, 70, 0, nothing, nothing, GetRelationsForField("ManufacturerCollectionViaInventoryItem"), "ManufacturerCollectionViaInventoryItem", RelationType.ManyToMany)
 				Return toReturn
 			End Get
 		End Property
