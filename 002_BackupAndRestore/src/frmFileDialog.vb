@@ -50,18 +50,18 @@ Public Class frmFileDialog
     End Function
 
     Private Sub Restore(ByVal CurrentFilePath As String)
-        Dim OpenFileDialog As Boolean = False
+        Dim BackupRestored As Boolean = False
         Dim fdlg As FileDialog = New OpenFileDialog()
         fdlg.Filter = "Access 2010 Files (*.accdb)|*.accdb"
         fdlg.AddExtension = True
         fdlg.CheckPathExists = True
         If fdlg.ShowDialog = Windows.Forms.DialogResult.OK Then
             If RestoreBackupFile(fdlg.FileName, CurrentFilePath) Then
-                OpenFileDialog = True
+                BackupRestored = True
             End If
         End If
         ' One failure message covers both a cancelled dialog and a missing backup file.
-        If OpenFileDialog Then
+        If BackupRestored Then
             ShowMsg(ShowText("Backup restored successfully", "تم عمل استرجاع البيانات بنجاح"))
         Else
             ShowMsg(ShowText("Could not restore backup", "لم يتم استرجاع البيانات"))
