@@ -24,7 +24,7 @@ Namespace EntityClasses
                 ' The property name must match the m:n property the results are attached to, and
                 ' it is the same string passed to GetRelationsForField.
                 Return New PrefetchPathElement(New CollectionClasses.PaymentTypeCollection, _
-                    relation, 1, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaMiscellaneousPayment"), "PaymentTypeCollectionViaMiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+                    relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaMiscellaneousPayment"), "PaymentTypeCollectionViaMiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
             End Get
         End Property
 
@@ -42,7 +42,7 @@ Namespace EntityClasses
                 ' ManyToMany tells the prefetch logic to match PaymentType rows back to cheques
                 ' through the intermediate VendorPaymentVoucher rows, not through a direct key.
                 Return New PrefetchPathElement(New CollectionClasses.PaymentTypeCollection, _
-                    relation, 1, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaVendorPaymentVoucher"), "PaymentTypeCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+                    relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaVendorPaymentVoucher"), "PaymentTypeCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
             End Get
         End Property
 
@@ -59,7 +59,7 @@ Namespace EntityClasses
                 ' The fetched Vendor entities land in a fresh VendorCollection, so each prefetch
                 ' run starts empty.
                 Return New PrefetchPathElement(New CollectionClasses.VendorCollection, _
-                    relation, 1, 115, 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaVendorPaymentVoucher"), "VendorCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+                    relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.VendorEntity), 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaVendorPaymentVoucher"), "VendorCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
             End Get
         End Property
 
@@ -71,7 +71,7 @@ Namespace EntityClasses
                 ' is direct, with no intermediate table to join.
                 Return New PrefetchPathElement(New CollectionClasses.BankAccountCollection, _
                     CType(GetRelationsForField("BankAccount")(0), IEntityRelation), _
-                    1, 15, 0, Nothing, Nothing, Nothing, "BankAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+                    CInt(EntityType.AccountChequeEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, Nothing, "BankAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
             End Get
         End Property
 

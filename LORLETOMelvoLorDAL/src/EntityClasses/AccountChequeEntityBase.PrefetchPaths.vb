@@ -33,7 +33,7 @@ Namespace EntityClasses
 				' used once to look up the join relations and once as the name of the property
 				' that receives the fetched accounts. Rename both together so the join and the
 				' receiving property stay matched.
-				Return New PrefetchPathElement(New BankAccountCollection(), relation, 1, 15, 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaEmployeeSalaryDetail"), "BankAccountCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New BankAccountCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaEmployeeSalaryDetail"), "BankAccountCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -46,7 +46,7 @@ Namespace EntityClasses
 				' Each read builds a new element around a new empty collection. A caller can
 				' therefore change the returned element without affecting what other callers
 				' receive.
-				Return New PrefetchPathElement(New BankAccountCollection(), relation, 1, 15, 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaWithdrawal"), "BankAccountCollectionViaWithdrawal", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New BankAccountCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaWithdrawal"), "BankAccountCollectionViaWithdrawal", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -58,7 +58,7 @@ Namespace EntityClasses
 				relation.SetAliases(String.Empty, "VendorPaymentVoucher_")
 				' The 0 places no cap on how many bank accounts are fetched. The two
 				' Nothing arguments that follow it leave the result unsorted and unfiltered.
-				Return New PrefetchPathElement(New BankAccountCollection(), relation, 1, 15, 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaVendorPaymentVoucher"), "BankAccountCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New BankAccountCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaVendorPaymentVoucher"), "BankAccountCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -71,7 +71,7 @@ Namespace EntityClasses
 				' ManyToMany means the cheque holds no bank account directly. Accounts are reached
 				' through the customer payment voucher rows that carry this cheque. A cheque with
 				' no such voucher ends up with an empty collection.
-				Return New PrefetchPathElement(New BankAccountCollection(), relation, 1, 15, 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaCustomerPaymentVoucher"), "BankAccountCollectionViaCustomerPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New BankAccountCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaCustomerPaymentVoucher"), "BankAccountCollectionViaCustomerPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -81,7 +81,7 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.MiscellaneousPaymentEntityUsingStrChequeId
 				relation.SetAliases(String.Empty, "MiscellaneousPayment_")
-				Return New PrefetchPathElement(New BankAccountCollection(), relation, 1, 15, 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaMiscellaneousPayment"), "BankAccountCollectionViaMiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New BankAccountCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaMiscellaneousPayment"), "BankAccountCollectionViaMiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -91,7 +91,7 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.EmployeePaymentVoucherEntityUsingStrChequeId
 				relation.SetAliases(String.Empty, "EmployeePaymentVoucher_")
-				Return New PrefetchPathElement(New BankAccountCollection(), relation, 1, 15, 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaEmployeePaymentVoucher"), "BankAccountCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New BankAccountCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaEmployeePaymentVoucher"), "BankAccountCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -101,14 +101,14 @@ Namespace EntityClasses
 			Get
 				' The EmployeeSalaryDetail relation also serves the bank-account, currency,
 				' employee, salary and payment-type paths. Between those paths, only the target
-				' collection, its number and the property name change.
+				' collection, its entity type and the property name change.
 				Dim relation As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingStrChequeId
 				relation.SetAliases(String.Empty, "EmployeeSalaryDetail_")
-				' The second number follows the target collection, not the relation. It is 15 for
-				' every BankAccountCollection path, 20 for every CashAccountCollection path and 26
-				' for every CurrencyCollection path. A new path must copy the number that goes
-				' with its collection type.
-				Return New PrefetchPathElement(New CashAccountCollection(), relation, 1, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaEmployeeSalaryDetail"), "CashAccountCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' The second entity type follows the target collection, not the relation. It is
+				' BankAccountEntity for every BankAccountCollection path, CashAccountEntity for
+				' every CashAccountCollection path and CurrencyEntity for every CurrencyCollection
+				' path. A new path must copy the entity type that goes with its collection type.
+				Return New PrefetchPathElement(New CashAccountCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaEmployeeSalaryDetail"), "CashAccountCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -118,9 +118,9 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.MiscellaneousPaymentEntityUsingStrChequeId
 				relation.SetAliases(String.Empty, "MiscellaneousPayment_")
-				' The third argument, 1, is the same in every path here, whatever the target or
-				' the intermediate. Only the second number varies between paths.
-				Return New PrefetchPathElement(New CashAccountCollection(), relation, 1, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaMiscellaneousPayment"), "CashAccountCollectionViaMiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' The third argument, AccountChequeEntity, is the same in every path here, whatever
+				' the target or the intermediate. Only the second entity type varies between paths.
+				Return New PrefetchPathElement(New CashAccountCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaMiscellaneousPayment"), "CashAccountCollectionViaMiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -132,7 +132,7 @@ Namespace EntityClasses
 				relation.SetAliases(String.Empty, "VendorPaymentVoucher_")
 				' The vendor payment voucher relation feeds only the two account paths. Currency,
 				' payee and payment-type paths never go through it.
-				Return New PrefetchPathElement(New CashAccountCollection(), relation, 1, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaVendorPaymentVoucher"), "CashAccountCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CashAccountCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaVendorPaymentVoucher"), "CashAccountCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -142,7 +142,7 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.CustomerPaymentVoucherEntityUsingStrChequeId
 				relation.SetAliases(String.Empty, "CustomerPaymentVoucher_")
-				Return New PrefetchPathElement(New CashAccountCollection(), relation, 1, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaCustomerPaymentVoucher"), "CashAccountCollectionViaCustomerPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CashAccountCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaCustomerPaymentVoucher"), "CashAccountCollectionViaCustomerPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -154,7 +154,7 @@ Namespace EntityClasses
 				relation.SetAliases(String.Empty, "Withdrawal_")
 				' The withdrawal relation serves the bank-account, cash-account, payee and
 				' payment-type paths, each with the same Withdrawal_ alias.
-				Return New PrefetchPathElement(New CashAccountCollection(), relation, 1, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaWithdrawal"), "CashAccountCollectionViaWithdrawal", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CashAccountCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaWithdrawal"), "CashAccountCollectionViaWithdrawal", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -164,7 +164,7 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.EmployeePaymentVoucherEntityUsingStrChequeId
 				relation.SetAliases(String.Empty, "EmployeePaymentVoucher_")
-				Return New PrefetchPathElement(New CashAccountCollection(), relation, 1, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaEmployeePaymentVoucher"), "CashAccountCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CashAccountCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaEmployeePaymentVoucher"), "CashAccountCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -176,7 +176,7 @@ Namespace EntityClasses
 				' paths. No currency path goes through withdrawals or vendor payment vouchers.
 				Dim relation As IEntityRelation = Relations.EmployeePaymentVoucherEntityUsingStrChequeId
 				relation.SetAliases(String.Empty, "EmployeePaymentVoucher_")
-				Return New PrefetchPathElement(New CurrencyCollection(), relation, 1, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeePaymentVoucher"), "CurrencyCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CurrencyCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeePaymentVoucher"), "CurrencyCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -186,7 +186,7 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.CustomerPaymentVoucherEntityUsingStrChequeId
 				relation.SetAliases(String.Empty, "CustomerPaymentVoucher_")
-				Return New PrefetchPathElement(New CurrencyCollection(), relation, 1, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaCustomerPaymentVoucher"), "CurrencyCollectionViaCustomerPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CurrencyCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaCustomerPaymentVoucher"), "CurrencyCollectionViaCustomerPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -198,7 +198,7 @@ Namespace EntityClasses
 				relation.SetAliases(String.Empty, "MiscellaneousPayment_")
 				' The miscellaneous payment relation serves the account, currency and payee paths.
 				' The alias text is the same in each.
-				Return New PrefetchPathElement(New CurrencyCollection(), relation, 1, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaMiscellaneousPayment"), "CurrencyCollectionViaMiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CurrencyCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaMiscellaneousPayment"), "CurrencyCollectionViaMiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -208,7 +208,7 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingStrChequeId
 				relation.SetAliases(String.Empty, "EmployeeSalaryDetail_")
-				Return New PrefetchPathElement(New CurrencyCollection(), relation, 1, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeeSalaryDetail"), "CurrencyCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CurrencyCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeeSalaryDetail"), "CurrencyCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -220,7 +220,7 @@ Namespace EntityClasses
 				relation.SetAliases(String.Empty, "CustomerPaymentVoucher_")
 				' Customers are reached only through customer payment vouchers. This class has no
 				' customer path through any other intermediate.
-				Return New PrefetchPathElement(New CustomerCollection(), relation, 1, 27, 0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerPaymentVoucher"), "CustomerCollectionViaCustomerPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CustomerCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.CustomerEntity), 0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerPaymentVoucher"), "CustomerCollectionViaCustomerPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -233,7 +233,7 @@ Namespace EntityClasses
 				' Employees can be fetched by two routes, through payment vouchers here or through
 				' salary details below. The two paths fill separate collections, so an employee
 				' linked both ways appears in each.
-				Return New PrefetchPathElement(New EmployeeCollection(), relation, 1, 45, 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeePaymentVoucher"), "EmployeeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New EmployeeCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.EmployeeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeePaymentVoucher"), "EmployeeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -243,7 +243,7 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingStrChequeId
 				relation.SetAliases(String.Empty, "EmployeeSalaryDetail_")
-				Return New PrefetchPathElement(New EmployeeCollection(), relation, 1, 45, 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeeSalaryDetail"), "EmployeeCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New EmployeeCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.EmployeeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeeSalaryDetail"), "EmployeeCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -254,7 +254,7 @@ Namespace EntityClasses
 				Dim relation As IEntityRelation = Relations.EmployeePaymentVoucherEntityUsingStrChequeId
 				relation.SetAliases(String.Empty, "EmployeePaymentVoucher_")
 				' Employee purposes are reachable only through employee payment vouchers.
-				Return New PrefetchPathElement(New EmployeePurposeCollection(), relation, 1, 55, 0, Nothing, Nothing, GetRelationsForField("EmployeePurposeCollectionViaEmployeePaymentVoucher"), "EmployeePurposeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New EmployeePurposeCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.EmployeePurposeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeePurposeCollectionViaEmployeePaymentVoucher"), "EmployeePurposeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -266,7 +266,7 @@ Namespace EntityClasses
 				relation.SetAliases(String.Empty, "EmployeeSalaryDetail_")
 				' Salary records are reachable only through salary detail rows. This path fills
 				' the salaries whose details carry this cheque.
-				Return New PrefetchPathElement(New EmployeeSalaryCollection(), relation, 1, 57, 0, Nothing, Nothing, GetRelationsForField("EmployeeSalaryCollectionViaEmployeeSalaryDetail"), "EmployeeSalaryCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New EmployeeSalaryCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.EmployeeSalaryEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeSalaryCollectionViaEmployeeSalaryDetail"), "EmployeeSalaryCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -278,7 +278,7 @@ Namespace EntityClasses
 				relation.SetAliases(String.Empty, "Withdrawal_")
 				' Payees are reached through withdrawals here and through miscellaneous payments
 				' in the next path. The results land in two separate collections.
-				Return New PrefetchPathElement(New PayeeCollection(), relation, 1, 77, 0, Nothing, Nothing, GetRelationsForField("PayeeCollectionViaWithdrawal"), "PayeeCollectionViaWithdrawal", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PayeeCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.PayeeEntity), 0, Nothing, Nothing, GetRelationsForField("PayeeCollectionViaWithdrawal"), "PayeeCollectionViaWithdrawal", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -288,7 +288,7 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.MiscellaneousPaymentEntityUsingStrChequeId
 				relation.SetAliases(String.Empty, "MiscellaneousPayment_")
-				Return New PrefetchPathElement(New PayeeCollection(), relation, 1, 77, 0, Nothing, Nothing, GetRelationsForField("PayeeCollectionViaMiscellaneousPayment"), "PayeeCollectionViaMiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PayeeCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.PayeeEntity), 0, Nothing, Nothing, GetRelationsForField("PayeeCollectionViaMiscellaneousPayment"), "PayeeCollectionViaMiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -301,7 +301,7 @@ Namespace EntityClasses
 				' Payment types have paths through employee and customer payment vouchers,
 				' withdrawals and salary details. There is no payment-type path through vendor
 				' payment vouchers or miscellaneous payments.
-				Return New PrefetchPathElement(New PaymentTypeCollection(), relation, 1, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeePaymentVoucher"), "PaymentTypeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PaymentTypeCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeePaymentVoucher"), "PaymentTypeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -311,7 +311,7 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.CustomerPaymentVoucherEntityUsingStrChequeId
 				relation.SetAliases(String.Empty, "CustomerPaymentVoucher_")
-				Return New PrefetchPathElement(New PaymentTypeCollection(), relation, 1, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaCustomerPaymentVoucher"), "PaymentTypeCollectionViaCustomerPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PaymentTypeCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaCustomerPaymentVoucher"), "PaymentTypeCollectionViaCustomerPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -321,7 +321,7 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.WithdrawalEntityUsingStrChequeId
 				relation.SetAliases(String.Empty, "Withdrawal_")
-				Return New PrefetchPathElement(New PaymentTypeCollection(), relation, 1, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaWithdrawal"), "PaymentTypeCollectionViaWithdrawal", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PaymentTypeCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaWithdrawal"), "PaymentTypeCollectionViaWithdrawal", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -331,7 +331,7 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingStrChequeId
 				relation.SetAliases(String.Empty, "EmployeeSalaryDetail_")
-				Return New PrefetchPathElement(New PaymentTypeCollection(), relation, 1, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeeSalaryDetail"), "PaymentTypeCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PaymentTypeCollection(), relation, CInt(EntityType.AccountChequeEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeeSalaryDetail"), "PaymentTypeCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 

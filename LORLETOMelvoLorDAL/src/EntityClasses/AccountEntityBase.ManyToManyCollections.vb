@@ -791,7 +791,7 @@ Namespace EntityClasses
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
 				' This is a fixed constant, not computed from any field of the entity.
-				Return 0
+				Return CInt(EntityType.AccountEntity)
 			End Get
 		End Property
 #End Region

@@ -23,14 +23,14 @@ Namespace EntityClasses
 				' The property name is passed twice: once to look up the extra relations and once
 				' as the path's own name. Both strings must stay equal to the property name,
 				' trailing underscores included.
-				Return New PrefetchPathElement(New CollectionClasses.BankCollection(), relationToTraverse, 0, 14, 0, Nothing, Nothing, GetRelationsForField("BankCollectionViaBankAccount"), "BankCollectionViaBankAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CollectionClasses.BankCollection(), relationToTraverse, CInt(EntityType.AccountEntity), CInt(EntityType.BankEntity), 0, Nothing, Nothing, GetRelationsForField("BankCollectionViaBankAccount"), "BankCollectionViaBankAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		Public Shared ReadOnly Property PrefetchPathCostCenterCollectionViaCostCenterAllocation() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 			Get
 				Dim relationToTraverse As IEntityRelation = Relations.CostCenterAllocationEntityUsingStrAccountId
 				relationToTraverse.SetAliases(String.Empty, "CostCenterAllocation_")
-				Return New PrefetchPathElement(New CollectionClasses.CostCenterCollection(), relationToTraverse, 0, 23, 0, Nothing, Nothing, GetRelationsForField("CostCenterCollectionViaCostCenterAllocation"), "CostCenterCollectionViaCostCenterAllocation", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CollectionClasses.CostCenterCollection(), relationToTraverse, CInt(EntityType.AccountEntity), CInt(EntityType.CostCenterEntity), 0, Nothing, Nothing, GetRelationsForField("CostCenterCollectionViaCostCenterAllocation"), "CostCenterCollectionViaCostCenterAllocation", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		Public Shared ReadOnly Property PrefetchPathCurrencyCollectionViaVendor() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
@@ -38,24 +38,25 @@ Namespace EntityClasses
 				Dim relationToTraverse As IEntityRelation = Relations.VendorEntityUsingStrAccountId
 				relationToTraverse.SetAliases(String.Empty, "Vendor_")
 				' The fourth argument is the same for every path that fetches the same collection
-				' type. It is 26 for all three currency paths, and 51, 52 and 53 for the employee
-				' department, job title and nationality groups. It has to change together with the
-				' collection passed first.
-				Return New PrefetchPathElement(New CollectionClasses.CurrencyCollection(), relationToTraverse, 0, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaVendor"), "CurrencyCollectionViaVendor", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' type. It is CurrencyEntity for all three currency paths, and
+				' EmployeeDepartmentEntity, EmployeeJobTitleEntity and EmployeeNationalityEntity for
+				' the employee department, job title and nationality groups. It has to change
+				' together with the collection passed first.
+				Return New PrefetchPathElement(New CollectionClasses.CurrencyCollection(), relationToTraverse, CInt(EntityType.AccountEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaVendor"), "CurrencyCollectionViaVendor", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		Public Shared ReadOnly Property PrefetchPathCurrencyCollectionViaReceiptVoucher() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 			Get
 				Dim relationToTraverse As IEntityRelation = Relations.ReceiptVoucherEntityUsingStrAccountId
 				relationToTraverse.SetAliases(String.Empty, "ReceiptVoucher_")
-				Return New PrefetchPathElement(New CollectionClasses.CurrencyCollection(), relationToTraverse, 0, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaReceiptVoucher"), "CurrencyCollectionViaReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CollectionClasses.CurrencyCollection(), relationToTraverse, CInt(EntityType.AccountEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaReceiptVoucher"), "CurrencyCollectionViaReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		Public Shared ReadOnly Property PrefetchPathCurrencyCollectionViaPaymentVoucher() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 			Get
 				Dim relationToTraverse As IEntityRelation = Relations.PaymentVoucherEntityUsingStrAccountId
 				relationToTraverse.SetAliases(String.Empty, "PaymentVoucher_")
-				Return New PrefetchPathElement(New CollectionClasses.CurrencyCollection(), relationToTraverse, 0, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaPaymentVoucher"), "CurrencyCollectionViaPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CollectionClasses.CurrencyCollection(), relationToTraverse, CInt(EntityType.AccountEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaPaymentVoucher"), "CurrencyCollectionViaPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary>
@@ -71,126 +72,126 @@ Namespace EntityClasses
 				' are told apart only by the relation they traverse and the property name passed
 				' to GetRelationsForField.
 				relationToTraverse.SetAliases(String.Empty, "Employee_")
-				Return New PrefetchPathElement(New CollectionClasses.EmployeeDepartmentCollection(), relationToTraverse, 0, 51, 0, Nothing, Nothing, GetRelationsForField("EmployeeDepartmentCollectionViaEmployee"), "EmployeeDepartmentCollectionViaEmployee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CollectionClasses.EmployeeDepartmentCollection(), relationToTraverse, CInt(EntityType.AccountEntity), CInt(EntityType.EmployeeDepartmentEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeDepartmentCollectionViaEmployee"), "EmployeeDepartmentCollectionViaEmployee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		Public Shared ReadOnly Property PrefetchPathEmployeeDepartmentCollectionViaEmployee___() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 			Get
 				Dim relationToTraverse As IEntityRelation = Relations.EmployeeEntityUsingStrSalaryAccountId
 				relationToTraverse.SetAliases(String.Empty, "Employee_")
-				Return New PrefetchPathElement(New CollectionClasses.EmployeeDepartmentCollection(), relationToTraverse, 0, 51, 0, Nothing, Nothing, GetRelationsForField("EmployeeDepartmentCollectionViaEmployee___"), "EmployeeDepartmentCollectionViaEmployee___", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CollectionClasses.EmployeeDepartmentCollection(), relationToTraverse, CInt(EntityType.AccountEntity), CInt(EntityType.EmployeeDepartmentEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeDepartmentCollectionViaEmployee___"), "EmployeeDepartmentCollectionViaEmployee___", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		Public Shared ReadOnly Property PrefetchPathEmployeeDepartmentCollectionViaEmployee__() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 			Get
 				Dim relationToTraverse As IEntityRelation = Relations.EmployeeEntityUsingStrLoanAccountId
 				relationToTraverse.SetAliases(String.Empty, "Employee_")
-				Return New PrefetchPathElement(New CollectionClasses.EmployeeDepartmentCollection(), relationToTraverse, 0, 51, 0, Nothing, Nothing, GetRelationsForField("EmployeeDepartmentCollectionViaEmployee__"), "EmployeeDepartmentCollectionViaEmployee__", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CollectionClasses.EmployeeDepartmentCollection(), relationToTraverse, CInt(EntityType.AccountEntity), CInt(EntityType.EmployeeDepartmentEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeDepartmentCollectionViaEmployee__"), "EmployeeDepartmentCollectionViaEmployee__", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		Public Shared ReadOnly Property PrefetchPathEmployeeDepartmentCollectionViaEmployee_() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 			Get
 				Dim relationToTraverse As IEntityRelation = Relations.EmployeeEntityUsingStrLeaveAllowanceAccountId
 				relationToTraverse.SetAliases(String.Empty, "Employee_")
-				Return New PrefetchPathElement(New CollectionClasses.EmployeeDepartmentCollection(), relationToTraverse, 0, 51, 0, Nothing, Nothing, GetRelationsForField("EmployeeDepartmentCollectionViaEmployee_"), "EmployeeDepartmentCollectionViaEmployee_", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CollectionClasses.EmployeeDepartmentCollection(), relationToTraverse, CInt(EntityType.AccountEntity), CInt(EntityType.EmployeeDepartmentEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeDepartmentCollectionViaEmployee_"), "EmployeeDepartmentCollectionViaEmployee_", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		Public Shared ReadOnly Property PrefetchPathEmployeeDepartmentCollectionViaEmployee____() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 			Get
 				Dim relationToTraverse As IEntityRelation = Relations.EmployeeEntityUsingStrSocialSecurityAccountId
 				relationToTraverse.SetAliases(String.Empty, "Employee_")
-				Return New PrefetchPathElement(New CollectionClasses.EmployeeDepartmentCollection(), relationToTraverse, 0, 51, 0, Nothing, Nothing, GetRelationsForField("EmployeeDepartmentCollectionViaEmployee____"), "EmployeeDepartmentCollectionViaEmployee____", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CollectionClasses.EmployeeDepartmentCollection(), relationToTraverse, CInt(EntityType.AccountEntity), CInt(EntityType.EmployeeDepartmentEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeDepartmentCollectionViaEmployee____"), "EmployeeDepartmentCollectionViaEmployee____", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		Public Shared ReadOnly Property PrefetchPathEmployeeJobTitleCollectionViaEmployee_() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 			Get
 				Dim relationToTraverse As IEntityRelation = Relations.EmployeeEntityUsingStrLeaveAllowanceAccountId
 				relationToTraverse.SetAliases(String.Empty, "Employee_")
-				Return New PrefetchPathElement(New CollectionClasses.EmployeeJobTitleCollection(), relationToTraverse, 0, 52, 0, Nothing, Nothing, GetRelationsForField("EmployeeJobTitleCollectionViaEmployee_"), "EmployeeJobTitleCollectionViaEmployee_", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CollectionClasses.EmployeeJobTitleCollection(), relationToTraverse, CInt(EntityType.AccountEntity), CInt(EntityType.EmployeeJobTitleEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeJobTitleCollectionViaEmployee_"), "EmployeeJobTitleCollectionViaEmployee_", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		Public Shared ReadOnly Property PrefetchPathEmployeeJobTitleCollectionViaEmployee() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 			Get
 				Dim relationToTraverse As IEntityRelation = Relations.EmployeeEntityUsingStrIndemnityAllowanceAccountId
 				relationToTraverse.SetAliases(String.Empty, "Employee_")
-				Return New PrefetchPathElement(New CollectionClasses.EmployeeJobTitleCollection(), relationToTraverse, 0, 52, 0, Nothing, Nothing, GetRelationsForField("EmployeeJobTitleCollectionViaEmployee"), "EmployeeJobTitleCollectionViaEmployee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CollectionClasses.EmployeeJobTitleCollection(), relationToTraverse, CInt(EntityType.AccountEntity), CInt(EntityType.EmployeeJobTitleEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeJobTitleCollectionViaEmployee"), "EmployeeJobTitleCollectionViaEmployee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		Public Shared ReadOnly Property PrefetchPathEmployeeJobTitleCollectionViaEmployee__() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 			Get
 				Dim relationToTraverse As IEntityRelation = Relations.EmployeeEntityUsingStrLoanAccountId
 				relationToTraverse.SetAliases(String.Empty, "Employee_")
-				Return New PrefetchPathElement(New CollectionClasses.EmployeeJobTitleCollection(), relationToTraverse, 0, 52, 0, Nothing, Nothing, GetRelationsForField("EmployeeJobTitleCollectionViaEmployee__"), "EmployeeJobTitleCollectionViaEmployee__", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CollectionClasses.EmployeeJobTitleCollection(), relationToTraverse, CInt(EntityType.AccountEntity), CInt(EntityType.EmployeeJobTitleEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeJobTitleCollectionViaEmployee__"), "EmployeeJobTitleCollectionViaEmployee__", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		Public Shared ReadOnly Property PrefetchPathEmployeeJobTitleCollectionViaEmployee____() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 			Get
 				Dim relationToTraverse As IEntityRelation = Relations.EmployeeEntityUsingStrSocialSecurityAccountId
 				relationToTraverse.SetAliases(String.Empty, "Employee_")
-				Return New PrefetchPathElement(New CollectionClasses.EmployeeJobTitleCollection(), relationToTraverse, 0, 52, 0, Nothing, Nothing, GetRelationsForField("EmployeeJobTitleCollectionViaEmployee____"), "EmployeeJobTitleCollectionViaEmployee____", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CollectionClasses.EmployeeJobTitleCollection(), relationToTraverse, CInt(EntityType.AccountEntity), CInt(EntityType.EmployeeJobTitleEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeJobTitleCollectionViaEmployee____"), "EmployeeJobTitleCollectionViaEmployee____", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		Public Shared ReadOnly Property PrefetchPathEmployeeJobTitleCollectionViaEmployee___() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 			Get
 				Dim relationToTraverse As IEntityRelation = Relations.EmployeeEntityUsingStrSalaryAccountId
 				relationToTraverse.SetAliases(String.Empty, "Employee_")
-				Return New PrefetchPathElement(New CollectionClasses.EmployeeJobTitleCollection(), relationToTraverse, 0, 52, 0, Nothing, Nothing, GetRelationsForField("EmployeeJobTitleCollectionViaEmployee___"), "EmployeeJobTitleCollectionViaEmployee___", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CollectionClasses.EmployeeJobTitleCollection(), relationToTraverse, CInt(EntityType.AccountEntity), CInt(EntityType.EmployeeJobTitleEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeJobTitleCollectionViaEmployee___"), "EmployeeJobTitleCollectionViaEmployee___", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		Public Shared ReadOnly Property PrefetchPathEmployeeNationalityCollectionViaEmployee() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 			Get
 				Dim relationToTraverse As IEntityRelation = Relations.EmployeeEntityUsingStrIndemnityAllowanceAccountId
 				relationToTraverse.SetAliases(String.Empty, "Employee_")
-				Return New PrefetchPathElement(New CollectionClasses.EmployeeNationalityCollection(), relationToTraverse, 0, 53, 0, Nothing, Nothing, GetRelationsForField("EmployeeNationalityCollectionViaEmployee"), "EmployeeNationalityCollectionViaEmployee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CollectionClasses.EmployeeNationalityCollection(), relationToTraverse, CInt(EntityType.AccountEntity), CInt(EntityType.EmployeeNationalityEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeNationalityCollectionViaEmployee"), "EmployeeNationalityCollectionViaEmployee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		Public Shared ReadOnly Property PrefetchPathEmployeeNationalityCollectionViaEmployee_() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 			Get
 				Dim relationToTraverse As IEntityRelation = Relations.EmployeeEntityUsingStrLeaveAllowanceAccountId
 				relationToTraverse.SetAliases(String.Empty, "Employee_")
-				Return New PrefetchPathElement(New CollectionClasses.EmployeeNationalityCollection(), relationToTraverse, 0, 53, 0, Nothing, Nothing, GetRelationsForField("EmployeeNationalityCollectionViaEmployee_"), "EmployeeNationalityCollectionViaEmployee_", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CollectionClasses.EmployeeNationalityCollection(), relationToTraverse, CInt(EntityType.AccountEntity), CInt(EntityType.EmployeeNationalityEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeNationalityCollectionViaEmployee_"), "EmployeeNationalityCollectionViaEmployee_", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		Public Shared ReadOnly Property PrefetchPathEmployeeNationalityCollectionViaEmployee__() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 			Get
 				Dim relationToTraverse As IEntityRelation = Relations.EmployeeEntityUsingStrLoanAccountId
 				relationToTraverse.SetAliases(String.Empty, "Employee_")
-				Return New PrefetchPathElement(New CollectionClasses.EmployeeNationalityCollection(), relationToTraverse, 0, 53, 0, Nothing, Nothing, GetRelationsForField("EmployeeNationalityCollectionViaEmployee__"), "EmployeeNationalityCollectionViaEmployee__", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CollectionClasses.EmployeeNationalityCollection(), relationToTraverse, CInt(EntityType.AccountEntity), CInt(EntityType.EmployeeNationalityEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeNationalityCollectionViaEmployee__"), "EmployeeNationalityCollectionViaEmployee__", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		Public Shared ReadOnly Property PrefetchPathEmployeeNationalityCollectionViaEmployee____() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 			Get
 				Dim relationToTraverse As IEntityRelation = Relations.EmployeeEntityUsingStrSocialSecurityAccountId
 				relationToTraverse.SetAliases(String.Empty, "Employee_")
-				Return New PrefetchPathElement(New CollectionClasses.EmployeeNationalityCollection(), relationToTraverse, 0, 53, 0, Nothing, Nothing, GetRelationsForField("EmployeeNationalityCollectionViaEmployee____"), "EmployeeNationalityCollectionViaEmployee____", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CollectionClasses.EmployeeNationalityCollection(), relationToTraverse, CInt(EntityType.AccountEntity), CInt(EntityType.EmployeeNationalityEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeNationalityCollectionViaEmployee____"), "EmployeeNationalityCollectionViaEmployee____", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		Public Shared ReadOnly Property PrefetchPathEmployeeNationalityCollectionViaEmployee___() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 			Get
 				Dim relationToTraverse As IEntityRelation = Relations.EmployeeEntityUsingStrSalaryAccountId
 				relationToTraverse.SetAliases(String.Empty, "Employee_")
-				Return New PrefetchPathElement(New CollectionClasses.EmployeeNationalityCollection(), relationToTraverse, 0, 53, 0, Nothing, Nothing, GetRelationsForField("EmployeeNationalityCollectionViaEmployee___"), "EmployeeNationalityCollectionViaEmployee___", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CollectionClasses.EmployeeNationalityCollection(), relationToTraverse, CInt(EntityType.AccountEntity), CInt(EntityType.EmployeeNationalityEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeNationalityCollectionViaEmployee___"), "EmployeeNationalityCollectionViaEmployee___", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		Public Shared ReadOnly Property PrefetchPathJournalCollectionViaJournalDetail() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 			Get
 				Dim relationToTraverse As IEntityRelation = Relations.JournalDetailEntityUsingStrAccountId
 				relationToTraverse.SetAliases(String.Empty, "JournalDetail_")
-				Return New PrefetchPathElement(New CollectionClasses.JournalCollection(), relationToTraverse, 0, 66, 0, Nothing, Nothing, GetRelationsForField("JournalCollectionViaJournalDetail"), "JournalCollectionViaJournalDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CollectionClasses.JournalCollection(), relationToTraverse, CInt(EntityType.AccountEntity), CInt(EntityType.JournalEntity), 0, Nothing, Nothing, GetRelationsForField("JournalCollectionViaJournalDetail"), "JournalCollectionViaJournalDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		Public Shared ReadOnly Property PrefetchPathPaymentVoucherCollectionViaPaymentVoucherDetail() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 			Get
 				Dim relationToTraverse As IEntityRelation = Relations.PaymentVoucherDetailEntityUsingStrAccountId
 				relationToTraverse.SetAliases(String.Empty, "PaymentVoucherDetail_")
-				Return New PrefetchPathElement(New CollectionClasses.PaymentVoucherCollection(), relationToTraverse, 0, 79, 0, Nothing, Nothing, GetRelationsForField("PaymentVoucherCollectionViaPaymentVoucherDetail"), "PaymentVoucherCollectionViaPaymentVoucherDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CollectionClasses.PaymentVoucherCollection(), relationToTraverse, CInt(EntityType.AccountEntity), CInt(EntityType.PaymentVoucherEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentVoucherCollectionViaPaymentVoucherDetail"), "PaymentVoucherCollectionViaPaymentVoucherDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		Public Shared ReadOnly Property PrefetchPathReceiptVoucherCollectionViaReceiptVoucherDetail() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 			Get
 				Dim relationToTraverse As IEntityRelation = Relations.ReceiptVoucherDetailEntityUsingStrAccountId
 				relationToTraverse.SetAliases(String.Empty, "ReceiptVoucherDetail_")
-				Return New PrefetchPathElement(New CollectionClasses.ReceiptVoucherCollection(), relationToTraverse, 0, 92, 0, Nothing, Nothing, GetRelationsForField("ReceiptVoucherCollectionViaReceiptVoucherDetail"), "ReceiptVoucherCollectionViaReceiptVoucherDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CollectionClasses.ReceiptVoucherCollection(), relationToTraverse, CInt(EntityType.AccountEntity), CInt(EntityType.ReceiptVoucherEntity), 0, Nothing, Nothing, GetRelationsForField("ReceiptVoucherCollectionViaReceiptVoucherDetail"), "ReceiptVoucherCollectionViaReceiptVoucherDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		Public Shared ReadOnly Property PrefetchPathFinalAccount() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
@@ -199,7 +200,7 @@ Namespace EntityClasses
 				' set and no extra relations are passed. It uses the first relation
 				' GetRelationsForField returns for "FinalAccount" and relies on that list holding
 				' at least one entry.
-				Return New PrefetchPathElement(New CollectionClasses.FinalAccountCollection(), CType(GetRelationsForField("FinalAccount")(0), IEntityRelation), 0, 59, 0, Nothing, Nothing, Nothing, "FinalAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New CollectionClasses.FinalAccountCollection(), CType(GetRelationsForField("FinalAccount")(0), IEntityRelation), CInt(EntityType.AccountEntity), CInt(EntityType.FinalAccountEntity), 0, Nothing, Nothing, Nothing, "FinalAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 

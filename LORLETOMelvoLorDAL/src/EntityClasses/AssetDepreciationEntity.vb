@@ -645,7 +645,7 @@ Namespace EntityClasses
 			Get
 				' GetRelationsForField("Asset") returns exactly one relation, so index 0 is that
 				' relation.
-				Return New PrefetchPathElement(CType(New AssetCollection(), IEntityCollection), CType(GetRelationsForField("Asset")(0), IEntityRelation), 3, 2, 0, Nothing, Nothing, Nothing, "Asset", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(CType(New AssetCollection(), IEntityCollection), CType(GetRelationsForField("Asset")(0), IEntityRelation), CInt(EntityType.AssetDepreciationEntity), CInt(EntityType.AssetEntity), 0, Nothing, Nothing, Nothing, "Asset", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -961,7 +961,7 @@ Namespace EntityClasses
 		<XmlIgnoreAttribute(), Browsable(False)> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				Return 3
+				Return CInt(EntityType.AssetDepreciationEntity)
 			End Get
 		End Property
 #End Region

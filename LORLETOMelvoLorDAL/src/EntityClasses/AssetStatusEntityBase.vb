@@ -837,7 +837,7 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathAsset() As IPrefetchPathElement
 			Get
 				' Index 0 picks the single relation that GetRelationsForField adds for "Asset".
-				return new PrefetchPathElement(new LORLETO.MelvoLor.DAL.CollectionClasses.AssetCollection(), DirectCast(GetRelationsForField("Asset")(0), IEntityRelation), 6, 2, 0, Nothing, Nothing, Nothing, "Asset", RelationType.OneToMany)
+				return new PrefetchPathElement(new LORLETO.MelvoLor.DAL.CollectionClasses.AssetCollection(), DirectCast(GetRelationsForField("Asset")(0), IEntityRelation), CInt(EntityType.AssetStatusEntity), CInt(EntityType.AssetEntity), 0, Nothing, Nothing, Nothing, "Asset", RelationType.OneToMany)
 			End Get
 		End Property
 
@@ -849,7 +849,7 @@ Namespace EntityClasses
 				' alias must match the one GetRelationsForField("AssetTypeCollectionViaAsset")
 				' uses for Asset, because those relations are passed to the path element below.
 				relationObject.SetAliases(string.Empty,"Asset_")
-				Return new PrefetchPathElement(new LORLETO.MelvoLor.DAL.CollectionClasses.AssetTypeCollection(), relationObject, 6, 7, 0, Nothing, Nothing, GetRelationsForField("AssetTypeCollectionViaAsset"), "AssetTypeCollectionViaAsset", RelationType.ManyToMany)
+				Return new PrefetchPathElement(new LORLETO.MelvoLor.DAL.CollectionClasses.AssetTypeCollection(), relationObject, CInt(EntityType.AssetStatusEntity), CInt(EntityType.AssetTypeEntity), 0, Nothing, Nothing, GetRelationsForField("AssetTypeCollectionViaAsset"), "AssetTypeCollectionViaAsset", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -860,7 +860,7 @@ Namespace EntityClasses
 				' The Asset side's alias must match "Asset_" in
 				' GetRelationsForField("LocationCollectionViaAsset").
 				relationObject.SetAliases(string.Empty,"Asset_")
-				Return new PrefetchPathElement(new LORLETO.MelvoLor.DAL.CollectionClasses.LocationCollection(), relationObject, 6, 68, 0, Nothing, Nothing, GetRelationsForField("LocationCollectionViaAsset"), "LocationCollectionViaAsset", RelationType.ManyToMany)
+				Return new PrefetchPathElement(new LORLETO.MelvoLor.DAL.CollectionClasses.LocationCollection(), relationObject, CInt(EntityType.AssetStatusEntity), CInt(EntityType.LocationEntity), 0, Nothing, Nothing, GetRelationsForField("LocationCollectionViaAsset"), "LocationCollectionViaAsset", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -871,7 +871,7 @@ Namespace EntityClasses
 				' The Asset side's alias must match "Asset_" in
 				' GetRelationsForField("ManufacturerCollectionViaAsset").
 				relationObject.SetAliases(string.Empty,"Asset_")
-				Return new PrefetchPathElement(new LORLETO.MelvoLor.DAL.CollectionClasses.ManufacturerCollection(), relationObject, 6, 70, 0, Nothing, Nothing, GetRelationsForField("ManufacturerCollectionViaAsset"), "ManufacturerCollectionViaAsset", RelationType.ManyToMany)
+				Return new PrefetchPathElement(new LORLETO.MelvoLor.DAL.CollectionClasses.ManufacturerCollection(), relationObject, CInt(EntityType.AssetStatusEntity), CInt(EntityType.ManufacturerEntity), 0, Nothing, Nothing, GetRelationsForField("ManufacturerCollectionViaAsset"), "ManufacturerCollectionViaAsset", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -882,7 +882,7 @@ Namespace EntityClasses
 				' The Asset side's alias must match "Asset_" in
 				' GetRelationsForField("VendorCollectionViaAsset").
 				relationObject.SetAliases(string.Empty,"Asset_")
-				Return new PrefetchPathElement(new LORLETO.MelvoLor.DAL.CollectionClasses.VendorCollection(), relationObject, 6, 115, 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaAsset"), "VendorCollectionViaAsset", RelationType.ManyToMany)
+				Return new PrefetchPathElement(new LORLETO.MelvoLor.DAL.CollectionClasses.VendorCollection(), relationObject, CInt(EntityType.AssetStatusEntity), CInt(EntityType.VendorEntity), 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaAsset"), "VendorCollectionViaAsset", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -1144,7 +1144,7 @@ Namespace EntityClasses
 		<Browsable(False)> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				Return CInt(6)
+				Return CInt(EntityType.AssetStatusEntity)
 			End Get
 		End Property
 #End Region

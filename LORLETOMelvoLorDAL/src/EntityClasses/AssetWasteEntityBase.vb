@@ -841,7 +841,7 @@ Namespace EntityClasses
 		''' path was specified</remarks>
 		Public Shared ReadOnly Property PrefetchPathAssetWasteDetail() As IPrefetchPathElement			
 			Get			
-				Return New PrefetchPathElement(New AssetWasteDetailCollection(), GetRelationsForField("AssetWasteDetail")(0), CInt(EntityType.AssetWasteEntity), 9, 0, Nothing, Nothing, Nothing, "AssetWasteDetail", RelationType.OneToMany)
+				Return New PrefetchPathElement(New AssetWasteDetailCollection(), GetRelationsForField("AssetWasteDetail")(0), CInt(EntityType.AssetWasteEntity), CInt(EntityType.AssetWasteDetailEntity), 0, Nothing, Nothing, Nothing, "AssetWasteDetail", RelationType.OneToMany)
 			End Get
 		End Property
 
@@ -855,7 +855,7 @@ Namespace EntityClasses
 				' The aliases match "AssetWasteDetail_" used in GetRelationsForField for this
 				' path.
 				relation.SetAliases(String.Empty, "AssetWasteDetail_")
-				Return New PrefetchPathElement(New AssetCollection(), relation, CInt(EntityType.AssetWasteEntity), 2, 0, Nothing, Nothing, GetRelationsForField("AssetCollectionViaAssetWasteDetail"), "AssetCollectionViaAssetWasteDetail", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New AssetCollection(), relation, CInt(EntityType.AssetWasteEntity), CInt(EntityType.AssetEntity), 0, Nothing, Nothing, GetRelationsForField("AssetCollectionViaAssetWasteDetail"), "AssetCollectionViaAssetWasteDetail", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -866,7 +866,7 @@ Namespace EntityClasses
 		''' path was specified.</remarks>
 		Public Shared ReadOnly Property PrefetchPathWarehouse() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New WarehouseCollection(), GetRelationsForField("Warehouse")(0), CInt(EntityType.AssetWasteEntity), 120, 0, Nothing, Nothing, Nothing, "Warehouse", RelationType.ManyToOne)
+				Return New PrefetchPathElement(New WarehouseCollection(), GetRelationsForField("Warehouse")(0), CInt(EntityType.AssetWasteEntity), CInt(EntityType.WarehouseEntity), 0, Nothing, Nothing, Nothing, "Warehouse", RelationType.ManyToOne)
 			End Get
 		End Property
 

@@ -615,7 +615,7 @@ Namespace EntityClasses
 		<Browsable(False), XmlIgnore()> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				Return 10
+				Return CInt(EntityType.AttachmentEntity)
 			End Get
 		End Property
 

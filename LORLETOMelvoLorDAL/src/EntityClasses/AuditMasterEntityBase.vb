@@ -742,7 +742,7 @@ Namespace EntityClasses
             Get
                 ' Index (0) takes the single relation that GetRelationsForField adds for
                 ' "AuditDetail". Any other name would give an empty collection and fail here.
-                Return New PrefetchPathElement(New AuditDetailCollection(), CType(GetRelationsForField("AuditDetail")(0), IEntityRelation), 12, 11, 0, Nothing, Nothing, Nothing, "AuditDetail", RelationType.OneToMany)
+                Return New PrefetchPathElement(New AuditDetailCollection(), CType(GetRelationsForField("AuditDetail")(0), IEntityRelation), CInt(EntityType.AuditMasterEntity), CInt(EntityType.AuditDetailEntity), 0, Nothing, Nothing, Nothing, "AuditDetail", RelationType.OneToMany)
             End Get
         End Property
 

@@ -515,7 +515,7 @@ Namespace EntityClasses
 		<Browsable(False), XmlIgnore> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				Return 13
+				Return CInt(EntityType.AuditTypeEntity)
 			End Get
 		End Property
 

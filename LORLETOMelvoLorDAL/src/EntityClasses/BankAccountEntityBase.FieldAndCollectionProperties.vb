@@ -24,11 +24,11 @@ Namespace EntityClasses
 				' so PrefetchPathPaymentTypeCollectionViaEmployeePaymentVoucher joins through it
 				' in the same way.
 				relationEmployeePaymentVoucher.SetAliases(String.Empty, "EmployeePaymentVoucher_")
-				' The first two numbers are the entity type codes of this entity and of the
-				' entities to fetch. Every path here starts from 15. The 0 item limit places no
-				' cap on how many related rows are loaded. The GetRelationsForField argument and
-				' the property name are the same text, so a rename must change both.
-				Return New PrefetchPathElement(New EmployeePurposeCollection(), relationEmployeePaymentVoucher, 15, 55, 0, Nothing, Nothing, GetRelationsForField("EmployeePurposeCollectionViaEmployeePaymentVoucher"), "EmployeePurposeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' The two EntityType arguments are the entity types of this entity and of the
+				' entities to fetch. Every path here starts from BankAccountEntity. The 0 item limit
+				' places no cap on how many related rows are loaded. The GetRelationsForField
+				' argument and the property name are the same text, so a rename must change both.
+				Return New PrefetchPathElement(New EmployeePurposeCollection(), relationEmployeePaymentVoucher, CInt(EntityType.BankAccountEntity), CInt(EntityType.EmployeePurposeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeePurposeCollectionViaEmployeePaymentVoucher"), "EmployeePurposeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -39,8 +39,8 @@ Namespace EntityClasses
 				Dim relationEmployeeSalaryDetail As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingStrBankAccountId
 				relationEmployeeSalaryDetail.SetAliases(String.Empty, "EmployeeSalaryDetail_")
 				' This follows the EmployeePurpose path but fills an EmployeeSalaryCollection, so
-				' its target type code is 57 rather than 55.
-				Return New PrefetchPathElement(New EmployeeSalaryCollection(), relationEmployeeSalaryDetail, 15, 57, 0, Nothing, Nothing, GetRelationsForField("EmployeeSalaryCollectionViaEmployeeSalaryDetail"), "EmployeeSalaryCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' its target type is EmployeeSalaryEntity rather than EmployeePurposeEntity.
+				Return New PrefetchPathElement(New EmployeeSalaryCollection(), relationEmployeeSalaryDetail, CInt(EntityType.BankAccountEntity), CInt(EntityType.EmployeeSalaryEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeSalaryCollectionViaEmployeeSalaryDetail"), "EmployeeSalaryCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -51,9 +51,9 @@ Namespace EntityClasses
 				Dim relationMiscellaneousPayment As IEntityRelation = Relations.MiscellaneousPaymentEntityUsingStrBankAccountId
 				relationMiscellaneousPayment.SetAliases(String.Empty, "MiscellaneousPayment_")
 				' Payee is reached through two different intermediate entities, both with type
-				' code 77. Only the alias and the property name separate this path from
+				' PayeeEntity. Only the alias and the property name separate this path from
 				' PrefetchPathPayeeCollectionViaWithdrawal.
-				Return New PrefetchPathElement(New PayeeCollection(), relationMiscellaneousPayment, 15, 77, 0, Nothing, Nothing, GetRelationsForField("PayeeCollectionViaMiscellaneousPayment"), "PayeeCollectionViaMiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PayeeCollection(), relationMiscellaneousPayment, CInt(EntityType.BankAccountEntity), CInt(EntityType.PayeeEntity), 0, Nothing, Nothing, GetRelationsForField("PayeeCollectionViaMiscellaneousPayment"), "PayeeCollectionViaMiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -66,7 +66,7 @@ Namespace EntityClasses
 				' This uses the same Withdrawal alias as
 				' PrefetchPathPaymentTypeCollectionViaWithdrawal. Reusing either path in one query
 				' therefore joins Withdrawal under the same name.
-				Return New PrefetchPathElement(New PayeeCollection(), relationWithdrawal, 15, 77, 0, Nothing, Nothing, GetRelationsForField("PayeeCollectionViaWithdrawal"), "PayeeCollectionViaWithdrawal", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PayeeCollection(), relationWithdrawal, CInt(EntityType.BankAccountEntity), CInt(EntityType.PayeeEntity), 0, Nothing, Nothing, GetRelationsForField("PayeeCollectionViaWithdrawal"), "PayeeCollectionViaWithdrawal", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -76,10 +76,10 @@ Namespace EntityClasses
 			Get
 				Dim relationCustomerPaymentVoucher As IEntityRelation = Relations.CustomerPaymentVoucherEntityUsingStrBankAccountId
 				relationCustomerPaymentVoucher.SetAliases(String.Empty, "CustomerPaymentVoucher_")
-				' Seven PaymentType paths share target type code 78 and differ only by the
+				' Seven PaymentType paths share target type PaymentTypeEntity and differ only by the
 				' intermediate voucher or payment entity. Pick the path whose intermediate matches
 				' the rows that should decide which payment types are loaded.
-				Return New PrefetchPathElement(New PaymentTypeCollection(), relationCustomerPaymentVoucher, 15, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaCustomerPaymentVoucher"), "PaymentTypeCollectionViaCustomerPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PaymentTypeCollection(), relationCustomerPaymentVoucher, CInt(EntityType.BankAccountEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaCustomerPaymentVoucher"), "PaymentTypeCollectionViaCustomerPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -90,8 +90,8 @@ Namespace EntityClasses
 				Dim relationWithdrawal As IEntityRelation = Relations.WithdrawalEntityUsingStrBankAccountId
 				relationWithdrawal.SetAliases(String.Empty, "Withdrawal_")
 				' This is the second path through Withdrawal. The relation and alias match the
-				' Payee path exactly; only the target collection and code differ.
-				Return New PrefetchPathElement(New PaymentTypeCollection(), relationWithdrawal, 15, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaWithdrawal"), "PaymentTypeCollectionViaWithdrawal", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' Payee path exactly; only the target collection and entity type differ.
+				Return New PrefetchPathElement(New PaymentTypeCollection(), relationWithdrawal, CInt(EntityType.BankAccountEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaWithdrawal"), "PaymentTypeCollectionViaWithdrawal", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -101,7 +101,7 @@ Namespace EntityClasses
 			Get
 				Dim relationVendorReceiptVoucher As IEntityRelation = Relations.VendorReceiptVoucherEntityUsingStrBankAccountId
 				relationVendorReceiptVoucher.SetAliases(String.Empty, "VendorReceiptVoucher_")
-				Return New PrefetchPathElement(New PaymentTypeCollection(), relationVendorReceiptVoucher, 15, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaVendorReceiptVoucher"), "PaymentTypeCollectionViaVendorReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PaymentTypeCollection(), relationVendorReceiptVoucher, CInt(EntityType.BankAccountEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaVendorReceiptVoucher"), "PaymentTypeCollectionViaVendorReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -111,7 +111,7 @@ Namespace EntityClasses
 			Get
 				Dim relationMiscellaneousPayment As IEntityRelation = Relations.MiscellaneousPaymentEntityUsingStrBankAccountId
 				relationMiscellaneousPayment.SetAliases(String.Empty, "MiscellaneousPayment_")
-				Return New PrefetchPathElement(New PaymentTypeCollection(), relationMiscellaneousPayment, 15, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaMiscellaneousPayment"), "PaymentTypeCollectionViaMiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PaymentTypeCollection(), relationMiscellaneousPayment, CInt(EntityType.BankAccountEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaMiscellaneousPayment"), "PaymentTypeCollectionViaMiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -121,7 +121,7 @@ Namespace EntityClasses
 			Get
 				Dim relationEmployeePaymentVoucher As IEntityRelation = Relations.EmployeePaymentVoucherEntityUsingStrBankAccountId
 				relationEmployeePaymentVoucher.SetAliases(String.Empty, "EmployeePaymentVoucher_")
-				Return New PrefetchPathElement(New PaymentTypeCollection(), relationEmployeePaymentVoucher, 15, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeePaymentVoucher"), "PaymentTypeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PaymentTypeCollection(), relationEmployeePaymentVoucher, CInt(EntityType.BankAccountEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeePaymentVoucher"), "PaymentTypeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -131,7 +131,7 @@ Namespace EntityClasses
 			Get
 				Dim relationEmployeeSalaryDetail As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingStrBankAccountId
 				relationEmployeeSalaryDetail.SetAliases(String.Empty, "EmployeeSalaryDetail_")
-				Return New PrefetchPathElement(New PaymentTypeCollection(), relationEmployeeSalaryDetail, 15, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeeSalaryDetail"), "PaymentTypeCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PaymentTypeCollection(), relationEmployeeSalaryDetail, CInt(EntityType.BankAccountEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeeSalaryDetail"), "PaymentTypeCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -141,7 +141,7 @@ Namespace EntityClasses
 			Get
 				Dim relationMiscellaneousRevenue As IEntityRelation = Relations.MiscellaneousRevenueEntityUsingStrBankAccountId
 				relationMiscellaneousRevenue.SetAliases(String.Empty, "MiscellaneousRevenue_")
-				Return New PrefetchPathElement(New PaymentTypeCollection(), relationMiscellaneousRevenue, 15, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaMiscellaneousRevenue"), "PaymentTypeCollectionViaMiscellaneousRevenue", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PaymentTypeCollection(), relationMiscellaneousRevenue, CInt(EntityType.BankAccountEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaMiscellaneousRevenue"), "PaymentTypeCollectionViaMiscellaneousRevenue", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -151,7 +151,7 @@ Namespace EntityClasses
 			Get
 				Dim relationVendorPaymentVoucher As IEntityRelation = Relations.VendorPaymentVoucherEntityUsingStrBankAccountId
 				relationVendorPaymentVoucher.SetAliases(String.Empty, "VendorPaymentVoucher_")
-				Return New PrefetchPathElement(New PaymentTypeCollection(), relationVendorPaymentVoucher, 15, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaVendorPaymentVoucher"), "PaymentTypeCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PaymentTypeCollection(), relationVendorPaymentVoucher, CInt(EntityType.BankAccountEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaVendorPaymentVoucher"), "PaymentTypeCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -161,7 +161,7 @@ Namespace EntityClasses
 			Get
 				Dim relationEmployeeReceiptVoucher As IEntityRelation = Relations.EmployeeReceiptVoucherEntityUsingStrBankAccountId
 				relationEmployeeReceiptVoucher.SetAliases(String.Empty, "EmployeeReceiptVoucher_")
-				Return New PrefetchPathElement(New PaymentTypeCollection(), relationEmployeeReceiptVoucher, 15, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeeReceiptVoucher"), "PaymentTypeCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PaymentTypeCollection(), relationEmployeeReceiptVoucher, CInt(EntityType.BankAccountEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeeReceiptVoucher"), "PaymentTypeCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -171,7 +171,7 @@ Namespace EntityClasses
 			Get
 				Dim relationCustomerReceiptVoucher As IEntityRelation = Relations.CustomerReceiptVoucherEntityUsingStrBankAccountId
 				relationCustomerReceiptVoucher.SetAliases(String.Empty, "CustomerReceiptVoucher_")
-				Return New PrefetchPathElement(New PaymentTypeCollection(), relationCustomerReceiptVoucher, 15, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaCustomerReceiptVoucher"), "PaymentTypeCollectionViaCustomerReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PaymentTypeCollection(), relationCustomerReceiptVoucher, CInt(EntityType.BankAccountEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaCustomerReceiptVoucher"), "PaymentTypeCollectionViaCustomerReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -181,9 +181,9 @@ Namespace EntityClasses
 			Get
 				Dim relationVendorPaymentVoucher As IEntityRelation = Relations.VendorPaymentVoucherEntityUsingStrBankAccountId
 				relationVendorPaymentVoucher.SetAliases(String.Empty, "VendorPaymentVoucher_")
-				' Both Vendor paths fill a VendorCollection with target type code 115. One goes
+				' Both Vendor paths fill a VendorCollection with target type VendorEntity. One goes
 				' through payment vouchers and the other through receipt vouchers.
-				Return New PrefetchPathElement(New VendorCollection(), relationVendorPaymentVoucher, 15, 115, 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaVendorPaymentVoucher"), "VendorCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New VendorCollection(), relationVendorPaymentVoucher, CInt(EntityType.BankAccountEntity), CInt(EntityType.VendorEntity), 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaVendorPaymentVoucher"), "VendorCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -193,7 +193,7 @@ Namespace EntityClasses
 			Get
 				Dim relationVendorReceiptVoucher As IEntityRelation = Relations.VendorReceiptVoucherEntityUsingStrBankAccountId
 				relationVendorReceiptVoucher.SetAliases(String.Empty, "VendorReceiptVoucher_")
-				Return New PrefetchPathElement(New VendorCollection(), relationVendorReceiptVoucher, 15, 115, 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaVendorReceiptVoucher"), "VendorCollectionViaVendorReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New VendorCollection(), relationVendorReceiptVoucher, CInt(EntityType.BankAccountEntity), CInt(EntityType.VendorEntity), 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaVendorReceiptVoucher"), "VendorCollectionViaVendorReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -204,8 +204,8 @@ Namespace EntityClasses
 				' This is a direct relation, so it takes only the first entry of the field's
 				' relation set and passes Nothing for the extra relations. No intermediate entity
 				' lies between. Indexing with (0) requires the field to resolve to at least one
-				' relation. The target type code here is 0.
-				Return New PrefetchPathElement(New AccountCollection(), CType(GetRelationsForField("Account")(0), IEntityRelation), 15, 0, 0, Nothing, Nothing, Nothing, "Account", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				' relation. The target type here is AccountEntity.
+				Return New PrefetchPathElement(New AccountCollection(), CType(GetRelationsForField("Account")(0), IEntityRelation), CInt(EntityType.BankAccountEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, Nothing, "Account", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -213,8 +213,8 @@ Namespace EntityClasses
 		''' <returns>IPrefetchPathElement instance which contains all required information to prefetch the related entities for the BankAccount instance.</returns>
 		Public Shared ReadOnly Property PrefetchPathBank() As IPrefetchPathElement
 			Get
-				' This follows the Account path, but the target type code for Bank is 14.
-				Return New PrefetchPathElement(New BankCollection(), CType(GetRelationsForField("Bank")(0), IEntityRelation), 15, 14, 0, Nothing, Nothing, Nothing, "Bank", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				' This follows the Account path, but the target type for Bank is BankEntity.
+				Return New PrefetchPathElement(New BankCollection(), CType(GetRelationsForField("Bank")(0), IEntityRelation), CInt(EntityType.BankAccountEntity), CInt(EntityType.BankEntity), 0, Nothing, Nothing, Nothing, "Bank", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 

@@ -517,7 +517,7 @@ Namespace EntityClasses
 			Get
  			   ' This number is the entity type value the runtime uses for this entity. Changing
  			   ' it here alone breaks the match with wherever that value is used.
- 			   Return 15
+ 			   Return CInt(EntityType.BankAccountEntity)
 			End Get
 		End Property
 		

@@ -197,8 +197,8 @@ Namespace EntityClasses
                 ' for a direct one-to-many link.
                 Return New PrefetchPathElement(New AccountChequeCollection(), _
                                                CType(GetRelationsForField("AccountCheque")(0), IEntityRelation), _
-                                               15, _
-                                               1, 0, _
+                                               CInt(EntityType.BankAccountEntity), _
+                                               CInt(EntityType.AccountChequeEntity), 0, _
                                                Nothing, Nothing, Nothing, "AccountCheque", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
             End Get
         End Property
@@ -208,8 +208,8 @@ Namespace EntityClasses
                 ' collection, and the property name must match the collection property it fills.
                 Return New PrefetchPathElement(New BankDepositCollection(), _
                                                CType(GetRelationsForField("BankDeposit")(0), IEntityRelation), _
-                                               15, _
-                                               16, 0, _
+                                               CInt(EntityType.BankAccountEntity), _
+                                               CInt(EntityType.BankDepositEntity), 0, _
                                                Nothing, Nothing, Nothing, "BankDeposit", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
             End Get
         End Property
@@ -218,8 +218,8 @@ Namespace EntityClasses
                 ' One-to-many with no limit, sorter or filter, like the paths above.
                 Return New PrefetchPathElement(New BankDepositCashCollection(), _
                                                CType(GetRelationsForField("BankDepositCash")(0), IEntityRelation), _
-                                               15, _
-                                               17, 0, _
+                                               CInt(EntityType.BankAccountEntity), _
+                                               CInt(EntityType.BankDepositCashEntity), 0, _
                                                Nothing, Nothing, Nothing, "BankDepositCash", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
             End Get
         End Property
@@ -227,8 +227,8 @@ Namespace EntityClasses
             Get
                 Return New PrefetchPathElement(New CustomerPaymentVoucherCollection(), _
                                                CType(GetRelationsForField("CustomerPaymentVoucher")(0), IEntityRelation), _
-                                               15, _
-                                               34, 0, _
+                                               CInt(EntityType.BankAccountEntity), _
+                                               CInt(EntityType.CustomerPaymentVoucherEntity), 0, _
                                                Nothing, Nothing, Nothing, "CustomerPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
             End Get
         End Property
@@ -236,8 +236,8 @@ Namespace EntityClasses
             Get
                 Return New PrefetchPathElement(New CustomerReceiptVoucherCollection(), _
                                                CType(GetRelationsForField("CustomerReceiptVoucher")(0), IEntityRelation), _
-                                               15, _
-                                               37, 0, _
+                                               CInt(EntityType.BankAccountEntity), _
+                                               CInt(EntityType.CustomerReceiptVoucherEntity), 0, _
                                                Nothing, Nothing, Nothing, "CustomerReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
             End Get
         End Property
@@ -245,8 +245,8 @@ Namespace EntityClasses
             Get
                 Return New PrefetchPathElement(New EmployeePaymentVoucherCollection(), _
                                                CType(GetRelationsForField("EmployeePaymentVoucher")(0), IEntityRelation), _
-                                               15, _
-                                               54, 0, _
+                                               CInt(EntityType.BankAccountEntity), _
+                                               CInt(EntityType.EmployeePaymentVoucherEntity), 0, _
                                                Nothing, Nothing, Nothing, "EmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
             End Get
         End Property
@@ -254,8 +254,8 @@ Namespace EntityClasses
             Get
                 Return New PrefetchPathElement(New EmployeeReceiptVoucherCollection(), _
                                                CType(GetRelationsForField("EmployeeReceiptVoucher")(0), IEntityRelation), _
-                                               15, _
-                                               56, 0, _
+                                               CInt(EntityType.BankAccountEntity), _
+                                               CInt(EntityType.EmployeeReceiptVoucherEntity), 0, _
                                                Nothing, Nothing, Nothing, "EmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
             End Get
         End Property
@@ -263,8 +263,8 @@ Namespace EntityClasses
             Get
                 Return New PrefetchPathElement(New EmployeeSalaryDetailCollection(), _
                                                CType(GetRelationsForField("EmployeeSalaryDetail")(0), IEntityRelation), _
-                                               15, _
-                                               58, 0, _
+                                               CInt(EntityType.BankAccountEntity), _
+                                               CInt(EntityType.EmployeeSalaryDetailEntity), 0, _
                                                Nothing, Nothing, Nothing, "EmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
             End Get
         End Property
@@ -272,8 +272,8 @@ Namespace EntityClasses
             Get
                 Return New PrefetchPathElement(New MiscellaneousPaymentCollection(), _
                                                CType(GetRelationsForField("MiscellaneousPayment")(0), IEntityRelation), _
-                                               15, _
-                                               73, 0, _
+                                               CInt(EntityType.BankAccountEntity), _
+                                               CInt(EntityType.MiscellaneousPaymentEntity), 0, _
                                                Nothing, Nothing, Nothing, "MiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
             End Get
         End Property
@@ -281,8 +281,8 @@ Namespace EntityClasses
             Get
                 Return New PrefetchPathElement(New MiscellaneousRevenueCollection(), _
                                                CType(GetRelationsForField("MiscellaneousRevenue")(0), IEntityRelation), _
-                                               15, _
-                                               75, 0, _
+                                               CInt(EntityType.BankAccountEntity), _
+                                               CInt(EntityType.MiscellaneousRevenueEntity), 0, _
                                                Nothing, Nothing, Nothing, "MiscellaneousRevenue", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
             End Get
         End Property
@@ -290,8 +290,8 @@ Namespace EntityClasses
             Get
                 Return New PrefetchPathElement(New VendorPaymentVoucherCollection(), _
                                                CType(GetRelationsForField("VendorPaymentVoucher")(0), IEntityRelation), _
-                                               15, _
-                                               118, 0, _
+                                               CInt(EntityType.BankAccountEntity), _
+                                               CInt(EntityType.VendorPaymentVoucherEntity), 0, _
                                                Nothing, Nothing, Nothing, "VendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
             End Get
         End Property
@@ -299,8 +299,8 @@ Namespace EntityClasses
             Get
                 Return New PrefetchPathElement(New VendorReceiptVoucherCollection(), _
                                                CType(GetRelationsForField("VendorReceiptVoucher")(0), IEntityRelation), _
-                                               15, _
-                                               119, 0, _
+                                               CInt(EntityType.BankAccountEntity), _
+                                               CInt(EntityType.VendorReceiptVoucherEntity), 0, _
                                                Nothing, Nothing, Nothing, "VendorReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
             End Get
         End Property
@@ -308,8 +308,8 @@ Namespace EntityClasses
             Get
                 Return New PrefetchPathElement(New WithdrawalCollection(), _
                                                CType(GetRelationsForField("Withdrawal")(0), IEntityRelation), _
-                                               15, _
-                                               121, 0, _
+                                               CInt(EntityType.BankAccountEntity), _
+                                               CInt(EntityType.WithdrawalEntity), 0, _
                                                Nothing, Nothing, Nothing, "Withdrawal", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
             End Get
         End Property
@@ -325,8 +325,8 @@ Namespace EntityClasses
                 ' The destination type 15 and cheque type 1 match the direct cheque path. Only the
                 ' route differs.
                 Return New PrefetchPathElement(New AccountChequeCollection(), relation, _
-                                               15, _
-                                               1, 0, _
+                                               CInt(EntityType.BankAccountEntity), _
+                                               CInt(EntityType.AccountChequeEntity), 0, _
                                                Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaEmployeeSalaryDetail"), "AccountChequeCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
             End Get
         End Property
@@ -337,8 +337,8 @@ Namespace EntityClasses
                 ' The alias keeps the withdrawal join apart from other joins in the same query.
                 relation.SetAliases(String.Empty, "Withdrawal_")
                 Return New PrefetchPathElement(New AccountChequeCollection(), relation, _
-                                               15, _
-                                               1, 0, _
+                                               CInt(EntityType.BankAccountEntity), _
+                                               CInt(EntityType.AccountChequeEntity), 0, _
                                                Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaWithdrawal"), "AccountChequeCollectionViaWithdrawal", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
             End Get
         End Property
@@ -348,8 +348,8 @@ Namespace EntityClasses
                 Dim relation As IEntityRelation = Relations.MiscellaneousPaymentEntityUsingStrBankAccountId
                 relation.SetAliases(String.Empty, "MiscellaneousPayment_")
                 Return New PrefetchPathElement(New AccountChequeCollection(), relation, _
-                                               15, _
-                                               1, 0, _
+                                               CInt(EntityType.BankAccountEntity), _
+                                               CInt(EntityType.AccountChequeEntity), 0, _
                                                Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaMiscellaneousPayment"), "AccountChequeCollectionViaMiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
             End Get
         End Property
@@ -359,8 +359,8 @@ Namespace EntityClasses
                 Dim relation As IEntityRelation = Relations.EmployeePaymentVoucherEntityUsingStrBankAccountId
                 relation.SetAliases(String.Empty, "EmployeePaymentVoucher_")
                 Return New PrefetchPathElement(New AccountChequeCollection(), relation, _
-                                               15, _
-                                               1, 0, _
+                                               CInt(EntityType.BankAccountEntity), _
+                                               CInt(EntityType.AccountChequeEntity), 0, _
                                                Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaEmployeePaymentVoucher"), "AccountChequeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
             End Get
         End Property
@@ -370,8 +370,8 @@ Namespace EntityClasses
                 Dim relation As IEntityRelation = Relations.VendorPaymentVoucherEntityUsingStrBankAccountId
                 relation.SetAliases(String.Empty, "VendorPaymentVoucher_")
                 Return New PrefetchPathElement(New AccountChequeCollection(), relation, _
-                                               15, _
-                                               1, 0, _
+                                               CInt(EntityType.BankAccountEntity), _
+                                               CInt(EntityType.AccountChequeEntity), 0, _
                                                Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaVendorPaymentVoucher"), "AccountChequeCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
             End Get
         End Property
@@ -381,8 +381,8 @@ Namespace EntityClasses
                 Dim relation As IEntityRelation = Relations.CustomerPaymentVoucherEntityUsingStrBankAccountId
                 relation.SetAliases(String.Empty, "CustomerPaymentVoucher_")
                 Return New PrefetchPathElement(New AccountChequeCollection(), relation, _
-                                               15, _
-                                               1, 0, _
+                                               CInt(EntityType.BankAccountEntity), _
+                                               CInt(EntityType.AccountChequeEntity), 0, _
                                                Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaCustomerPaymentVoucher"), "AccountChequeCollectionViaCustomerPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
             End Get
         End Property
@@ -395,8 +395,8 @@ Namespace EntityClasses
                 ' fetch without clashing names.
                 relation.SetAliases(String.Empty, "MiscellaneousRevenue_")
                 Return New PrefetchPathElement(New BankCollection(), relation, _
-                                               15, _
-                                               14, 0, _
+                                               CInt(EntityType.BankAccountEntity), _
+                                               CInt(EntityType.BankEntity), 0, _
                                                Nothing, Nothing, GetRelationsForField("BankCollectionViaMiscellaneousRevenue"), "BankCollectionViaMiscellaneousRevenue", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
             End Get
         End Property
@@ -406,8 +406,8 @@ Namespace EntityClasses
                 Dim relation As IEntityRelation = Relations.EmployeeReceiptVoucherEntityUsingStrBankAccountId
                 relation.SetAliases(String.Empty, "EmployeeReceiptVoucher_")
                 Return New PrefetchPathElement(New BankCollection(), relation, _
-                                               15, _
-                                               14, 0, _
+                                               CInt(EntityType.BankAccountEntity), _
+                                               CInt(EntityType.BankEntity), 0, _
                                                Nothing, Nothing, GetRelationsForField("BankCollectionViaEmployeeReceiptVoucher"), "BankCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
             End Get
         End Property
@@ -417,8 +417,8 @@ Namespace EntityClasses
                 Dim relation As IEntityRelation = Relations.CustomerReceiptVoucherEntityUsingStrBankAccountId
                 relation.SetAliases(String.Empty, "CustomerReceiptVoucher_")
                 Return New PrefetchPathElement(New BankCollection(), relation, _
-                                               15, _
-                                               14, 0, _
+                                               CInt(EntityType.BankAccountEntity), _
+                                               CInt(EntityType.BankEntity), 0, _
                                                Nothing, Nothing, GetRelationsForField("BankCollectionViaCustomerReceiptVoucher"), "BankCollectionViaCustomerReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
             End Get
         End Property
@@ -428,8 +428,8 @@ Namespace EntityClasses
                 Dim relation As IEntityRelation = Relations.VendorReceiptVoucherEntityUsingStrBankAccountId
                 relation.SetAliases(String.Empty, "VendorReceiptVoucher_")
                 Return New PrefetchPathElement(New BankCollection(), relation, _
-                                               15, _
-                                               14, 0, _
+                                               CInt(EntityType.BankAccountEntity), _
+                                               CInt(EntityType.BankEntity), 0, _
                                                Nothing, Nothing, GetRelationsForField("BankCollectionViaVendorReceiptVoucher"), "BankCollectionViaVendorReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
             End Get
         End Property

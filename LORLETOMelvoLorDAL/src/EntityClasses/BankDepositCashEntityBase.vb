@@ -854,9 +854,9 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathBankAccount() As IPrefetchPathElement
 			Get
 				' Index (0) relies on "BankAccount" matching a case in GetRelationsForField. A
-				' mismatched name gives an empty collection, and the index then fails. The 17 is
-				' this entity's type value, the same as LLBLGenProEntityTypeValue.
-				Return New PrefetchPathElement(New BankAccountCollection(), CType(GetRelationsForField("BankAccount")(0), IEntityRelation), 17, 15, 0, Nothing, Nothing, Nothing, "BankAccount", RelationType.ManyToOne)
+				' mismatched name gives an empty collection, and the index then fails.
+				' BankDepositCashEntity is this entity's type, the same as LLBLGenProEntityTypeValue.
+				Return New PrefetchPathElement(New BankAccountCollection(), CType(GetRelationsForField("BankAccount")(0), IEntityRelation), CInt(EntityType.BankDepositCashEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, Nothing, "BankAccount", RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -865,8 +865,8 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathCashAccount() As IPrefetchPathElement
 			Get
 				' Index (0) relies on "CashAccount" matching a case in GetRelationsForField. The
-				' 17 is this entity's type value.
-				Return New PrefetchPathElement(New CashAccountCollection(), CType(GetRelationsForField("CashAccount")(0), IEntityRelation), 17, 20, 0, Nothing, Nothing, Nothing, "CashAccount", RelationType.ManyToOne)
+				' BankDepositCashEntity argument is this entity's type.
+				Return New PrefetchPathElement(New CashAccountCollection(), CType(GetRelationsForField("CashAccount")(0), IEntityRelation), CInt(EntityType.BankDepositCashEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, Nothing, "CashAccount", RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -874,9 +874,9 @@ Namespace EntityClasses
 		''' <returns>Ready to use IPrefetchPathElement implementation.</returns>
 		Public Shared ReadOnly Property PrefetchPathCurrency() As IPrefetchPathElement
 			Get
-				' Index (0) relies on "Currency" matching a case in GetRelationsForField. The 17
-				' is this entity's type value.
-				Return New PrefetchPathElement(New CurrencyCollection(), CType(GetRelationsForField("Currency")(0), IEntityRelation), 17, 26, 0, Nothing, Nothing, Nothing, "Currency", RelationType.ManyToOne)
+				' Index (0) relies on "Currency" matching a case in GetRelationsForField. The
+				' BankDepositCashEntity argument is this entity's type.
+				Return New PrefetchPathElement(New CurrencyCollection(), CType(GetRelationsForField("Currency")(0), IEntityRelation), CInt(EntityType.BankDepositCashEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, Nothing, "Currency", RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -1380,8 +1380,9 @@ Namespace EntityClasses
 		<XmlIgnore()> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				' This must agree with the 17 passed in the three prefetch path properties.
-				Return 17
+				' This must agree with the BankDepositCashEntity type passed in the three prefetch
+				' path properties.
+				Return CInt(EntityType.BankDepositCashEntity)
 			End Get
 		End Property
 #End Region

@@ -728,9 +728,9 @@ Namespace EntityClasses
 		''' <returns>PrefetchPathElement</returns>
 		Public Shared ReadOnly Property PrefetchPathBankDeposit() As IPrefetchPathElement
 			Get
-				' 18 matches LLBLGenProEntityTypeValue of this entity. Element (0) exists because
-				' "BankDeposit" always adds one relation.
-				Return New PrefetchPathElement(New BankDepositCollection(), DirectCast(GetRelationsForField("BankDeposit")(0), IEntityRelation), 18, 16, 0, Nothing, Nothing, Nothing, "BankDeposit", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				' BankDepositDetailEntity matches LLBLGenProEntityTypeValue of this entity.
+				' Element (0) exists because "BankDeposit" always adds one relation.
+				Return New PrefetchPathElement(New BankDepositCollection(), DirectCast(GetRelationsForField("BankDeposit")(0), IEntityRelation), CInt(EntityType.BankDepositDetailEntity), CInt(EntityType.BankDepositEntity), 0, Nothing, Nothing, Nothing, "BankDeposit", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -738,9 +738,9 @@ Namespace EntityClasses
 		''' <returns>PrefetchPathElement</returns>
 		Public Shared ReadOnly Property PrefetchPathPaymentType() As IPrefetchPathElement
 			Get
-				' 18 matches LLBLGenProEntityTypeValue. "PaymentType" always yields one relation,
-				' so index 0 is present.
-				Return New PrefetchPathElement(New PaymentTypeCollection(), DirectCast(GetRelationsForField("PaymentType")(0), IEntityRelation), 18, 78, 0, Nothing, Nothing, Nothing, "PaymentType", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				' BankDepositDetailEntity matches LLBLGenProEntityTypeValue. "PaymentType" always
+				' yields one relation, so index 0 is present.
+				Return New PrefetchPathElement(New PaymentTypeCollection(), DirectCast(GetRelationsForField("PaymentType")(0), IEntityRelation), CInt(EntityType.BankDepositDetailEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, Nothing, "PaymentType", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -1026,8 +1026,8 @@ Namespace EntityClasses
 		<Browsable(False), XmlIgnore> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				' The same type value 18 is passed to the prefetch path elements.
-				Return CInt(18)
+				' The same type, BankDepositDetailEntity, is passed to the prefetch path elements.
+				Return CInt(EntityType.BankDepositDetailEntity)
 			End Get
 		End Property
 

@@ -499,7 +499,7 @@ Namespace EntityClasses
 			Get
 				' A fixed value, the same for every Bank instance. It is the entity type code, so
 				' changing it changes how every instance reports its type.
-				Return 14
+				Return CInt(EntityType.BankEntity)
 			End Get
 		End Property
 

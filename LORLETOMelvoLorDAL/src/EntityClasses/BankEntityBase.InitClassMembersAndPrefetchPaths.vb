@@ -369,7 +369,7 @@ Namespace EntityClasses
 				relationToAccountFromSide.SetAliases(String.Empty, "PaymentVoucher_")
 				' The entity collection is new on every access, so each caller gets its own
 				' element. Changing one path element does not affect another.
-				Return New PrefetchPathElement(New AccountCollection(), relationToAccountFromSide, CInt(EntityType.BankEntity), 0, 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaPaymentVoucher"), "AccountCollectionViaPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New AccountCollection(), relationToAccountFromSide, CInt(EntityType.BankEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaPaymentVoucher"), "AccountCollectionViaPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -383,7 +383,7 @@ Namespace EntityClasses
 				' Same as the payment voucher path, with the receipt voucher as the aliased
 				' intermediate entity.
 				relationToAccountFromSide.SetAliases(String.Empty, "ReceiptVoucher_")
-				Return New PrefetchPathElement(New AccountCollection(), relationToAccountFromSide, CInt(EntityType.BankEntity), 0, 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaReceiptVoucher"), "AccountCollectionViaReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New AccountCollection(), relationToAccountFromSide, CInt(EntityType.BankEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaReceiptVoucher"), "AccountCollectionViaReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 

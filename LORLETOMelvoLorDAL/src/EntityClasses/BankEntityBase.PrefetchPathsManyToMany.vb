@@ -17,12 +17,12 @@ Namespace EntityClasses
 				' This lets the join onward to the fetched collection refer to the intermediate
 				' table without ambiguity.
 				relationToFetch.SetAliases(String.Empty, "BankAccount_")
-				' The two numbers after the relation are this entity's type code (14) and the
-				' fetched entity's type code. The fetched code must match the collection passed
+				' The two entity types after the relation are this entity's type (BankEntity) and
+				' the fetched entity's type. The fetched type must match the collection passed
 				' first. The trailing zero is the row limit, and zero fetches every related row.
 				' The name given to GetRelationsForField and the property name are the same
 				' string, and both must keep matching this property's name.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.AccountCollection(), relationToFetch, 14, 0, 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaBankAccount"), "AccountCollectionViaBankAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.AccountCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaBankAccount"), "AccountCollectionViaBankAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: VendorPaymentVoucherEntityUsingStrBankId</summary>
@@ -34,10 +34,10 @@ Namespace EntityClasses
 				' types and vendors. The alias is written out separately in each, so all five must
 				' stay identical.
 				relationToFetch.SetAliases(String.Empty, "VendorPaymentVoucher_")
-				' This path fetches AccountChequeCollection with type code 1, while the path above
-				' fetches AccountCollection with code 0. When copying a block, change the
-				' collection and its code together.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.AccountChequeCollection(), relationToFetch, 14, 1, 0, Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaVendorPaymentVoucher"), "AccountChequeCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' This path fetches AccountChequeCollection with type AccountChequeEntity, while the
+				' path above fetches AccountCollection with AccountEntity. When copying a block,
+				' change the collection and its entity type together.
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.AccountChequeCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.AccountChequeEntity), 0, Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaVendorPaymentVoucher"), "AccountChequeCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: CustomerReceiptVoucherEntityUsingStrBankId</summary>
@@ -46,9 +46,9 @@ Namespace EntityClasses
 				Dim relationToFetch As IEntityRelation = Relations.CustomerReceiptVoucherEntityUsingStrBankId
 				relationToFetch.SetAliases(String.Empty, "CustomerReceiptVoucher_")
 				' BankAccountCollection is the target of five paths, each through a different
-				' voucher or revenue relation. All of them use fetched code 15. Only the relation,
-				' the alias and the name differ.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.BankAccountCollection(), relationToFetch, 14, 15, 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaCustomerReceiptVoucher"), "BankAccountCollectionViaCustomerReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' voucher or revenue relation. All of them use fetched type BankAccountEntity.
+				' Only the relation, the alias and the name differ.
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.BankAccountCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaCustomerReceiptVoucher"), "BankAccountCollectionViaCustomerReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: MiscellaneousRevenueEntityUsingStrBankId</summary>
@@ -59,7 +59,7 @@ Namespace EntityClasses
 				' The miscellaneous revenue relation serves four paths: bank accounts, cash
 				' accounts, currencies and payment types. Each path sets the
 				' "MiscellaneousRevenue_" alias itself.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.BankAccountCollection(), relationToFetch, 14, 15, 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaMiscellaneousRevenue"), "BankAccountCollectionViaMiscellaneousRevenue", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.BankAccountCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaMiscellaneousRevenue"), "BankAccountCollectionViaMiscellaneousRevenue", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: VendorPaymentVoucherEntityUsingStrBankId</summary>
@@ -67,7 +67,7 @@ Namespace EntityClasses
 			Get
 				Dim relationToFetch As IEntityRelation = Relations.VendorPaymentVoucherEntityUsingStrBankId
 				relationToFetch.SetAliases(String.Empty, "VendorPaymentVoucher_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.BankAccountCollection(), relationToFetch, 14, 15, 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaVendorPaymentVoucher"), "BankAccountCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.BankAccountCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaVendorPaymentVoucher"), "BankAccountCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: VendorReceiptVoucherEntityUsingStrBankId</summary>
@@ -77,7 +77,7 @@ Namespace EntityClasses
 				relationToFetch.SetAliases(String.Empty, "VendorReceiptVoucher_")
 				' The vendor receipt voucher relation serves four paths: bank accounts, cash
 				' accounts, payment types and vendors.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.BankAccountCollection(), relationToFetch, 14, 15, 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaVendorReceiptVoucher"), "BankAccountCollectionViaVendorReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.BankAccountCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaVendorReceiptVoucher"), "BankAccountCollectionViaVendorReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: EmployeeReceiptVoucherEntityUsingStrBankId</summary>
@@ -88,7 +88,7 @@ Namespace EntityClasses
 				' The employee receipt voucher relation and its alias serve six paths: bank
 				' accounts, cash accounts, currencies, employees, employee purposes and payment
 				' types.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.BankAccountCollection(), relationToFetch, 14, 15, 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaEmployeeReceiptVoucher"), "BankAccountCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.BankAccountCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaEmployeeReceiptVoucher"), "BankAccountCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: EmployeeReceiptVoucherEntityUsingStrBankId</summary>
@@ -96,9 +96,10 @@ Namespace EntityClasses
 			Get
 				Dim relationToFetch As IEntityRelation = Relations.EmployeeReceiptVoucherEntityUsingStrBankId
 				relationToFetch.SetAliases(String.Empty, "EmployeeReceiptVoucher_")
-				' CashAccountCollection is reached through five relations, all with fetched code
-				' 20. Each block pairs its relation with the alias of the same voucher name.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CashAccountCollection(), relationToFetch, 14, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaEmployeeReceiptVoucher"), "CashAccountCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' CashAccountCollection is reached through five relations, all with fetched type
+				' CashAccountEntity. Each block pairs its relation with the alias of the same
+				' voucher name.
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CashAccountCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaEmployeeReceiptVoucher"), "CashAccountCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: MiscellaneousRevenueEntityUsingStrBankId</summary>
@@ -106,7 +107,7 @@ Namespace EntityClasses
 			Get
 				Dim relationToFetch As IEntityRelation = Relations.MiscellaneousRevenueEntityUsingStrBankId
 				relationToFetch.SetAliases(String.Empty, "MiscellaneousRevenue_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CashAccountCollection(), relationToFetch, 14, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaMiscellaneousRevenue"), "CashAccountCollectionViaMiscellaneousRevenue", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CashAccountCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaMiscellaneousRevenue"), "CashAccountCollectionViaMiscellaneousRevenue", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: VendorReceiptVoucherEntityUsingStrBankId</summary>
@@ -114,7 +115,7 @@ Namespace EntityClasses
 			Get
 				Dim relationToFetch As IEntityRelation = Relations.VendorReceiptVoucherEntityUsingStrBankId
 				relationToFetch.SetAliases(String.Empty, "VendorReceiptVoucher_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CashAccountCollection(), relationToFetch, 14, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaVendorReceiptVoucher"), "CashAccountCollectionViaVendorReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CashAccountCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaVendorReceiptVoucher"), "CashAccountCollectionViaVendorReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: CustomerReceiptVoucherEntityUsingStrBankId</summary>
@@ -124,7 +125,7 @@ Namespace EntityClasses
 				relationToFetch.SetAliases(String.Empty, "CustomerReceiptVoucher_")
 				' The customer receipt voucher relation serves five paths: bank accounts, cash
 				' accounts, currencies, customers and payment types.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CashAccountCollection(), relationToFetch, 14, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaCustomerReceiptVoucher"), "CashAccountCollectionViaCustomerReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CashAccountCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaCustomerReceiptVoucher"), "CashAccountCollectionViaCustomerReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: VendorPaymentVoucherEntityUsingStrBankId</summary>
@@ -132,7 +133,7 @@ Namespace EntityClasses
 			Get
 				Dim relationToFetch As IEntityRelation = Relations.VendorPaymentVoucherEntityUsingStrBankId
 				relationToFetch.SetAliases(String.Empty, "VendorPaymentVoucher_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CashAccountCollection(), relationToFetch, 14, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaVendorPaymentVoucher"), "CashAccountCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CashAccountCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaVendorPaymentVoucher"), "CashAccountCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: ReceiptVoucherEntityUsingStrBankId</summary>
@@ -141,8 +142,9 @@ Namespace EntityClasses
 				Dim relationToFetch As IEntityRelation = Relations.ReceiptVoucherEntityUsingStrBankId
 				relationToFetch.SetAliases(String.Empty, "ReceiptVoucher_")
 				' CurrencyCollection is reached through receipt, payment, employee receipt,
-				' miscellaneous revenue and customer receipt records, always with fetched code 26.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relationToFetch, 14, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaReceiptVoucher"), "CurrencyCollectionViaReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' miscellaneous revenue and customer receipt records, always with fetched type
+				' CurrencyEntity.
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaReceiptVoucher"), "CurrencyCollectionViaReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: PaymentVoucherEntityUsingStrBankId</summary>
@@ -152,7 +154,7 @@ Namespace EntityClasses
 				relationToFetch.SetAliases(String.Empty, "PaymentVoucher_")
 				' This path goes through payment vouchers, unlike the path above, which goes
 				' through receipt vouchers. The relation and the alias must name the same voucher.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relationToFetch, 14, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaPaymentVoucher"), "CurrencyCollectionViaPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaPaymentVoucher"), "CurrencyCollectionViaPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: EmployeeReceiptVoucherEntityUsingStrBankId</summary>
@@ -160,7 +162,7 @@ Namespace EntityClasses
 			Get
 				Dim relationToFetch As IEntityRelation = Relations.EmployeeReceiptVoucherEntityUsingStrBankId
 				relationToFetch.SetAliases(String.Empty, "EmployeeReceiptVoucher_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relationToFetch, 14, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeeReceiptVoucher"), "CurrencyCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeeReceiptVoucher"), "CurrencyCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: MiscellaneousRevenueEntityUsingStrBankId</summary>
@@ -168,7 +170,7 @@ Namespace EntityClasses
 			Get
 				Dim relationToFetch As IEntityRelation = Relations.MiscellaneousRevenueEntityUsingStrBankId
 				relationToFetch.SetAliases(String.Empty, "MiscellaneousRevenue_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relationToFetch, 14, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaMiscellaneousRevenue"), "CurrencyCollectionViaMiscellaneousRevenue", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaMiscellaneousRevenue"), "CurrencyCollectionViaMiscellaneousRevenue", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: CustomerReceiptVoucherEntityUsingStrBankId</summary>
@@ -176,7 +178,7 @@ Namespace EntityClasses
 			Get
 				Dim relationToFetch As IEntityRelation = Relations.CustomerReceiptVoucherEntityUsingStrBankId
 				relationToFetch.SetAliases(String.Empty, "CustomerReceiptVoucher_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relationToFetch, 14, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaCustomerReceiptVoucher"), "CurrencyCollectionViaCustomerReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaCustomerReceiptVoucher"), "CurrencyCollectionViaCustomerReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: CustomerReceiptVoucherEntityUsingStrBankId</summary>
@@ -185,8 +187,8 @@ Namespace EntityClasses
 				Dim relationToFetch As IEntityRelation = Relations.CustomerReceiptVoucherEntityUsingStrBankId
 				relationToFetch.SetAliases(String.Empty, "CustomerReceiptVoucher_")
 				' Customers are reachable from a bank only through customer receipt vouchers, so
-				' this is the single Customer path here. It uses fetched code 27.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CustomerCollection(), relationToFetch, 14, 27, 0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerReceiptVoucher"), "CustomerCollectionViaCustomerReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' this is the single Customer path here. It uses fetched type CustomerEntity.
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CustomerCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.CustomerEntity), 0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerReceiptVoucher"), "CustomerCollectionViaCustomerReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: EmployeeReceiptVoucherEntityUsingStrBankId</summary>
@@ -194,9 +196,9 @@ Namespace EntityClasses
 			Get
 				Dim relationToFetch As IEntityRelation = Relations.EmployeeReceiptVoucherEntityUsingStrBankId
 				relationToFetch.SetAliases(String.Empty, "EmployeeReceiptVoucher_")
-				' Employees are reached only through employee receipt vouchers, with fetched code
-				' 45.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeeCollection(), relationToFetch, 14, 45, 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeeReceiptVoucher"), "EmployeeCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' Employees are reached only through employee receipt vouchers, with fetched type
+				' EmployeeEntity.
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeeCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.EmployeeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeeReceiptVoucher"), "EmployeeCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: EmployeeReceiptVoucherEntityUsingStrBankId</summary>
@@ -205,8 +207,8 @@ Namespace EntityClasses
 				Dim relationToFetch As IEntityRelation = Relations.EmployeeReceiptVoucherEntityUsingStrBankId
 				relationToFetch.SetAliases(String.Empty, "EmployeeReceiptVoucher_")
 				' The employee purposes path uses the same relation and alias as the employee
-				' path, but fetches code 55 into EmployeePurposeCollection.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeePurposeCollection(), relationToFetch, 14, 55, 0, Nothing, Nothing, GetRelationsForField("EmployeePurposeCollectionViaEmployeeReceiptVoucher"), "EmployeePurposeCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' path, but fetches EmployeePurposeEntity into EmployeePurposeCollection.
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeePurposeCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.EmployeePurposeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeePurposeCollectionViaEmployeeReceiptVoucher"), "EmployeePurposeCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: VendorReceiptVoucherEntityUsingStrBankId</summary>
@@ -214,9 +216,9 @@ Namespace EntityClasses
 			Get
 				Dim relationToFetch As IEntityRelation = Relations.VendorReceiptVoucherEntityUsingStrBankId
 				relationToFetch.SetAliases(String.Empty, "VendorReceiptVoucher_")
-				' PaymentTypeCollection is reached through five relations, all with fetched code
-				' 78. Only the relation, the alias and the name change between them.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), relationToFetch, 14, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaVendorReceiptVoucher"), "PaymentTypeCollectionViaVendorReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' PaymentTypeCollection is reached through five relations, all with fetched type
+				' PaymentTypeEntity. Only the relation, the alias and the name change between them.
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaVendorReceiptVoucher"), "PaymentTypeCollectionViaVendorReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: VendorPaymentVoucherEntityUsingStrBankId</summary>
@@ -224,7 +226,7 @@ Namespace EntityClasses
 			Get
 				Dim relationToFetch As IEntityRelation = Relations.VendorPaymentVoucherEntityUsingStrBankId
 				relationToFetch.SetAliases(String.Empty, "VendorPaymentVoucher_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), relationToFetch, 14, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaVendorPaymentVoucher"), "PaymentTypeCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaVendorPaymentVoucher"), "PaymentTypeCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: MiscellaneousRevenueEntityUsingStrBankId</summary>
@@ -232,7 +234,7 @@ Namespace EntityClasses
 			Get
 				Dim relationToFetch As IEntityRelation = Relations.MiscellaneousRevenueEntityUsingStrBankId
 				relationToFetch.SetAliases(String.Empty, "MiscellaneousRevenue_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), relationToFetch, 14, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaMiscellaneousRevenue"), "PaymentTypeCollectionViaMiscellaneousRevenue", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaMiscellaneousRevenue"), "PaymentTypeCollectionViaMiscellaneousRevenue", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: CustomerReceiptVoucherEntityUsingStrBankId</summary>
@@ -240,7 +242,7 @@ Namespace EntityClasses
 			Get
 				Dim relationToFetch As IEntityRelation = Relations.CustomerReceiptVoucherEntityUsingStrBankId
 				relationToFetch.SetAliases(String.Empty, "CustomerReceiptVoucher_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), relationToFetch, 14, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaCustomerReceiptVoucher"), "PaymentTypeCollectionViaCustomerReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaCustomerReceiptVoucher"), "PaymentTypeCollectionViaCustomerReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: EmployeeReceiptVoucherEntityUsingStrBankId</summary>
@@ -248,7 +250,7 @@ Namespace EntityClasses
 			Get
 				Dim relationToFetch As IEntityRelation = Relations.EmployeeReceiptVoucherEntityUsingStrBankId
 				relationToFetch.SetAliases(String.Empty, "EmployeeReceiptVoucher_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), relationToFetch, 14, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeeReceiptVoucher"), "PaymentTypeCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeeReceiptVoucher"), "PaymentTypeCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: VendorReceiptVoucherEntityUsingStrBankId</summary>
@@ -257,8 +259,8 @@ Namespace EntityClasses
 				Dim relationToFetch As IEntityRelation = Relations.VendorReceiptVoucherEntityUsingStrBankId
 				relationToFetch.SetAliases(String.Empty, "VendorReceiptVoucher_")
 				' Vendors are reached through vendor receipt vouchers and vendor payment vouchers,
-				' both with fetched code 115.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.VendorCollection(), relationToFetch, 14, 115, 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaVendorReceiptVoucher"), "VendorCollectionViaVendorReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' both with fetched type VendorEntity.
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.VendorCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.VendorEntity), 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaVendorReceiptVoucher"), "VendorCollectionViaVendorReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 		''' <summary> Prefetch path used by the relation: VendorPaymentVoucherEntityUsingStrBankId</summary>
@@ -268,7 +270,7 @@ Namespace EntityClasses
 				relationToFetch.SetAliases(String.Empty, "VendorPaymentVoucher_")
 				' The relation and alias here are the vendor payment voucher pair. Keep them in
 				' step with the four other paths that use that pair.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.VendorCollection(), relationToFetch, 14, 115, 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaVendorPaymentVoucher"), "VendorCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.VendorCollection(), relationToFetch, CInt(EntityType.BankEntity), CInt(EntityType.VendorEntity), 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaVendorPaymentVoucher"), "VendorCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 

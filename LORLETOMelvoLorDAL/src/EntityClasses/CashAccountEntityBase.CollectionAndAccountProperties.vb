@@ -767,7 +767,7 @@ Namespace EntityClasses
             Get
                 ' This is a fixed type value for this class, the same for every instance and
                 ' independent of any field value.
-                Return 20
+                Return CInt(EntityType.CashAccountEntity)
             End Get
         End Property
 

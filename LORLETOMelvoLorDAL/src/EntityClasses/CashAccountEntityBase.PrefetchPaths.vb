@@ -30,14 +30,15 @@ Namespace EntityClasses
 				' made in all three.
 				relationToUse.SetAliases(String.Empty, "EmployeeSalaryDetail_")
 				
-				' The third argument is 20 in every property of this class. The fourth follows the
-				' collection type: 15 with BankAccountCollection, 26 with CurrencyCollection, 27
-				' with CustomerCollection and 45 with EmployeeCollection. A new path copied from
+				' The third argument is CashAccountEntity in every property of this class. The
+				' fourth follows the collection type: BankAccountEntity with BankAccountCollection,
+				' CurrencyEntity with CurrencyCollection, CustomerEntity with CustomerCollection
+				' and EmployeeEntity with EmployeeCollection. A new path copied from
 				' one of these must keep that pairing. Nothing for sorter and filter leaves the
 				' related rows unordered and unfiltered. The field name is passed twice, and it
 				' equals the property name without its PrefetchPath prefix. Both copies must
 				' change together with the property name.
-				Return New PrefetchPathElement(New BankAccountCollection(), relationToUse, 20, 15, _
+				Return New PrefetchPathElement(New BankAccountCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.BankAccountEntity), _
 					0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaEmployeeSalaryDetail"), "BankAccountCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -50,7 +51,7 @@ Namespace EntityClasses
 				Dim relationToUse As IEntityRelation = Relations.BankDepositCashEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "BankDepositCash_")
 				
-				Return New PrefetchPathElement(New BankAccountCollection(), relationToUse, 20, 15, _
+				Return New PrefetchPathElement(New BankAccountCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.BankAccountEntity), _
 					0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaBankDepositCash"), "BankAccountCollectionViaBankDepositCash", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -63,7 +64,7 @@ Namespace EntityClasses
 				Dim relationToUse As IEntityRelation = Relations.MiscellaneousPaymentEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "MiscellaneousPayment_")
 				
-				Return New PrefetchPathElement(New BankAccountCollection(), relationToUse, 20, 15, _
+				Return New PrefetchPathElement(New BankAccountCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.BankAccountEntity), _
 					0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaMiscellaneousPayment"), "BankAccountCollectionViaMiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -77,7 +78,7 @@ Namespace EntityClasses
 				Dim relationToUse As IEntityRelation = Relations.EmployeeReceiptVoucherEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "EmployeeReceiptVoucher_")
 				
-				Return New PrefetchPathElement(New BankAccountCollection(), relationToUse, 20, 15, _
+				Return New PrefetchPathElement(New BankAccountCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.BankAccountEntity), _
 					0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaEmployeeReceiptVoucher"), "BankAccountCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -88,7 +89,7 @@ Namespace EntityClasses
 				Dim relationToUse As IEntityRelation = Relations.MiscellaneousRevenueEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "MiscellaneousRevenue_")
 				
-				Return New PrefetchPathElement(New BankAccountCollection(), relationToUse, 20, 15, _
+				Return New PrefetchPathElement(New BankAccountCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.BankAccountEntity), _
 					0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaMiscellaneousRevenue"), "BankAccountCollectionViaMiscellaneousRevenue", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -99,7 +100,7 @@ Namespace EntityClasses
 				Dim relationToUse As IEntityRelation = Relations.EmployeePaymentVoucherEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "EmployeePaymentVoucher_")
 				
-				Return New PrefetchPathElement(New BankAccountCollection(), relationToUse, 20, 15, _
+				Return New PrefetchPathElement(New BankAccountCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.BankAccountEntity), _
 					0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaEmployeePaymentVoucher"), "BankAccountCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -112,7 +113,7 @@ Namespace EntityClasses
 				Dim relationToUse As IEntityRelation = Relations.VendorReceiptVoucherEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "VendorReceiptVoucher_")
 				
-				Return New PrefetchPathElement(New BankAccountCollection(), relationToUse, 20, 15, _
+				Return New PrefetchPathElement(New BankAccountCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.BankAccountEntity), _
 					0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaVendorReceiptVoucher"), "BankAccountCollectionViaVendorReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -123,7 +124,7 @@ Namespace EntityClasses
 				Dim relationToUse As IEntityRelation = Relations.CustomerReceiptVoucherEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "CustomerReceiptVoucher_")
 				
-				Return New PrefetchPathElement(New BankAccountCollection(), relationToUse, 20, 15, _
+				Return New PrefetchPathElement(New BankAccountCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.BankAccountEntity), _
 					0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaCustomerReceiptVoucher"), "BankAccountCollectionViaCustomerReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -135,7 +136,7 @@ Namespace EntityClasses
 				Dim relationToUse As IEntityRelation = Relations.WithdrawalEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "Withdrawal_")
 				
-				Return New PrefetchPathElement(New BankAccountCollection(), relationToUse, 20, 15, _
+				Return New PrefetchPathElement(New BankAccountCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.BankAccountEntity), _
 					0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaWithdrawal"), "BankAccountCollectionViaWithdrawal", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -148,7 +149,7 @@ Namespace EntityClasses
 				Dim relationToUse As IEntityRelation = Relations.CustomerPaymentVoucherEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "CustomerPaymentVoucher_")
 				
-				Return New PrefetchPathElement(New BankAccountCollection(), relationToUse, 20, 15, _
+				Return New PrefetchPathElement(New BankAccountCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.BankAccountEntity), _
 					0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaCustomerPaymentVoucher"), "BankAccountCollectionViaCustomerPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -159,7 +160,7 @@ Namespace EntityClasses
 				Dim relationToUse As IEntityRelation = Relations.VendorPaymentVoucherEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "VendorPaymentVoucher_")
 				
-				Return New PrefetchPathElement(New BankAccountCollection(), relationToUse, 20, 15, _
+				Return New PrefetchPathElement(New BankAccountCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.BankAccountEntity), _
 					0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaVendorPaymentVoucher"), "BankAccountCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -168,14 +169,14 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathCurrencyCollectionViaEmployeeReceiptVoucher() As IPrefetchPathElement
 			Get
 				' From here the currency paths reuse the intermediate relations and aliases of the
-				' bank account paths above. Only the collection type, the number 26 and the field
+				' bank account paths above. Only the collection type, CurrencyEntity and the field
 				' name differ. The currency paths run through seven intermediates and the bank
 				' account paths through eleven. The vendor vouchers and Withdrawal have no
 				' currency path.
 				Dim relationToUse As IEntityRelation = Relations.EmployeeReceiptVoucherEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "EmployeeReceiptVoucher_")
 				
-				Return New PrefetchPathElement(New CurrencyCollection(), relationToUse, 20, 26, _
+				Return New PrefetchPathElement(New CurrencyCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.CurrencyEntity), _
 					0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeeReceiptVoucher"), "CurrencyCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -186,7 +187,7 @@ Namespace EntityClasses
 				Dim relationToUse As IEntityRelation = Relations.CustomerPaymentVoucherEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "CustomerPaymentVoucher_")
 				
-				Return New PrefetchPathElement(New CurrencyCollection(), relationToUse, 20, 26, _
+				Return New PrefetchPathElement(New CurrencyCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.CurrencyEntity), _
 					0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaCustomerPaymentVoucher"), "CurrencyCollectionViaCustomerPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -197,7 +198,7 @@ Namespace EntityClasses
 				Dim relationToUse As IEntityRelation = Relations.MiscellaneousPaymentEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "MiscellaneousPayment_")
 				
-				Return New PrefetchPathElement(New CurrencyCollection(), relationToUse, 20, 26, _
+				Return New PrefetchPathElement(New CurrencyCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.CurrencyEntity), _
 					0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaMiscellaneousPayment"), "CurrencyCollectionViaMiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -208,7 +209,7 @@ Namespace EntityClasses
 				Dim relationToUse As IEntityRelation = Relations.BankDepositCashEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "BankDepositCash_")
 				
-				Return New PrefetchPathElement(New CurrencyCollection(), relationToUse, 20, 26, _
+				Return New PrefetchPathElement(New CurrencyCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.CurrencyEntity), _
 					0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaBankDepositCash"), "CurrencyCollectionViaBankDepositCash", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -219,7 +220,7 @@ Namespace EntityClasses
 				Dim relationToUse As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "EmployeeSalaryDetail_")
 				
-				Return New PrefetchPathElement(New CurrencyCollection(), relationToUse, 20, 26, _
+				Return New PrefetchPathElement(New CurrencyCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.CurrencyEntity), _
 					0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeeSalaryDetail"), "CurrencyCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -230,7 +231,7 @@ Namespace EntityClasses
 				Dim relationToUse As IEntityRelation = Relations.EmployeePaymentVoucherEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "EmployeePaymentVoucher_")
 				
-				Return New PrefetchPathElement(New CurrencyCollection(), relationToUse, 20, 26, _
+				Return New PrefetchPathElement(New CurrencyCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.CurrencyEntity), _
 					0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeePaymentVoucher"), "CurrencyCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -241,7 +242,7 @@ Namespace EntityClasses
 				Dim relationToUse As IEntityRelation = Relations.MiscellaneousRevenueEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "MiscellaneousRevenue_")
 				
-				Return New PrefetchPathElement(New CurrencyCollection(), relationToUse, 20, 26, _
+				Return New PrefetchPathElement(New CurrencyCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.CurrencyEntity), _
 					0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaMiscellaneousRevenue"), "CurrencyCollectionViaMiscellaneousRevenue", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -252,7 +253,7 @@ Namespace EntityClasses
 				Dim relationToUse As IEntityRelation = Relations.CustomerReceiptVoucherEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "CustomerReceiptVoucher_")
 				
-				Return New PrefetchPathElement(New CurrencyCollection(), relationToUse, 20, 26, _
+				Return New PrefetchPathElement(New CurrencyCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.CurrencyEntity), _
 					0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaCustomerReceiptVoucher"), "CurrencyCollectionViaCustomerReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -266,7 +267,7 @@ Namespace EntityClasses
 				Dim relationToUse As IEntityRelation = Relations.CustomerPaymentVoucherEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "CustomerPaymentVoucher_")
 				
-				Return New PrefetchPathElement(New CustomerCollection(), relationToUse, 20, 27, _
+				Return New PrefetchPathElement(New CustomerCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.CustomerEntity), _
 					0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerPaymentVoucher"), "CustomerCollectionViaCustomerPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -279,7 +280,7 @@ Namespace EntityClasses
 				Dim relationToUse As IEntityRelation = Relations.CustomerAssetSaleEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "CustomerAssetSale_")
 				
-				Return New PrefetchPathElement(New CustomerCollection(), relationToUse, 20, 27, _
+				Return New PrefetchPathElement(New CustomerCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.CustomerEntity), _
 					0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerAssetSale"), "CustomerCollectionViaCustomerAssetSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -292,7 +293,7 @@ Namespace EntityClasses
 				Dim relationToUse As IEntityRelation = Relations.CustomerSaleEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "CustomerSale_")
 				
-				Return New PrefetchPathElement(New CustomerCollection(), relationToUse, 20, 27, _
+				Return New PrefetchPathElement(New CustomerCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.CustomerEntity), _
 					0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerSale"), "CustomerCollectionViaCustomerSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -303,7 +304,7 @@ Namespace EntityClasses
 				Dim relationToUse As IEntityRelation = Relations.CustomerReceiptVoucherEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "CustomerReceiptVoucher_")
 				
-				Return New PrefetchPathElement(New CustomerCollection(), relationToUse, 20, 27, _
+				Return New PrefetchPathElement(New CustomerCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.CustomerEntity), _
 					0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerReceiptVoucher"), "CustomerCollectionViaCustomerReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -314,7 +315,7 @@ Namespace EntityClasses
 				Dim relationToUse As IEntityRelation = Relations.CustomerServiceSaleEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "CustomerServiceSale_")
 				
-				Return New PrefetchPathElement(New CustomerCollection(), relationToUse, 20, 27, _
+				Return New PrefetchPathElement(New CustomerCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.CustomerEntity), _
 					0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerServiceSale"), "CustomerCollectionViaCustomerServiceSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -328,7 +329,7 @@ Namespace EntityClasses
 				Dim relationToUse As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "EmployeeSalaryDetail_")
 				
-				Return New PrefetchPathElement(New EmployeeCollection(), relationToUse, 20, 45, _
+				Return New PrefetchPathElement(New EmployeeCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.EmployeeEntity), _
 					0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeeSalaryDetail"), "EmployeeCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -342,7 +343,7 @@ Namespace EntityClasses
 				Dim relationToUse As IEntityRelation = Relations.EmployeeReceiptVoucherEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "EmployeeReceiptVoucher_")
 				
-				Return New PrefetchPathElement(New EmployeeCollection(), relationToUse, 20, 45, _
+				Return New PrefetchPathElement(New EmployeeCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.EmployeeEntity), _
 					0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeeReceiptVoucher"), "EmployeeCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
@@ -350,12 +351,13 @@ Namespace EntityClasses
 		''' <summary>Returns PrefetchPathElement object which targets a related entity</summary>
 		Public Shared ReadOnly Property PrefetchPathEmployeeCollectionViaEmployeePaymentVoucher() As IPrefetchPathElement
 			Get
-				' The last path uses the same 20 and 45 pair as the other employee paths. A new
-				' employee path needs those two values and its own field name passed twice.
+				' The last path uses the same CashAccountEntity and EmployeeEntity pair as the other
+				' employee paths. A new employee path needs those two values and its own field name
+				' passed twice.
 				Dim relationToUse As IEntityRelation = Relations.EmployeePaymentVoucherEntityUsingStrCashAccountId
 				relationToUse.SetAliases(String.Empty, "EmployeePaymentVoucher_")
 				
-				Return New PrefetchPathElement(New EmployeeCollection(), relationToUse, 20, 45, _
+				Return New PrefetchPathElement(New EmployeeCollection(), relationToUse, CInt(EntityType.CashAccountEntity), CInt(EntityType.EmployeeEntity), _
 					0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeePaymentVoucher"), "EmployeeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property

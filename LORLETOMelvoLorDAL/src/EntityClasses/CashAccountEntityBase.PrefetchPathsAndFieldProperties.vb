@@ -20,13 +20,14 @@ Namespace EntityClasses
 				' through CustomerSale uses this same alias, including the Warehouse path further
 				' down.
 				intermediateRelation.SetAliases(String.Empty, "CustomerSale_")
-				' The integer pair after the relation is the same for every path to the same
-				' target type: 45 for each Employee path, 55 for EmployeePurpose, 57 for
-				' EmployeeSalary, 77 for Payee, 78 for PaymentType, 115 for Vendor and 120 for
+				' The entity type pair after the relation is the same for every path to the same
+				' target type: EmployeeEntity for each Employee path, EmployeePurposeEntity for
+				' EmployeePurpose, EmployeeSalaryEntity for EmployeeSalary, PayeeEntity for Payee,
+				' PaymentTypeEntity for PaymentType, VendorEntity for Vendor and WarehouseEntity for
 				' Warehouse. Change it together with the collection passed first. The field name
 				' appears twice, once for GetRelationsForField and once as the element's name, and
 				' the two copies are identical in every path here.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeeCollection(), intermediateRelation, 20, 45, 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaCustomerSale"), "EmployeeCollectionViaCustomerSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeeCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.EmployeeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaCustomerSale"), "EmployeeCollectionViaCustomerSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -34,10 +35,11 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathEmployeeCollectionViaCustomerServiceSale() As IPrefetchPathElement
 			Get
 				' This follows the CustomerSale path exactly. Only the intermediate relation, its
-				' alias and the field name differ, and the Employee integers stay 20 and 45.
+				' alias and the field name differ, and the Employee entity types stay
+				' CashAccountEntity and EmployeeEntity.
 				Dim intermediateRelation As IEntityRelation = Relations.CustomerServiceSaleEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "CustomerServiceSale_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeeCollection(), intermediateRelation, 20, 45, 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaCustomerServiceSale"), "EmployeeCollectionViaCustomerServiceSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeeCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.EmployeeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaCustomerServiceSale"), "EmployeeCollectionViaCustomerServiceSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -46,18 +48,18 @@ Namespace EntityClasses
 			Get
 				Dim intermediateRelation As IEntityRelation = Relations.CustomerAssetSaleEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "CustomerAssetSale_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeeCollection(), intermediateRelation, 20, 45, 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaCustomerAssetSale"), "EmployeeCollectionViaCustomerAssetSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeeCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.EmployeeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaCustomerAssetSale"), "EmployeeCollectionViaCustomerAssetSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'EmployeePurpose' via an intermediate EmployeePaymentVoucher entity.</summary>
 		Public Shared ReadOnly Property PrefetchPathEmployeePurposeCollectionViaEmployeePaymentVoucher() As IPrefetchPathElement
 			Get
-				' The target is EmployeePurpose here, so the second integer is 55 rather than the
-				' 45 used by the Employee paths.
+				' The target is EmployeePurpose here, so the second entity type is
+				' EmployeePurposeEntity rather than the EmployeeEntity used by the Employee paths.
 				Dim intermediateRelation As IEntityRelation = Relations.EmployeePaymentVoucherEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "EmployeePaymentVoucher_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeePurposeCollection(), intermediateRelation, 20, 55, 0, Nothing, Nothing, GetRelationsForField("EmployeePurposeCollectionViaEmployeePaymentVoucher"), "EmployeePurposeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeePurposeCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.EmployeePurposeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeePurposeCollectionViaEmployeePaymentVoucher"), "EmployeePurposeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -66,7 +68,7 @@ Namespace EntityClasses
 			Get
 				Dim intermediateRelation As IEntityRelation = Relations.EmployeeReceiptVoucherEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "EmployeeReceiptVoucher_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeePurposeCollection(), intermediateRelation, 20, 55, 0, Nothing, Nothing, GetRelationsForField("EmployeePurposeCollectionViaEmployeeReceiptVoucher"), "EmployeePurposeCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeePurposeCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.EmployeePurposeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeePurposeCollectionViaEmployeeReceiptVoucher"), "EmployeePurposeCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -77,7 +79,7 @@ Namespace EntityClasses
 				' PaymentType path below. Both use the alias "EmployeeSalaryDetail_".
 				Dim intermediateRelation As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "EmployeeSalaryDetail_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeeSalaryCollection(), intermediateRelation, 20, 57, 0, Nothing, Nothing, GetRelationsForField("EmployeeSalaryCollectionViaEmployeeSalaryDetail"), "EmployeeSalaryCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeeSalaryCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.EmployeeSalaryEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeSalaryCollectionViaEmployeeSalaryDetail"), "EmployeeSalaryCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -88,7 +90,7 @@ Namespace EntityClasses
 				' further down.
 				Dim intermediateRelation As IEntityRelation = Relations.MiscellaneousPaymentEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "MiscellaneousPayment_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PayeeCollection(), intermediateRelation, 20, 77, 0, Nothing, Nothing, GetRelationsForField("PayeeCollectionViaMiscellaneousPayment"), "PayeeCollectionViaMiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PayeeCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.PayeeEntity), 0, Nothing, Nothing, GetRelationsForField("PayeeCollectionViaMiscellaneousPayment"), "PayeeCollectionViaMiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -96,11 +98,11 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathPayeeCollectionViaWithdrawal() As IPrefetchPathElement
 			Get
 				' Withdrawal is shared by this Payee path and a PaymentType path. Both alias it
-				' "Withdrawal_", and they differ only in the target collection, the second integer
-				' (77 here, 78 there) and the field name.
+				' "Withdrawal_", and they differ only in the target collection, the second entity
+				' type (PayeeEntity here, PaymentTypeEntity there) and the field name.
 				Dim intermediateRelation As IEntityRelation = Relations.WithdrawalEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "Withdrawal_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PayeeCollection(), intermediateRelation, 20, 77, 0, Nothing, Nothing, GetRelationsForField("PayeeCollectionViaWithdrawal"), "PayeeCollectionViaWithdrawal", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PayeeCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.PayeeEntity), 0, Nothing, Nothing, GetRelationsForField("PayeeCollectionViaWithdrawal"), "PayeeCollectionViaWithdrawal", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -108,10 +110,10 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathPaymentTypeCollectionViaCustomerReceiptVoucher() As IPrefetchPathElement
 			Get
 				' This is the first of eight PaymentType paths, each through a different
-				' intermediate, and all of them pass 20 and 78.
+				' intermediate, and all of them pass CashAccountEntity and PaymentTypeEntity.
 				Dim intermediateRelation As IEntityRelation = Relations.CustomerReceiptVoucherEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "CustomerReceiptVoucher_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), intermediateRelation, 20, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaCustomerReceiptVoucher"), "PaymentTypeCollectionViaCustomerReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaCustomerReceiptVoucher"), "PaymentTypeCollectionViaCustomerReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -120,7 +122,7 @@ Namespace EntityClasses
 			Get
 				Dim intermediateRelation As IEntityRelation = Relations.WithdrawalEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "Withdrawal_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), intermediateRelation, 20, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaWithdrawal"), "PaymentTypeCollectionViaWithdrawal", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaWithdrawal"), "PaymentTypeCollectionViaWithdrawal", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -129,7 +131,7 @@ Namespace EntityClasses
 			Get
 				Dim intermediateRelation As IEntityRelation = Relations.CustomerPaymentVoucherEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "CustomerPaymentVoucher_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), intermediateRelation, 20, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaCustomerPaymentVoucher"), "PaymentTypeCollectionViaCustomerPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaCustomerPaymentVoucher"), "PaymentTypeCollectionViaCustomerPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -138,7 +140,7 @@ Namespace EntityClasses
 			Get
 				Dim intermediateRelation As IEntityRelation = Relations.VendorReceiptVoucherEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "VendorReceiptVoucher_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), intermediateRelation, 20, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaVendorReceiptVoucher"), "PaymentTypeCollectionViaVendorReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaVendorReceiptVoucher"), "PaymentTypeCollectionViaVendorReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -146,10 +148,10 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathPaymentTypeCollectionViaEmployeeSalaryDetail() As IPrefetchPathElement
 			Get
 				' The intermediate is the same as the EmployeeSalary path above. Only the target
-				' collection, the second integer and the field name change.
+				' collection, the second entity type and the field name change.
 				Dim intermediateRelation As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "EmployeeSalaryDetail_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), intermediateRelation, 20, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeeSalaryDetail"), "PaymentTypeCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeeSalaryDetail"), "PaymentTypeCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -158,7 +160,7 @@ Namespace EntityClasses
 			Get
 				Dim intermediateRelation As IEntityRelation = Relations.MiscellaneousRevenueEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "MiscellaneousRevenue_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), intermediateRelation, 20, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaMiscellaneousRevenue"), "PaymentTypeCollectionViaMiscellaneousRevenue", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaMiscellaneousRevenue"), "PaymentTypeCollectionViaMiscellaneousRevenue", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -167,7 +169,7 @@ Namespace EntityClasses
 			Get
 				Dim intermediateRelation As IEntityRelation = Relations.EmployeePaymentVoucherEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "EmployeePaymentVoucher_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), intermediateRelation, 20, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeePaymentVoucher"), "PaymentTypeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeePaymentVoucher"), "PaymentTypeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -176,7 +178,7 @@ Namespace EntityClasses
 			Get
 				Dim intermediateRelation As IEntityRelation = Relations.MiscellaneousPaymentEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "MiscellaneousPayment_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), intermediateRelation, 20, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaMiscellaneousPayment"), "PaymentTypeCollectionViaMiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaMiscellaneousPayment"), "PaymentTypeCollectionViaMiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -185,7 +187,7 @@ Namespace EntityClasses
 			Get
 				Dim intermediateRelation As IEntityRelation = Relations.VendorPaymentVoucherEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "VendorPaymentVoucher_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), intermediateRelation, 20, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaVendorPaymentVoucher"), "PaymentTypeCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaVendorPaymentVoucher"), "PaymentTypeCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -194,18 +196,18 @@ Namespace EntityClasses
 			Get
 				Dim intermediateRelation As IEntityRelation = Relations.EmployeeReceiptVoucherEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "EmployeeReceiptVoucher_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), intermediateRelation, 20, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeeReceiptVoucher"), "PaymentTypeCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeeReceiptVoucher"), "PaymentTypeCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'Vendor' via an intermediate VendorPaymentVoucher entity.</summary>
 		Public Shared ReadOnly Property PrefetchPathVendorCollectionViaVendorPaymentVoucher() As IPrefetchPathElement
 			Get
-				' Both Vendor paths pass 115, and both intermediates are also used by PaymentType
-				' paths under the same aliases.
+				' Both Vendor paths pass VendorEntity, and both intermediates are also used by
+				' PaymentType paths under the same aliases.
 				Dim intermediateRelation As IEntityRelation = Relations.VendorPaymentVoucherEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "VendorPaymentVoucher_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.VendorCollection(), intermediateRelation, 20, 115, 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaVendorPaymentVoucher"), "VendorCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.VendorCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.VendorEntity), 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaVendorPaymentVoucher"), "VendorCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -214,7 +216,7 @@ Namespace EntityClasses
 			Get
 				Dim intermediateRelation As IEntityRelation = Relations.VendorReceiptVoucherEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "VendorReceiptVoucher_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.VendorCollection(), intermediateRelation, 20, 115, 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaVendorReceiptVoucher"), "VendorCollectionViaVendorReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.VendorCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.VendorEntity), 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaVendorReceiptVoucher"), "VendorCollectionViaVendorReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -222,10 +224,10 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathWarehouseCollectionViaCustomerSale() As IPrefetchPathElement
 			Get
 				' The "CustomerSale_" alias matches the Employee path through CustomerSale. The
-				' Warehouse paths pass 120.
+				' Warehouse paths pass WarehouseEntity.
 				Dim intermediateRelation As IEntityRelation = Relations.CustomerSaleEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "CustomerSale_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.WarehouseCollection(), intermediateRelation, 20, 120, 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaCustomerSale"), "WarehouseCollectionViaCustomerSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.WarehouseCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.WarehouseEntity), 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaCustomerSale"), "WarehouseCollectionViaCustomerSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -234,7 +236,7 @@ Namespace EntityClasses
 			Get
 				Dim intermediateRelation As IEntityRelation = Relations.CustomerAssetSaleEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "CustomerAssetSale_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.WarehouseCollection(), intermediateRelation, 20, 120, 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaCustomerAssetSale"), "WarehouseCollectionViaCustomerAssetSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.WarehouseCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.WarehouseEntity), 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaCustomerAssetSale"), "WarehouseCollectionViaCustomerAssetSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -244,8 +246,8 @@ Namespace EntityClasses
 				' Unlike the paths above, this is ManyToOne with no intermediate entity and no
 				' alias. It takes element 0 of the relations registered for "Account", so that
 				' list must hold at least one relation. It passes Nothing where the other paths
-				' pass the field's relations, and 0 as the second integer.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.AccountCollection(), CType(GetRelationsForField("Account")(0), IEntityRelation), 20, 0, 0, Nothing, Nothing, Nothing, "Account", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				' pass the field's relations, and AccountEntity as the second entity type.
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.AccountCollection(), CType(GetRelationsForField("Account")(0), IEntityRelation), CInt(EntityType.CashAccountEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, Nothing, "Account", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 #End Region

@@ -175,77 +175,77 @@ Namespace EntityClasses
 				' Index 0 takes the first relation returned for the field name. If none is
 				' returned, the indexing throws. A new collection and a new element are built on
 				' every access, so changing one element does not affect other paths.
-				Return New PrefetchPathElement(New BankDepositCashCollection(), CType(GetRelationsForField("BankDepositCash")(0), IEntityRelation), 20, 17, 0, Nothing, Nothing, Nothing, "BankDepositCash", RelationType.OneToMany)
+				Return New PrefetchPathElement(New BankDepositCashCollection(), CType(GetRelationsForField("BankDepositCash")(0), IEntityRelation), CInt(EntityType.CashAccountEntity), CInt(EntityType.BankDepositCashEntity), 0, Nothing, Nothing, Nothing, "BankDepositCash", RelationType.OneToMany)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'CustomerAssetSale'</summary>
 		Public Shared ReadOnly Property PrefetchPathCustomerAssetSale() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New CustomerAssetSaleCollection(), CType(GetRelationsForField("CustomerAssetSale")(0), IEntityRelation), 20, 28, 0, Nothing, Nothing, Nothing, "CustomerAssetSale", RelationType.OneToMany)
+				Return New PrefetchPathElement(New CustomerAssetSaleCollection(), CType(GetRelationsForField("CustomerAssetSale")(0), IEntityRelation), CInt(EntityType.CashAccountEntity), CInt(EntityType.CustomerAssetSaleEntity), 0, Nothing, Nothing, Nothing, "CustomerAssetSale", RelationType.OneToMany)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'CustomerPaymentVoucher'</summary>
 		Public Shared ReadOnly Property PrefetchPathCustomerPaymentVoucher() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New CustomerPaymentVoucherCollection(), CType(GetRelationsForField("CustomerPaymentVoucher")(0), IEntityRelation), 20, 34, 0, Nothing, Nothing, Nothing, "CustomerPaymentVoucher", RelationType.OneToMany)
+				Return New PrefetchPathElement(New CustomerPaymentVoucherCollection(), CType(GetRelationsForField("CustomerPaymentVoucher")(0), IEntityRelation), CInt(EntityType.CashAccountEntity), CInt(EntityType.CustomerPaymentVoucherEntity), 0, Nothing, Nothing, Nothing, "CustomerPaymentVoucher", RelationType.OneToMany)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'CustomerReceiptVoucher'</summary>
 		Public Shared ReadOnly Property PrefetchPathCustomerReceiptVoucher() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New CustomerReceiptVoucherCollection(), CType(GetRelationsForField("CustomerReceiptVoucher")(0), IEntityRelation), 20, 37, 0, Nothing, Nothing, Nothing, "CustomerReceiptVoucher", RelationType.OneToMany)
+				Return New PrefetchPathElement(New CustomerReceiptVoucherCollection(), CType(GetRelationsForField("CustomerReceiptVoucher")(0), IEntityRelation), CInt(EntityType.CashAccountEntity), CInt(EntityType.CustomerReceiptVoucherEntity), 0, Nothing, Nothing, Nothing, "CustomerReceiptVoucher", RelationType.OneToMany)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'CustomerSale'</summary>
 		Public Shared ReadOnly Property PrefetchPathCustomerSale() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New CustomerSaleCollection(), CType(GetRelationsForField("CustomerSale")(0), IEntityRelation), 20, 40, 0, Nothing, Nothing, Nothing, "CustomerSale", RelationType.OneToMany)
+				Return New PrefetchPathElement(New CustomerSaleCollection(), CType(GetRelationsForField("CustomerSale")(0), IEntityRelation), CInt(EntityType.CashAccountEntity), CInt(EntityType.CustomerSaleEntity), 0, Nothing, Nothing, Nothing, "CustomerSale", RelationType.OneToMany)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'CustomerServiceSale'</summary>
 		Public Shared ReadOnly Property PrefetchPathCustomerServiceSale() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New CustomerServiceSaleCollection(), CType(GetRelationsForField("CustomerServiceSale")(0), IEntityRelation), 20, 42, 0, Nothing, Nothing, Nothing, "CustomerServiceSale", RelationType.OneToMany)
+				Return New PrefetchPathElement(New CustomerServiceSaleCollection(), CType(GetRelationsForField("CustomerServiceSale")(0), IEntityRelation), CInt(EntityType.CashAccountEntity), CInt(EntityType.CustomerServiceSaleEntity), 0, Nothing, Nothing, Nothing, "CustomerServiceSale", RelationType.OneToMany)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'EmployeePaymentVoucher'</summary>
 		Public Shared ReadOnly Property PrefetchPathEmployeePaymentVoucher() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New EmployeePaymentVoucherCollection(), CType(GetRelationsForField("EmployeePaymentVoucher")(0), IEntityRelation), 20, 54, 0, Nothing, Nothing, Nothing, "EmployeePaymentVoucher", RelationType.OneToMany)
+				Return New PrefetchPathElement(New EmployeePaymentVoucherCollection(), CType(GetRelationsForField("EmployeePaymentVoucher")(0), IEntityRelation), CInt(EntityType.CashAccountEntity), CInt(EntityType.EmployeePaymentVoucherEntity), 0, Nothing, Nothing, Nothing, "EmployeePaymentVoucher", RelationType.OneToMany)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'EmployeeReceiptVoucher'</summary>
 		Public Shared ReadOnly Property PrefetchPathEmployeeReceiptVoucher() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New EmployeeReceiptVoucherCollection(), CType(GetRelationsForField("EmployeeReceiptVoucher")(0), IEntityRelation), 20, 56, 0, Nothing, Nothing, Nothing, "EmployeeReceiptVoucher", RelationType.OneToMany)
+				Return New PrefetchPathElement(New EmployeeReceiptVoucherCollection(), CType(GetRelationsForField("EmployeeReceiptVoucher")(0), IEntityRelation), CInt(EntityType.CashAccountEntity), CInt(EntityType.EmployeeReceiptVoucherEntity), 0, Nothing, Nothing, Nothing, "EmployeeReceiptVoucher", RelationType.OneToMany)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'EmployeeSalaryDetail'</summary>
 		Public Shared ReadOnly Property PrefetchPathEmployeeSalaryDetail() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New EmployeeSalaryDetailCollection(), CType(GetRelationsForField("EmployeeSalaryDetail")(0), IEntityRelation), 20, 58, 0, Nothing, Nothing, Nothing, "EmployeeSalaryDetail", RelationType.OneToMany)
+				Return New PrefetchPathElement(New EmployeeSalaryDetailCollection(), CType(GetRelationsForField("EmployeeSalaryDetail")(0), IEntityRelation), CInt(EntityType.CashAccountEntity), CInt(EntityType.EmployeeSalaryDetailEntity), 0, Nothing, Nothing, Nothing, "EmployeeSalaryDetail", RelationType.OneToMany)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'MiscellaneousPayment'</summary>
 		Public Shared ReadOnly Property PrefetchPathMiscellaneousPayment() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New MiscellaneousPaymentCollection(), CType(GetRelationsForField("MiscellaneousPayment")(0), IEntityRelation), 20, 73, 0, Nothing, Nothing, Nothing, "MiscellaneousPayment", RelationType.OneToMany)
+				Return New PrefetchPathElement(New MiscellaneousPaymentCollection(), CType(GetRelationsForField("MiscellaneousPayment")(0), IEntityRelation), CInt(EntityType.CashAccountEntity), CInt(EntityType.MiscellaneousPaymentEntity), 0, Nothing, Nothing, Nothing, "MiscellaneousPayment", RelationType.OneToMany)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'MiscellaneousRevenue'</summary>
 		Public Shared ReadOnly Property PrefetchPathMiscellaneousRevenue() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New MiscellaneousRevenueCollection(), CType(GetRelationsForField("MiscellaneousRevenue")(0), IEntityRelation), 20, 75, 0, Nothing, Nothing, Nothing, "MiscellaneousRevenue", RelationType.OneToMany)
+				Return New PrefetchPathElement(New MiscellaneousRevenueCollection(), CType(GetRelationsForField("MiscellaneousRevenue")(0), IEntityRelation), CInt(EntityType.CashAccountEntity), CInt(EntityType.MiscellaneousRevenueEntity), 0, Nothing, Nothing, Nothing, "MiscellaneousRevenue", RelationType.OneToMany)
 			End Get
 		End Property
 
@@ -254,21 +254,21 @@ Namespace EntityClasses
 			Get
 				' Like the other one-to-many paths, this element is built fresh on each access, so
 				' it can be changed without affecting other callers.
-				Return New PrefetchPathElement(New VendorPaymentVoucherCollection(), CType(GetRelationsForField("VendorPaymentVoucher")(0), IEntityRelation), 20, 118, 0, Nothing, Nothing, Nothing, "VendorPaymentVoucher", RelationType.OneToMany)
+				Return New PrefetchPathElement(New VendorPaymentVoucherCollection(), CType(GetRelationsForField("VendorPaymentVoucher")(0), IEntityRelation), CInt(EntityType.CashAccountEntity), CInt(EntityType.VendorPaymentVoucherEntity), 0, Nothing, Nothing, Nothing, "VendorPaymentVoucher", RelationType.OneToMany)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'VendorReceiptVoucher'</summary>
 		Public Shared ReadOnly Property PrefetchPathVendorReceiptVoucher() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New VendorReceiptVoucherCollection(), CType(GetRelationsForField("VendorReceiptVoucher")(0), IEntityRelation), 20, 119, 0, Nothing, Nothing, Nothing, "VendorReceiptVoucher", RelationType.OneToMany)
+				Return New PrefetchPathElement(New VendorReceiptVoucherCollection(), CType(GetRelationsForField("VendorReceiptVoucher")(0), IEntityRelation), CInt(EntityType.CashAccountEntity), CInt(EntityType.VendorReceiptVoucherEntity), 0, Nothing, Nothing, Nothing, "VendorReceiptVoucher", RelationType.OneToMany)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'Withdrawal'</summary>
 		Public Shared ReadOnly Property PrefetchPathWithdrawal() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New WithdrawalCollection(), CType(GetRelationsForField("Withdrawal")(0), IEntityRelation), 20, 121, 0, Nothing, Nothing, Nothing, "Withdrawal", RelationType.OneToMany)
+				Return New PrefetchPathElement(New WithdrawalCollection(), CType(GetRelationsForField("Withdrawal")(0), IEntityRelation), CInt(EntityType.CashAccountEntity), CInt(EntityType.WithdrawalEntity), 0, Nothing, Nothing, Nothing, "Withdrawal", RelationType.OneToMany)
 			End Get
 		End Property
 
@@ -284,7 +284,7 @@ Namespace EntityClasses
 				' The relation from the cash account to the intermediate entity is passed
 				' separately. The rest of the hop comes from GetRelationsForField, looked up by
 				' the same name the element is given.
-				Return New PrefetchPathElement(New AccountChequeCollection(), intermediateRelation, 20, 1, 0, Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaWithdrawal"), "AccountChequeCollectionViaWithdrawal", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New AccountChequeCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.AccountChequeEntity), 0, Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaWithdrawal"), "AccountChequeCollectionViaWithdrawal", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -295,7 +295,7 @@ Namespace EntityClasses
 				' path names its own intermediate entity in the alias.
 				Dim intermediateRelation As IEntityRelation = Relations.CustomerPaymentVoucherEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "CustomerPaymentVoucher_")
-				Return New PrefetchPathElement(New AccountChequeCollection(), intermediateRelation, 20, 1, 0, Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaCustomerPaymentVoucher"), "AccountChequeCollectionViaCustomerPaymentVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New AccountChequeCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.AccountChequeEntity), 0, Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaCustomerPaymentVoucher"), "AccountChequeCollectionViaCustomerPaymentVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -304,7 +304,7 @@ Namespace EntityClasses
 			Get
 				Dim intermediateRelation As IEntityRelation = Relations.EmployeePaymentVoucherEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "EmployeePaymentVoucher_")
-				Return New PrefetchPathElement(New AccountChequeCollection(), intermediateRelation, 20, 1, 0, Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaEmployeePaymentVoucher"), "AccountChequeCollectionViaEmployeePaymentVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New AccountChequeCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.AccountChequeEntity), 0, Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaEmployeePaymentVoucher"), "AccountChequeCollectionViaEmployeePaymentVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -313,7 +313,7 @@ Namespace EntityClasses
 			Get
 				Dim intermediateRelation As IEntityRelation = Relations.MiscellaneousPaymentEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "MiscellaneousPayment_")
-				Return New PrefetchPathElement(New AccountChequeCollection(), intermediateRelation, 20, 1, 0, Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaMiscellaneousPayment"), "AccountChequeCollectionViaMiscellaneousPayment", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New AccountChequeCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.AccountChequeEntity), 0, Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaMiscellaneousPayment"), "AccountChequeCollectionViaMiscellaneousPayment", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -322,7 +322,7 @@ Namespace EntityClasses
 			Get
 				Dim intermediateRelation As IEntityRelation = Relations.VendorPaymentVoucherEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "VendorPaymentVoucher_")
-				Return New PrefetchPathElement(New AccountChequeCollection(), intermediateRelation, 20, 1, 0, Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaVendorPaymentVoucher"), "AccountChequeCollectionViaVendorPaymentVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New AccountChequeCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.AccountChequeEntity), 0, Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaVendorPaymentVoucher"), "AccountChequeCollectionViaVendorPaymentVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -331,7 +331,7 @@ Namespace EntityClasses
 			Get
 				Dim intermediateRelation As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "EmployeeSalaryDetail_")
-				Return New PrefetchPathElement(New AccountChequeCollection(), intermediateRelation, 20, 1, 0, Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaEmployeeSalaryDetail"), "AccountChequeCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New AccountChequeCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.AccountChequeEntity), 0, Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaEmployeeSalaryDetail"), "AccountChequeCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -342,7 +342,7 @@ Namespace EntityClasses
 				' its own name.
 				Dim intermediateRelation As IEntityRelation = Relations.MiscellaneousRevenueEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "MiscellaneousRevenue_")
-				Return New PrefetchPathElement(New BankCollection(), intermediateRelation, 20, 14, 0, Nothing, Nothing, GetRelationsForField("BankCollectionViaMiscellaneousRevenue"), "BankCollectionViaMiscellaneousRevenue", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New BankCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.BankEntity), 0, Nothing, Nothing, GetRelationsForField("BankCollectionViaMiscellaneousRevenue"), "BankCollectionViaMiscellaneousRevenue", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -351,7 +351,7 @@ Namespace EntityClasses
 			Get
 				Dim intermediateRelation As IEntityRelation = Relations.CustomerReceiptVoucherEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "CustomerReceiptVoucher_")
-				Return New PrefetchPathElement(New BankCollection(), intermediateRelation, 20, 14, 0, Nothing, Nothing, GetRelationsForField("BankCollectionViaCustomerReceiptVoucher"), "BankCollectionViaCustomerReceiptVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New BankCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.BankEntity), 0, Nothing, Nothing, GetRelationsForField("BankCollectionViaCustomerReceiptVoucher"), "BankCollectionViaCustomerReceiptVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -360,7 +360,7 @@ Namespace EntityClasses
 			Get
 				Dim intermediateRelation As IEntityRelation = Relations.VendorReceiptVoucherEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "VendorReceiptVoucher_")
-				Return New PrefetchPathElement(New BankCollection(), intermediateRelation, 20, 14, 0, Nothing, Nothing, GetRelationsForField("BankCollectionViaVendorReceiptVoucher"), "BankCollectionViaVendorReceiptVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New BankCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.BankEntity), 0, Nothing, Nothing, GetRelationsForField("BankCollectionViaVendorReceiptVoucher"), "BankCollectionViaVendorReceiptVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -369,7 +369,7 @@ Namespace EntityClasses
 			Get
 				Dim intermediateRelation As IEntityRelation = Relations.VendorPaymentVoucherEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "VendorPaymentVoucher_")
-				Return New PrefetchPathElement(New BankCollection(), intermediateRelation, 20, 14, 0, Nothing, Nothing, GetRelationsForField("BankCollectionViaVendorPaymentVoucher"), "BankCollectionViaVendorPaymentVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New BankCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.BankEntity), 0, Nothing, Nothing, GetRelationsForField("BankCollectionViaVendorPaymentVoucher"), "BankCollectionViaVendorPaymentVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -378,7 +378,7 @@ Namespace EntityClasses
 			Get
 				Dim intermediateRelation As IEntityRelation = Relations.EmployeeReceiptVoucherEntityUsingStrCashAccountId
 				intermediateRelation.SetAliases(String.Empty, "EmployeeReceiptVoucher_")
-				Return New PrefetchPathElement(New BankCollection(), intermediateRelation, 20, 14, 0, Nothing, Nothing, GetRelationsForField("BankCollectionViaEmployeeReceiptVoucher"), "BankCollectionViaEmployeeReceiptVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New BankCollection(), intermediateRelation, CInt(EntityType.CashAccountEntity), CInt(EntityType.BankEntity), 0, Nothing, Nothing, GetRelationsForField("BankCollectionViaEmployeeReceiptVoucher"), "BankCollectionViaEmployeeReceiptVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 #End Region

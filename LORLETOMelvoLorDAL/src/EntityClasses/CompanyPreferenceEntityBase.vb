@@ -859,7 +859,7 @@ Namespace EntityClasses
 		<System.Xml.Serialization.XmlIgnore()> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				Return 22
+				Return CInt(EntityType.CompanyPreferenceEntity)
 			End Get
 		End Property
 

@@ -627,7 +627,7 @@ Namespace EntityClasses
 				' Takes the single relation GetRelationsForField returns for
 				' "CostCenterAllocation". If that case name changes, the collection comes back
 				' empty and index 0 throws.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CostCenterAllocationCollection(), CType(GetRelationsForField("CostCenterAllocation")(0), IEntityRelation), 23, 24, 0, Nothing, Nothing, Nothing, "CostCenterAllocation", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CostCenterAllocationCollection(), CType(GetRelationsForField("CostCenterAllocation")(0), IEntityRelation), CInt(EntityType.CostCenterEntity), CInt(EntityType.CostCenterAllocationEntity), 0, Nothing, Nothing, Nothing, "CostCenterAllocation", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
 			End Get
 		End Property
 
@@ -638,8 +638,8 @@ Namespace EntityClasses
 				' The start side stays unaliased. The end side gets "CostCenterAllocation_", the
 				' same alias the relations from GetRelationsForField join on.
 				relationToAccount.SetAliases(String.Empty, "CostCenterAllocation_")
-				' 23 is the same value LLBLGenProEntityTypeValue returns for this entity.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.AccountCollection(), relationToAccount, 23, 0, 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaCostCenterAllocation"), "AccountCollectionViaCostCenterAllocation", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' CostCenterEntity is the entity type LLBLGenProEntityTypeValue returns for this entity.
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.AccountCollection(), relationToAccount, CInt(EntityType.CostCenterEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaCostCenterAllocation"), "AccountCollectionViaCostCenterAllocation", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -921,7 +921,7 @@ Namespace EntityClasses
 		<System.Xml.Serialization.XmlIgnore()> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				Return 23
+				Return CInt(EntityType.CostCenterEntity)
 			End Get
 		End Property
 

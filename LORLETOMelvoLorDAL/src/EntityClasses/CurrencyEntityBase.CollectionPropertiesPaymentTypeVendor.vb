@@ -740,7 +740,7 @@ Namespace EntityClasses
 			Get
 				' This is a constant and does not depend on the record's data, so every instance
 				' of this class reports the same type value.
-				Return 26
+				Return CInt(EntityType.CurrencyEntity)
 			End Get
 		End Property
 	End Class

@@ -19,12 +19,13 @@ Namespace EntityClasses
                 ' told apart from other joins to Purchase in the same query. The start side keeps
                 ' an empty alias.
                 relationReverse.SetAliases(String.Empty, "Purchase_")
-                ' The second number changes with the target collection: 115 with VendorCollection,
-                ' 120 with WarehouseCollection. When copying an element, change it together with
+                ' The second entity type changes with the target collection: VendorEntity with
+                ' VendorCollection, WarehouseEntity with WarehouseCollection. When copying an
+                ' element, change it together with
                 ' the collection. The 0 sets no cap on fetched items, and the two Nothing values
                 ' pass no sorter and no extra filter. The name string is used both as the key for
                 ' GetRelationsForField and as the property name, so the two must stay identical.
-                Return New PrefetchPathElement(New VendorCollection(), relationReverse, 26, 115, 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaPurchase"), "VendorCollectionViaPurchase", RelationType.ManyToMany)
+                Return New PrefetchPathElement(New VendorCollection(), relationReverse, CInt(EntityType.CurrencyEntity), CInt(EntityType.VendorEntity), 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaPurchase"), "VendorCollectionViaPurchase", RelationType.ManyToMany)
             End Get
         End Property
 
@@ -35,9 +36,9 @@ Namespace EntityClasses
                 ' The alias follows the intermediate entity's name plus an underscore, as in the
                 ' other elements, so each path through a different table gets its own alias.
                 relationReverse.SetAliases(String.Empty, "ServicePurchase_")
-                ' Same target type number as the other Vendor elements, because only the
+                ' Same target entity type as the other Vendor elements, because only the
                 ' intermediate relation differs.
-                Return New PrefetchPathElement(New VendorCollection(), relationReverse, 26, 115, 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaServicePurchase"), "VendorCollectionViaServicePurchase", RelationType.ManyToMany)
+                Return New PrefetchPathElement(New VendorCollection(), relationReverse, CInt(EntityType.CurrencyEntity), CInt(EntityType.VendorEntity), 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaServicePurchase"), "VendorCollectionViaServicePurchase", RelationType.ManyToMany)
             End Get
         End Property
 
@@ -46,7 +47,7 @@ Namespace EntityClasses
             Get
                 Dim relationReverse As IEntityRelation = Relations.PurchaseReturnEntityUsingStrCurrencyId
                 relationReverse.SetAliases(String.Empty, "PurchaseReturn_")
-                Return New PrefetchPathElement(New VendorCollection(), relationReverse, 26, 115, 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaPurchaseReturn"), "VendorCollectionViaPurchaseReturn", RelationType.ManyToMany)
+                Return New PrefetchPathElement(New VendorCollection(), relationReverse, CInt(EntityType.CurrencyEntity), CInt(EntityType.VendorEntity), 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaPurchaseReturn"), "VendorCollectionViaPurchaseReturn", RelationType.ManyToMany)
             End Get
         End Property
 
@@ -55,7 +56,7 @@ Namespace EntityClasses
             Get
                 Dim relationReverse As IEntityRelation = Relations.PurchaseOrderEntityUsingStrCurrencyId
                 relationReverse.SetAliases(String.Empty, "PurchaseOrder_")
-                Return New PrefetchPathElement(New VendorCollection(), relationReverse, 26, 115, 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaPurchaseOrder"), "VendorCollectionViaPurchaseOrder", RelationType.ManyToMany)
+                Return New PrefetchPathElement(New VendorCollection(), relationReverse, CInt(EntityType.CurrencyEntity), CInt(EntityType.VendorEntity), 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaPurchaseOrder"), "VendorCollectionViaPurchaseOrder", RelationType.ManyToMany)
             End Get
         End Property
 
@@ -64,7 +65,7 @@ Namespace EntityClasses
             Get
                 Dim relationReverse As IEntityRelation = Relations.PurchaseCostEntityUsingStrCurrencyId
                 relationReverse.SetAliases(String.Empty, "PurchaseCost_")
-                Return New PrefetchPathElement(New VendorCollection(), relationReverse, 26, 115, 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaPurchaseCost"), "VendorCollectionViaPurchaseCost", RelationType.ManyToMany)
+                Return New PrefetchPathElement(New VendorCollection(), relationReverse, CInt(EntityType.CurrencyEntity), CInt(EntityType.VendorEntity), 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaPurchaseCost"), "VendorCollectionViaPurchaseCost", RelationType.ManyToMany)
             End Get
         End Property
 
@@ -72,13 +73,13 @@ Namespace EntityClasses
         Public Shared ReadOnly Property PrefetchPathWarehouseCollectionViaPurchase() As IPrefetchPathElement
             Get
                 ' This is the same relation and alias as the Vendor element through Purchase. The
-                ' two elements differ only in the far-side collection, its type number and the
+                ' two elements differ only in the far-side collection, its entity type and the
                 ' property name.
                 Dim relationReverse As IEntityRelation = Relations.PurchaseEntityUsingStrCurrencyId
                 relationReverse.SetAliases(String.Empty, "Purchase_")
-                ' 120 goes with WarehouseCollection. Copying a Vendor element here without
-                ' changing it would pair a Warehouse collection with the Vendor number.
-                Return New PrefetchPathElement(New WarehouseCollection(), relationReverse, 26, 120, 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaPurchase"), "WarehouseCollectionViaPurchase", RelationType.ManyToMany)
+                ' WarehouseEntity goes with WarehouseCollection. Copying a Vendor element here
+                ' without changing it would pair a Warehouse collection with the Vendor entity type.
+                Return New PrefetchPathElement(New WarehouseCollection(), relationReverse, CInt(EntityType.CurrencyEntity), CInt(EntityType.WarehouseEntity), 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaPurchase"), "WarehouseCollectionViaPurchase", RelationType.ManyToMany)
             End Get
         End Property
 
@@ -87,7 +88,7 @@ Namespace EntityClasses
             Get
                 Dim relationReverse As IEntityRelation = Relations.AssetPurchaseEntityUsingStrCurrencyId
                 relationReverse.SetAliases(String.Empty, "AssetPurchase_")
-                Return New PrefetchPathElement(New WarehouseCollection(), relationReverse, 26, 120, 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaAssetPurchase"), "WarehouseCollectionViaAssetPurchase", RelationType.ManyToMany)
+                Return New PrefetchPathElement(New WarehouseCollection(), relationReverse, CInt(EntityType.CurrencyEntity), CInt(EntityType.WarehouseEntity), 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaAssetPurchase"), "WarehouseCollectionViaAssetPurchase", RelationType.ManyToMany)
             End Get
         End Property
 
@@ -96,7 +97,7 @@ Namespace EntityClasses
             Get
                 Dim relationReverse As IEntityRelation = Relations.PurchaseReturnEntityUsingStrCurrencyId
                 relationReverse.SetAliases(String.Empty, "PurchaseReturn_")
-                Return New PrefetchPathElement(New WarehouseCollection(), relationReverse, 26, 120, 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaPurchaseReturn"), "WarehouseCollectionViaPurchaseReturn", RelationType.ManyToMany)
+                Return New PrefetchPathElement(New WarehouseCollection(), relationReverse, CInt(EntityType.CurrencyEntity), CInt(EntityType.WarehouseEntity), 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaPurchaseReturn"), "WarehouseCollectionViaPurchaseReturn", RelationType.ManyToMany)
             End Get
         End Property
 
@@ -105,7 +106,7 @@ Namespace EntityClasses
             Get
                 Dim relationReverse As IEntityRelation = Relations.PurchaseOrderEntityUsingStrCurrencyId
                 relationReverse.SetAliases(String.Empty, "PurchaseOrder_")
-                Return New PrefetchPathElement(New WarehouseCollection(), relationReverse, 26, 120, 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaPurchaseOrder"), "WarehouseCollectionViaPurchaseOrder", RelationType.ManyToMany)
+                Return New PrefetchPathElement(New WarehouseCollection(), relationReverse, CInt(EntityType.CurrencyEntity), CInt(EntityType.WarehouseEntity), 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaPurchaseOrder"), "WarehouseCollectionViaPurchaseOrder", RelationType.ManyToMany)
             End Get
         End Property
 #End Region

@@ -24,10 +24,11 @@ Namespace EntityClasses
 
 				' Only the collection, the fourth argument and the two name strings differ between
 				' the paths here. The third argument is the same in every path. The fourth always
-				' goes with the collection type: 27 with CustomerCollection, 45 with
-				' EmployeeCollection and 78 with PaymentTypeCollection. When you copy a path to
-				' point at a new target, change the collection and this number together.
-				Return New PrefetchPathElement(New CustomerCollection(), relationToUse, 26, 27, 0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerReceiptVoucher"), "CustomerCollectionViaCustomerReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' goes with the collection type: CustomerEntity with CustomerCollection,
+				' EmployeeEntity with EmployeeCollection and PaymentTypeEntity with
+				' PaymentTypeCollection. When you copy a path to point at a new target, change the
+				' collection and this entity type together.
+				Return New PrefetchPathElement(New CustomerCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.CustomerEntity), 0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerReceiptVoucher"), "CustomerCollectionViaCustomerReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -44,7 +45,7 @@ Namespace EntityClasses
 				' The 0 places no limit on how many entities are fetched. The two Nothing
 				' arguments attach no sorter and no filter. A caller that needs an order or a
 				' subset sets them on the returned element rather than here.
-				Return New PrefetchPathElement(New CustomerCollection(), relationToUse, 26, 27, 0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerDebitMemo"), "CustomerCollectionViaCustomerDebitMemo", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CustomerCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.CustomerEntity), 0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerDebitMemo"), "CustomerCollectionViaCustomerDebitMemo", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -63,7 +64,7 @@ Namespace EntityClasses
 				' property's own name without its PrefetchPath prefix are the same text. A rename
 				' must change all three, or the relation lookup and the property that receives the
 				' fetched collection stop agreeing.
-				Return New PrefetchPathElement(New CustomerCollection(), relationToUse, 26, 27, 0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerPaymentVoucher"), "CustomerCollectionViaCustomerPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CustomerCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.CustomerEntity), 0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerPaymentVoucher"), "CustomerCollectionViaCustomerPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -79,7 +80,7 @@ Namespace EntityClasses
 				' The relation type is ManyToMany because the currency reaches customers only
 				' through memo rows that carry its id. A customer with no credit memo in this
 				' currency is never loaded by this path.
-				Return New PrefetchPathElement(New CustomerCollection(), relationToUse, 26, 27, 0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerCreditMemo"), "CustomerCollectionViaCustomerCreditMemo", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CustomerCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.CustomerEntity), 0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerCreditMemo"), "CustomerCollectionViaCustomerCreditMemo", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -87,13 +88,13 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathDebitMemoPurposeCollectionViaCustomerDebitMemo() As IPrefetchPathElement
 			Get
 				' This path uses the same relation and alias as the customer path through
-				' CustomerDebitMemo. Only the target collection and its paired number differ.
+				' CustomerDebitMemo. Only the target collection and its paired entity type differ.
 				Dim relationToUse As IEntityRelation = Relations.CustomerDebitMemoEntityUsingStrCurrencyId
 
 				' set aliases
 				relationToUse.SetAliases(String.Empty, "CustomerDebitMemo_")
 
-				Return New PrefetchPathElement(New DebitMemoPurposeCollection(), relationToUse, 26, 43, 0, Nothing, Nothing, GetRelationsForField("DebitMemoPurposeCollectionViaCustomerDebitMemo"), "DebitMemoPurposeCollectionViaCustomerDebitMemo", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New DebitMemoPurposeCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.DebitMemoPurposeEntity), 0, Nothing, Nothing, GetRelationsForField("DebitMemoPurposeCollectionViaCustomerDebitMemo"), "DebitMemoPurposeCollectionViaCustomerDebitMemo", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -107,10 +108,10 @@ Namespace EntityClasses
 				' set aliases
 				relationToUse.SetAliases(String.Empty, "EmployeePaymentVoucher_")
 
-				' All six employee paths pass 45 and an EmployeeCollection. They differ only in
-				' which intermediate record they cross, so the same employee can be reached by
-				' more than one of them.
-				Return New PrefetchPathElement(New EmployeeCollection(), relationToUse, 26, 45, 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeePaymentVoucher"), "EmployeeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' All six employee paths pass EmployeeEntity and an EmployeeCollection. They differ
+				' only in which intermediate record they cross, so the same employee can be reached
+				' by more than one of them.
+				Return New PrefetchPathElement(New EmployeeCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.EmployeeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeePaymentVoucher"), "EmployeeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -124,7 +125,7 @@ Namespace EntityClasses
 				' set aliases
 				relationToUse.SetAliases(String.Empty, "EmployeeSalaryDetail_")
 
-				Return New PrefetchPathElement(New EmployeeCollection(), relationToUse, 26, 45, 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeeSalaryDetail"), "EmployeeCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New EmployeeCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.EmployeeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeeSalaryDetail"), "EmployeeCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -138,7 +139,7 @@ Namespace EntityClasses
 				' set aliases
 				relationToUse.SetAliases(String.Empty, "EmployeeDeduction_")
 
-				Return New PrefetchPathElement(New EmployeeCollection(), relationToUse, 26, 45, 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeeDeduction"), "EmployeeCollectionViaEmployeeDeduction", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New EmployeeCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.EmployeeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeeDeduction"), "EmployeeCollectionViaEmployeeDeduction", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -151,7 +152,7 @@ Namespace EntityClasses
 				' set aliases
 				relationToUse.SetAliases(String.Empty, "EmployeeReceiptVoucher_")
 
-				Return New PrefetchPathElement(New EmployeeCollection(), relationToUse, 26, 45, 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeeReceiptVoucher"), "EmployeeCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New EmployeeCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.EmployeeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeeReceiptVoucher"), "EmployeeCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -164,7 +165,7 @@ Namespace EntityClasses
 				' set aliases
 				relationToUse.SetAliases(String.Empty, "EmployeeBenefitsCalculation_")
 
-				Return New PrefetchPathElement(New EmployeeCollection(), relationToUse, 26, 45, 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeeBenefitsCalculation"), "EmployeeCollectionViaEmployeeBenefitsCalculation", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New EmployeeCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.EmployeeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeeBenefitsCalculation"), "EmployeeCollectionViaEmployeeBenefitsCalculation", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -178,7 +179,7 @@ Namespace EntityClasses
 				' set aliases
 				relationToUse.SetAliases(String.Empty, "EmployeeAddition_")
 
-				Return New PrefetchPathElement(New EmployeeCollection(), relationToUse, 26, 45, 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeeAddition"), "EmployeeCollectionViaEmployeeAddition", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New EmployeeCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.EmployeeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeeAddition"), "EmployeeCollectionViaEmployeeAddition", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -192,7 +193,7 @@ Namespace EntityClasses
 				' set aliases
 				relationToUse.SetAliases(String.Empty, "EmployeeAddition_")
 
-				Return New PrefetchPathElement(New EmployeeAdditionTypeCollection(), relationToUse, 26, 47, 0, Nothing, Nothing, GetRelationsForField("EmployeeAdditionTypeCollectionViaEmployeeAddition"), "EmployeeAdditionTypeCollectionViaEmployeeAddition", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New EmployeeAdditionTypeCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.EmployeeAdditionTypeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeAdditionTypeCollectionViaEmployeeAddition"), "EmployeeAdditionTypeCollectionViaEmployeeAddition", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -206,7 +207,7 @@ Namespace EntityClasses
 				' set aliases
 				relationToUse.SetAliases(String.Empty, "EmployeeDeduction_")
 
-				Return New PrefetchPathElement(New EmployeeDeductionTypeCollection(), relationToUse, 26, 50, 0, Nothing, Nothing, GetRelationsForField("EmployeeDeductionTypeCollectionViaEmployeeDeduction"), "EmployeeDeductionTypeCollectionViaEmployeeDeduction", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New EmployeeDeductionTypeCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.EmployeeDeductionTypeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeDeductionTypeCollectionViaEmployeeDeduction"), "EmployeeDeductionTypeCollectionViaEmployeeDeduction", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -220,7 +221,7 @@ Namespace EntityClasses
 				' set aliases
 				relationToUse.SetAliases(String.Empty, "EmployeePaymentVoucher_")
 
-				Return New PrefetchPathElement(New EmployeePurposeCollection(), relationToUse, 26, 55, 0, Nothing, Nothing, GetRelationsForField("EmployeePurposeCollectionViaEmployeePaymentVoucher"), "EmployeePurposeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New EmployeePurposeCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.EmployeePurposeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeePurposeCollectionViaEmployeePaymentVoucher"), "EmployeePurposeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -232,7 +233,7 @@ Namespace EntityClasses
 				' set aliases
 				relationToUse.SetAliases(String.Empty, "EmployeeReceiptVoucher_")
 
-				Return New PrefetchPathElement(New EmployeePurposeCollection(), relationToUse, 26, 55, 0, Nothing, Nothing, GetRelationsForField("EmployeePurposeCollectionViaEmployeeReceiptVoucher"), "EmployeePurposeCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New EmployeePurposeCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.EmployeePurposeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeePurposeCollectionViaEmployeeReceiptVoucher"), "EmployeePurposeCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -246,7 +247,7 @@ Namespace EntityClasses
 				' set aliases
 				relationToUse.SetAliases(String.Empty, "EmployeeSalaryDetail_")
 
-				Return New PrefetchPathElement(New EmployeeSalaryCollection(), relationToUse, 26, 57, 0, Nothing, Nothing, GetRelationsForField("EmployeeSalaryCollectionViaEmployeeSalaryDetail"), "EmployeeSalaryCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New EmployeeSalaryCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.EmployeeSalaryEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeSalaryCollectionViaEmployeeSalaryDetail"), "EmployeeSalaryCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -260,7 +261,7 @@ Namespace EntityClasses
 				' set aliases
 				relationToUse.SetAliases(String.Empty, "MiscellaneousPayment_")
 
-				Return New PrefetchPathElement(New PayeeCollection(), relationToUse, 26, 77, 0, Nothing, Nothing, GetRelationsForField("PayeeCollectionViaMiscellaneousPayment"), "PayeeCollectionViaMiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PayeeCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.PayeeEntity), 0, Nothing, Nothing, GetRelationsForField("PayeeCollectionViaMiscellaneousPayment"), "PayeeCollectionViaMiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -279,7 +280,7 @@ Namespace EntityClasses
 				' There is one PaymentType path for each intermediate kind. Each fetches only the
 				' payment types that records of that kind use in this currency, so the six results
 				' can overlap or differ.
-				Return New PrefetchPathElement(New PaymentTypeCollection(), relationToUse, 26, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaCustomerReceiptVoucher"), "PaymentTypeCollectionViaCustomerReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PaymentTypeCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaCustomerReceiptVoucher"), "PaymentTypeCollectionViaCustomerReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -291,7 +292,7 @@ Namespace EntityClasses
 				' set aliases
 				relationToUse.SetAliases(String.Empty, "EmployeeReceiptVoucher_")
 
-				Return New PrefetchPathElement(New PaymentTypeCollection(), relationToUse, 26, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeeReceiptVoucher"), "PaymentTypeCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PaymentTypeCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeeReceiptVoucher"), "PaymentTypeCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -303,7 +304,7 @@ Namespace EntityClasses
 				' set aliases
 				relationToUse.SetAliases(String.Empty, "EmployeePaymentVoucher_")
 
-				Return New PrefetchPathElement(New PaymentTypeCollection(), relationToUse, 26, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeePaymentVoucher"), "PaymentTypeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PaymentTypeCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeePaymentVoucher"), "PaymentTypeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -316,7 +317,7 @@ Namespace EntityClasses
 				' set aliases
 				relationToUse.SetAliases(String.Empty, "MiscellaneousRevenue_")
 
-				Return New PrefetchPathElement(New PaymentTypeCollection(), relationToUse, 26, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaMiscellaneousRevenue"), "PaymentTypeCollectionViaMiscellaneousRevenue", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PaymentTypeCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaMiscellaneousRevenue"), "PaymentTypeCollectionViaMiscellaneousRevenue", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -328,7 +329,7 @@ Namespace EntityClasses
 				' set aliases
 				relationToUse.SetAliases(String.Empty, "MiscellaneousPayment_")
 
-				Return New PrefetchPathElement(New PaymentTypeCollection(), relationToUse, 26, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaMiscellaneousPayment"), "PaymentTypeCollectionViaMiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PaymentTypeCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaMiscellaneousPayment"), "PaymentTypeCollectionViaMiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -340,7 +341,7 @@ Namespace EntityClasses
 				' set aliases
 				relationToUse.SetAliases(String.Empty, "CustomerPaymentVoucher_")
 
-				Return New PrefetchPathElement(New PaymentTypeCollection(), relationToUse, 26, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaCustomerPaymentVoucher"), "PaymentTypeCollectionViaCustomerPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PaymentTypeCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaCustomerPaymentVoucher"), "PaymentTypeCollectionViaCustomerPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -352,7 +353,7 @@ Namespace EntityClasses
 				' set aliases
 				relationToUse.SetAliases(String.Empty, "EmployeeSalaryDetail_")
 
-				Return New PrefetchPathElement(New PaymentTypeCollection(), relationToUse, 26, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeeSalaryDetail"), "PaymentTypeCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PaymentTypeCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeeSalaryDetail"), "PaymentTypeCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -366,7 +367,7 @@ Namespace EntityClasses
 				' set aliases
 				relationToUse.SetAliases(String.Empty, "PurchaseCost_")
 
-				Return New PrefetchPathElement(New PurchaseCollection(), relationToUse, 26, 84, 0, Nothing, Nothing, GetRelationsForField("PurchaseCollectionViaPurchaseCost"), "PurchaseCollectionViaPurchaseCost", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PurchaseCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.PurchaseEntity), 0, Nothing, Nothing, GetRelationsForField("PurchaseCollectionViaPurchaseCost"), "PurchaseCollectionViaPurchaseCost", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -378,7 +379,7 @@ Namespace EntityClasses
 				' set aliases
 				relationToUse.SetAliases(String.Empty, "PurchaseCost_")
 
-				Return New PrefetchPathElement(New PurchaseCostTypeCollection(), relationToUse, 26, 86, 0, Nothing, Nothing, GetRelationsForField("PurchaseCostTypeCollectionViaPurchaseCost"), "PurchaseCostTypeCollectionViaPurchaseCost", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PurchaseCostTypeCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.PurchaseCostTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PurchaseCostTypeCollectionViaPurchaseCost"), "PurchaseCostTypeCollectionViaPurchaseCost", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -392,7 +393,7 @@ Namespace EntityClasses
 				' set aliases
 				relationToUse.SetAliases(String.Empty, "AssetPurchase_")
 
-				Return New PrefetchPathElement(New VendorCollection(), relationToUse, 26, 115, 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaAssetPurchase"), "VendorCollectionViaAssetPurchase", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New VendorCollection(), relationToUse, CInt(EntityType.CurrencyEntity), CInt(EntityType.VendorEntity), 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaAssetPurchase"), "VendorCollectionViaAssetPurchase", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 

@@ -78,10 +78,11 @@ Namespace EntityClasses
 		''' </summary>
 		Public Shared ReadOnly Property PrefetchPathAsset() As IPrefetchPathElement
 			Get
-				' The first number is the same 29 that LLBLGenProEntityTypeValue returns. The
-				' relation is the first entry GetRelationsForField gives for "Asset", so that name
-				' must stay in step with the Select Case there.
-				Return New PrefetchPathElement(New AssetCollection(), CType(GetRelationsForField("Asset")(0), IEntityRelation), 29, 2, 0, Nothing, Nothing, Nothing, "Asset", RelationType.ManyToOne)
+				' The first entity type is the same CustomerAssetSaleDetailEntity that
+				' LLBLGenProEntityTypeValue returns. The relation is the first entry
+				' GetRelationsForField gives for "Asset", so that name must stay in step with the
+				' Select Case there.
+				Return New PrefetchPathElement(New AssetCollection(), CType(GetRelationsForField("Asset")(0), IEntityRelation), CInt(EntityType.CustomerAssetSaleDetailEntity), CInt(EntityType.AssetEntity), 0, Nothing, Nothing, Nothing, "Asset", RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -92,7 +93,7 @@ Namespace EntityClasses
 			Get
 				' Takes element (0) from GetRelationsForField("CustomerAssetSale"). If the name
 				' does not match a case there, the collection is empty and indexing it throws.
-				Return New PrefetchPathElement(New CustomerAssetSaleCollection(), CType(GetRelationsForField("CustomerAssetSale")(0), IEntityRelation), 29, 28, 0, Nothing, Nothing, Nothing, "CustomerAssetSale", RelationType.ManyToOne)
+				Return New PrefetchPathElement(New CustomerAssetSaleCollection(), CType(GetRelationsForField("CustomerAssetSale")(0), IEntityRelation), CInt(EntityType.CustomerAssetSaleDetailEntity), CInt(EntityType.CustomerAssetSaleEntity), 0, Nothing, Nothing, Nothing, "CustomerAssetSale", RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -433,7 +434,7 @@ Namespace EntityClasses
 		<XmlIgnore()> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				Return 29
+				Return CInt(EntityType.CustomerAssetSaleDetailEntity)
 			End Get
 		End Property
 

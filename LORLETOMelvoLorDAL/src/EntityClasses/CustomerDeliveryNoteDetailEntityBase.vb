@@ -1088,7 +1088,7 @@ Namespace EntityClasses
 			Get
 				' This value identifies the entity type and is also passed to the prefetch path
 				' elements below.
-				Return 33
+				Return CInt(EntityType.CustomerDeliveryNoteDetailEntity)
 			End Get
 		End Property
 		
@@ -1101,18 +1101,18 @@ Namespace EntityClasses
 		''' <returns>Ready to use IPrefetchPathElement implementation.</returns>
 		Public Shared ReadOnly Property PrefetchPathCustomerDeliveryNote() As IPrefetchPathElement
 			Get
-				' Index 0 takes the single relation GetRelationsForField returns for this name. 33
-				' matches LLBLGenProEntityTypeValue of this entity.
-				Return New PrefetchPathElement(New CustomerDeliveryNoteCollection(), CType(GetRelationsForField("CustomerDeliveryNote")(0), IEntityRelation), 33, 32, 0, Nothing, Nothing, Nothing, "CustomerDeliveryNote", RelationType.ManyToOne)
+				' Index 0 takes the single relation GetRelationsForField returns for this name.
+				' CustomerDeliveryNoteDetailEntity matches LLBLGenProEntityTypeValue of this entity.
+				Return New PrefetchPathElement(New CustomerDeliveryNoteCollection(), CType(GetRelationsForField("CustomerDeliveryNote")(0), IEntityRelation), CInt(EntityType.CustomerDeliveryNoteDetailEntity), CInt(EntityType.CustomerDeliveryNoteEntity), 0, Nothing, Nothing, Nothing, "CustomerDeliveryNote", RelationType.ManyToOne)
 			End Get
 		End Property
 		''' <summary> Creates a prefetch path element based on a relation. Specialized in creating path elements for this entity.</summary>
 		''' <returns>Ready to use IPrefetchPathElement implementation.</returns>
 		Public Shared ReadOnly Property PrefetchPathInventoryItem() As IPrefetchPathElement
 			Get
-				' Index 0 takes the single relation returned for InventoryItem. 33 matches this
-				' entity's type value.
-				Return New PrefetchPathElement(New InventoryItemCollection(), CType(GetRelationsForField("InventoryItem")(0), IEntityRelation), 33, 64, 0, Nothing, Nothing, Nothing, "InventoryItem", RelationType.ManyToOne)
+				' Index 0 takes the single relation returned for InventoryItem.
+				' CustomerDeliveryNoteDetailEntity matches this entity's type value.
+				Return New PrefetchPathElement(New InventoryItemCollection(), CType(GetRelationsForField("InventoryItem")(0), IEntityRelation), CInt(EntityType.CustomerDeliveryNoteDetailEntity), CInt(EntityType.InventoryItemEntity), 0, Nothing, Nothing, Nothing, "InventoryItem", RelationType.ManyToOne)
 			End Get
 		End Property
 		

@@ -1004,7 +1004,7 @@ Namespace EntityClasses
 			Get
 				' A new element is built on every access, so sub-paths added by one caller do not
 				' affect another. Index (0) takes the single relation returned for this field.
-				return new PrefetchPathElement(new CustomerReturnDetailCollection(), CType(GetRelationsForField("CustomerReturnDetail")(0), IEntityRelation), CInt(EntityType.CustomerReturnEntity), 39, 0, Nothing, Nothing, Nothing, "CustomerReturnDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany )
+				return new PrefetchPathElement(new CustomerReturnDetailCollection(), CType(GetRelationsForField("CustomerReturnDetail")(0), IEntityRelation), CInt(EntityType.CustomerReturnEntity), CInt(EntityType.CustomerReturnDetailEntity), 0, Nothing, Nothing, Nothing, "CustomerReturnDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany )
 			End Get
 		End Property
 
@@ -1019,7 +1019,7 @@ Namespace EntityClasses
 
 				' The m:n element pairs the aliased return-to-line relation with the full two-hop
 				' chain, so the aliases must match those in GetRelationsForField.
-				return new PrefetchPathElement(new InventoryItemCollection(),relation, CInt(EntityType.CustomerReturnEntity), 64, 0, Nothing, Nothing, GetRelationsForField("InventoryItemCollectionViaCustomerReturnDetail"), "InventoryItemCollectionViaCustomerReturnDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany )
+				return new PrefetchPathElement(new InventoryItemCollection(),relation, CInt(EntityType.CustomerReturnEntity), CInt(EntityType.InventoryItemEntity), 0, Nothing, Nothing, GetRelationsForField("InventoryItemCollectionViaCustomerReturnDetail"), "InventoryItemCollectionViaCustomerReturnDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany )
 			End Get
 		End Property
 
@@ -1028,7 +1028,7 @@ Namespace EntityClasses
 			Get
 				' A new element on every access. Index (0) is the only relation returned for
 				' "Customer".
-				return new PrefetchPathElement(new CustomerCollection(),CType(GetRelationsForField("Customer")(0), IEntityRelation), CInt(EntityType.CustomerReturnEntity), 27, 0, Nothing, Nothing, Nothing, "Customer", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne )
+				return new PrefetchPathElement(new CustomerCollection(),CType(GetRelationsForField("Customer")(0), IEntityRelation), CInt(EntityType.CustomerReturnEntity), CInt(EntityType.CustomerEntity), 0, Nothing, Nothing, Nothing, "Customer", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne )
 			End Get
 		End Property
 
@@ -1037,7 +1037,7 @@ Namespace EntityClasses
 			Get
 				' A new element on every access. Index (0) is the only relation returned for
 				' "Warehouse".
-				return new PrefetchPathElement(new WarehouseCollection(),CType(GetRelationsForField("Warehouse")(0), IEntityRelation), CInt(EntityType.CustomerReturnEntity), 120, 0, Nothing, Nothing, Nothing, "Warehouse", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne )
+				return new PrefetchPathElement(new WarehouseCollection(),CType(GetRelationsForField("Warehouse")(0), IEntityRelation), CInt(EntityType.CustomerReturnEntity), CInt(EntityType.WarehouseEntity), 0, Nothing, Nothing, Nothing, "Warehouse", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne )
 			End Get
 		End Property
 

@@ -782,7 +782,7 @@ Namespace EntityClasses
 			Get
 				' Takes the first relation returned for "InventoryItem", which must match a case
 				' in GetRelationsForField.
-				return new PrefetchPathElement( new InventoryItemCollection(), CType(GetRelationsForField("InventoryItem")(0), IEntityRelation), CInt(LORLETO.MelvoLor.DAL.EntityType.CustomerSaleDetailEntity), 64, 0, Nothing, Nothing, Nothing, "InventoryItem", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne )
+				return new PrefetchPathElement( new InventoryItemCollection(), CType(GetRelationsForField("InventoryItem")(0), IEntityRelation), CInt(LORLETO.MelvoLor.DAL.EntityType.CustomerSaleDetailEntity), CInt(EntityType.InventoryItemEntity), 0, Nothing, Nothing, Nothing, "InventoryItem", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne )
 			End Get
 		End Property
 		

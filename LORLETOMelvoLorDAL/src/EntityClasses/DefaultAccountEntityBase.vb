@@ -621,7 +621,7 @@ Namespace EntityClasses
 			Get
 				' Index 0 is safe because GetRelationsForField("Account") always adds exactly one
 				' relation.
-				return New PrefetchPathElement(New AccountCollection(), CType(GetRelationsForField("Account")(0), IEntityRelation), CType(EntityType.DefaultAccountEntity, Integer), 0, 0, Nothing, Nothing, Nothing, "Account", RelationType.ManyToOne)
+				return New PrefetchPathElement(New AccountCollection(), CType(GetRelationsForField("Account")(0), IEntityRelation), CType(EntityType.DefaultAccountEntity, Integer), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, Nothing, "Account", RelationType.ManyToOne)
 			End Get
 		End Property
 

@@ -927,24 +927,24 @@ Namespace EntityClasses
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entity of type 'BenefitType'.</summary>
 		Public Shared ReadOnly Property PrefetchPathBenefitType() As IPrefetchPathElement
 			Get
-				' Built from the first relation returned by GetRelationsForField; 48 matches
-				' LLBLGenProEntityTypeValue. Each access returns a new element, so adding
-				' sub-paths to one does not affect another.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.BenefitTypeCollection(), GetRelationsForField("BenefitType")(0), 48, 19, 0, Nothing, Nothing, Nothing, "BenefitType",  SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				' Built from the first relation returned by GetRelationsForField;
+				' EmployeeBenefitsCalculationEntity matches LLBLGenProEntityTypeValue. Each access
+				' returns a new element, so adding sub-paths to one does not affect another.
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.BenefitTypeCollection(), GetRelationsForField("BenefitType")(0), CInt(EntityType.EmployeeBenefitsCalculationEntity), CInt(EntityType.BenefitTypeEntity), 0, Nothing, Nothing, Nothing, "BenefitType",  SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entity of type 'Currency'.</summary>
 		Public Shared ReadOnly Property PrefetchPathCurrency() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), GetRelationsForField("Currency")(0), 48, 26, 0, Nothing, Nothing, Nothing, "Currency",  SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), GetRelationsForField("Currency")(0), CInt(EntityType.EmployeeBenefitsCalculationEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, Nothing, "Currency",  SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entity of type 'Employee'.</summary>
 		Public Shared ReadOnly Property PrefetchPathEmployee() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeeCollection(), GetRelationsForField("Employee")(0), 48, 45, 0, Nothing, Nothing, Nothing, "Employee",  SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeeCollection(), GetRelationsForField("Employee")(0), CInt(EntityType.EmployeeBenefitsCalculationEntity), CInt(EntityType.EmployeeEntity), 0, Nothing, Nothing, Nothing, "Employee",  SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 #End Region
@@ -1350,9 +1350,9 @@ Namespace EntityClasses
 		<Browsable(False)> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				' The same 48 is passed to each PrefetchPathElement above; the two must stay
-				' equal.
-				Return 48
+				' The same value, EmployeeBenefitsCalculationEntity, is passed to each
+				' PrefetchPathElement above; the two must stay equal.
+				Return CInt(EntityType.EmployeeBenefitsCalculationEntity)
 			End Get
 		End Property
 

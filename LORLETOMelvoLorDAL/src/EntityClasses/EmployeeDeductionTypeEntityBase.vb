@@ -806,9 +806,9 @@ Namespace EntityClasses
 		''' <returns>Ready to use IPrefetchPathElement implementation.</returns>
 		Public Shared ReadOnly Property PrefetchPathEmployeeDeduction() As IPrefetchPathElement
 			Get
-				' The value 50 equals LLBLGenProEntityTypeValue, the type of this entity on the
-				' parent side of the path.
-				Return New PrefetchPathElement(New EmployeeDeductionCollection(), CType(GetRelationsForField("EmployeeDeduction")(0), IEntityRelation), 50, 49, 0, Nothing, Nothing, Nothing, "EmployeeDeduction", RelationType.OneToMany)
+				' The entity type EmployeeDeductionTypeEntity equals LLBLGenProEntityTypeValue, the
+				' type of this entity on the parent side of the path.
+				Return New PrefetchPathElement(New EmployeeDeductionCollection(), CType(GetRelationsForField("EmployeeDeduction")(0), IEntityRelation), CInt(EntityType.EmployeeDeductionTypeEntity), CInt(EntityType.EmployeeDeductionEntity), 0, Nothing, Nothing, Nothing, "EmployeeDeduction", RelationType.OneToMany)
 			End Get
 		End Property
 
@@ -823,7 +823,7 @@ Namespace EntityClasses
 				' "EmployeeDeduction_". The latter matches the alias used by the relations passed
 				' in below.
 				intermediateRelation.SetAliases(String.Empty, "EmployeeDeduction_")
-				Return New PrefetchPathElement(New CurrencyCollection(), intermediateRelation, 50, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeeDeduction"), "CurrencyCollectionViaEmployeeDeduction", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CurrencyCollection(), intermediateRelation, CInt(EntityType.EmployeeDeductionTypeEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeeDeduction"), "CurrencyCollectionViaEmployeeDeduction", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -833,7 +833,7 @@ Namespace EntityClasses
 			Get
 				Dim intermediateRelation As IEntityRelation = Relations.EmployeeDeductionEntityUsingStrEmployeeDeductionTypeId
 				intermediateRelation.SetAliases(String.Empty, "EmployeeDeduction_")
-				Return New PrefetchPathElement(New EmployeeCollection(), intermediateRelation, 50, 45, 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeeDeduction"), "EmployeeCollectionViaEmployeeDeduction", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New EmployeeCollection(), intermediateRelation, CInt(EntityType.EmployeeDeductionTypeEntity), CInt(EntityType.EmployeeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeeDeduction"), "EmployeeCollectionViaEmployeeDeduction", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -841,7 +841,7 @@ Namespace EntityClasses
 		''' <returns>Ready to use IPrefetchPathElement implementation.</returns>
 		Public Shared ReadOnly Property PrefetchPathAccount() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New AccountCollection(), CType(GetRelationsForField("Account")(0), IEntityRelation), 50, 0, 0, Nothing, Nothing, Nothing, "Account", RelationType.ManyToOne)
+				Return New PrefetchPathElement(New AccountCollection(), CType(GetRelationsForField("Account")(0), IEntityRelation), CInt(EntityType.EmployeeDeductionTypeEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, Nothing, "Account", RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -1188,9 +1188,9 @@ Namespace EntityClasses
 		<XmlIgnore()> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				' Prefetch path elements in this class pass this same value, 50. The two must stay
-				' equal.
-				Return 50
+				' Prefetch path elements in this class pass this same value,
+				' EmployeeDeductionTypeEntity. The two must stay equal.
+				Return CInt(EntityType.EmployeeDeductionTypeEntity)
 			End Get
 		End Property
 

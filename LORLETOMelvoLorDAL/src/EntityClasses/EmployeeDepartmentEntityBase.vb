@@ -1287,10 +1287,10 @@ Namespace EntityClasses
 		''' <summary>Returns the prefetch path element which can be used to prefetch the entity graph specified with this path, related to EmployeeEntity</summary>
 		Public Shared ReadOnly Property PrefetchPathEmployee() As IPrefetchPathElement
 			Get
-				' The first argument, 51, is this entity's type value (see
+				' The first argument, EmployeeDepartmentEntity, is this entity's type value (see
 				' LLBLGenProEntityTypeValue). The single relation is taken from
 				' GetRelationsForField("Employee"), so the two must stay in step.
-				Return new PrefetchPathElement(New EmployeeCollection(), CType(GetRelationsForField("Employee")(0), IEntityRelation), 51, 45, 0, Nothing, Nothing, Nothing, "Employee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
+				Return new PrefetchPathElement(New EmployeeCollection(), CType(GetRelationsForField("Employee")(0), IEntityRelation), CInt(EntityType.EmployeeDepartmentEntity), CInt(EntityType.EmployeeEntity), 0, Nothing, Nothing, Nothing, "Employee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
 			End Get
 		End Property
 
@@ -1307,7 +1307,7 @@ Namespace EntityClasses
 				' The full two-hop relation set is passed as well, so the prefetch can reach the
 				' accounts through Employee. The member name must match a case in
 				' SetRelatedEntityProperty, or the fetched rows are dropped.
-				Return new PrefetchPathElement(New AccountCollection(), relation, 51, 0, 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaEmployee____"), "AccountCollectionViaEmployee____", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return new PrefetchPathElement(New AccountCollection(), relation, CInt(EntityType.EmployeeDepartmentEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaEmployee____"), "AccountCollectionViaEmployee____", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -1318,7 +1318,7 @@ Namespace EntityClasses
 				' This has the same structure as the other account prefetch, over the loan account
 				' relation.
 				Dim relation As IEntityRelation = Relations.EmployeeEntityUsingStrEmployeeDepartmentId:relation.SetAliases(String.Empty, "Employee_")
-				Return new PrefetchPathElement(New AccountCollection(), relation, 51, 0, 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaEmployee__"), "AccountCollectionViaEmployee__", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return new PrefetchPathElement(New AccountCollection(), relation, CInt(EntityType.EmployeeDepartmentEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaEmployee__"), "AccountCollectionViaEmployee__", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -1329,7 +1329,7 @@ Namespace EntityClasses
 				' This has the same structure as the other account prefetch, over the salary
 				' account relation.
 				Dim relation As IEntityRelation = Relations.EmployeeEntityUsingStrEmployeeDepartmentId:relation.SetAliases(String.Empty, "Employee_")
-				Return new PrefetchPathElement(New AccountCollection(), relation, 51, 0, 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaEmployee___"), "AccountCollectionViaEmployee___", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return new PrefetchPathElement(New AccountCollection(), relation, CInt(EntityType.EmployeeDepartmentEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaEmployee___"), "AccountCollectionViaEmployee___", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -1340,7 +1340,7 @@ Namespace EntityClasses
 				' This has the same structure as the other account prefetch, over the leave
 				' allowance account relation.
 				Dim relation As IEntityRelation = Relations.EmployeeEntityUsingStrEmployeeDepartmentId:relation.SetAliases(String.Empty, "Employee_")
-				Return new PrefetchPathElement(New AccountCollection(), relation, 51, 0, 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaEmployee_"), "AccountCollectionViaEmployee_", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return new PrefetchPathElement(New AccountCollection(), relation, CInt(EntityType.EmployeeDepartmentEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaEmployee_"), "AccountCollectionViaEmployee_", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -1351,7 +1351,7 @@ Namespace EntityClasses
 				' This has the same structure as the other account prefetch, over the indemnity
 				' allowance account relation.
 				Dim relation As IEntityRelation = Relations.EmployeeEntityUsingStrEmployeeDepartmentId:relation.SetAliases(String.Empty, "Employee_")
-				Return new PrefetchPathElement(New AccountCollection(), relation, 51, 0, 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaEmployee"), "AccountCollectionViaEmployee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return new PrefetchPathElement(New AccountCollection(), relation, CInt(EntityType.EmployeeDepartmentEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaEmployee"), "AccountCollectionViaEmployee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -1362,7 +1362,7 @@ Namespace EntityClasses
 				' This has the same structure as the account prefetch paths, ending at the job
 				' title relation.
 				Dim relation As IEntityRelation = Relations.EmployeeEntityUsingStrEmployeeDepartmentId:relation.SetAliases(String.Empty, "Employee_")
-				Return new PrefetchPathElement(New EmployeeJobTitleCollection(), relation, 51, 52, 0, Nothing, Nothing, GetRelationsForField("EmployeeJobTitleCollectionViaEmployee"), "EmployeeJobTitleCollectionViaEmployee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return new PrefetchPathElement(New EmployeeJobTitleCollection(), relation, CInt(EntityType.EmployeeDepartmentEntity), CInt(EntityType.EmployeeJobTitleEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeJobTitleCollectionViaEmployee"), "EmployeeJobTitleCollectionViaEmployee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -1373,7 +1373,7 @@ Namespace EntityClasses
 				' This has the same structure as the account prefetch paths, ending at the
 				' nationality relation.
 				Dim relation As IEntityRelation = Relations.EmployeeEntityUsingStrEmployeeDepartmentId:relation.SetAliases(String.Empty, "Employee_")
-				Return new PrefetchPathElement(New EmployeeNationalityCollection(), relation, 51, 53, 0, Nothing, Nothing, GetRelationsForField("EmployeeNationalityCollectionViaEmployee"), "EmployeeNationalityCollectionViaEmployee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return new PrefetchPathElement(New EmployeeNationalityCollection(), relation, CInt(EntityType.EmployeeDepartmentEntity), CInt(EntityType.EmployeeNationalityEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeNationalityCollectionViaEmployee"), "EmployeeNationalityCollectionViaEmployee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -1831,9 +1831,9 @@ Namespace EntityClasses
 		<Browsable(False), XmlIgnore()> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				' This value, 51, is the same one passed as the first argument to every prefetch
-				' path element above. The two must stay equal.
-				Return 51
+				' This value, EmployeeDepartmentEntity, is the one passed as the first argument to
+				' every prefetch path element above. The two must stay equal.
+				Return CInt(EntityType.EmployeeDepartmentEntity)
 			End Get
 		End Property
 

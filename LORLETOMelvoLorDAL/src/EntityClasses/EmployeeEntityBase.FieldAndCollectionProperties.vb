@@ -23,12 +23,12 @@ Namespace EntityClasses
 		''' without changing other queries. Element (0) of
 		''' GetRelationsForField("AccountLeaveAllowance") is taken, so that lookup must return at
 		''' least one relation. Renaming the field breaks this at run time, not at compile time. The
-		''' destination entity type is passed as 0 here, while the department, job title and
-		''' nationality paths pass their entity type.
+		''' destination entity type is passed as AccountEntity here, while the department, job
+		''' title and nationality paths pass their entity type.
 		''' </summary>
 		Public Shared ReadOnly Property PrefetchPathAccountLeaveAllowance() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountLeaveAllowance")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), 0, 0, Nothing, Nothing, Nothing,"AccountLeaveAllowance", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountLeaveAllowance")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, Nothing,"AccountLeaveAllowance", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 		''' <summary>
@@ -37,7 +37,7 @@ Namespace EntityClasses
 		''' </summary>
 		Public Shared ReadOnly Property PrefetchPathAccountLoan() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountLoan")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), 0, 0, Nothing, Nothing, Nothing,"AccountLoan", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountLoan")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, Nothing,"AccountLoan", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 		''' <summary>
@@ -46,15 +46,15 @@ Namespace EntityClasses
 		''' </summary>
 		Public Shared ReadOnly Property PrefetchPathAccountSalary() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountSalary")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), 0, 0, Nothing, Nothing, Nothing,"AccountSalary", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountSalary")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, Nothing,"AccountSalary", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 		''' <summary>
-		''' Same shape as the other account paths, with 0 as destination entity type.
+		''' Same shape as the other account paths, with AccountEntity as destination entity type.
 		''' </summary>
 		Public Shared ReadOnly Property PrefetchPathAccountSocialSecurity() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountSocialSecurity")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), 0, 0, Nothing, Nothing, Nothing,"AccountSocialSecurity", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountSocialSecurity")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, Nothing,"AccountSocialSecurity", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 		''' <summary>
@@ -62,7 +62,7 @@ Namespace EntityClasses
 		''' </summary>
 		Public Shared ReadOnly Property PrefetchPathAccountIndemnityAllowance() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountIndemnityAllowance")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), 0, 0, Nothing, Nothing, Nothing,"AccountIndemnityAllowance", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountIndemnityAllowance")(0), IEntityRelation),(CInt(EntityType.EmployeeEntity)), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, Nothing,"AccountIndemnityAllowance", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 		''' <summary>

@@ -30,10 +30,10 @@ Partial Public MustInherit Class EmployeeEntityBase
 				relationAlias.SetAliases(String.Empty, "CustomerAssetSale_")
 				' A new collection and a new element are built on every read. A caller can
 				' therefore add sorters, filters or sub-paths to the returned element without
-				' changing what other callers get. The number 45 is the same in every path of this
-				' class, and the second number changes only with the target collection. It is 20
-				' for each cash account path.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CashAccountCollection(), relationAlias, 45, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaCustomerAssetSale"), "CashAccountCollectionViaCustomerAssetSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' changing what other callers get. The entity type EmployeeEntity is the same in
+				' every path of this class, and the second entity type changes only with the target
+				' collection. It is CashAccountEntity for each cash account path.
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CashAccountCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaCustomerAssetSale"), "CashAccountCollectionViaCustomerAssetSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -44,7 +44,7 @@ Partial Public MustInherit Class EmployeeEntityBase
 				' the alias "EmployeeReceiptVoucher_".
 				Dim relationAlias As IEntityRelation = Relations.EmployeeReceiptVoucherEntityUsingStrEmployeeId
 				relationAlias.SetAliases(String.Empty, "EmployeeReceiptVoucher_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CashAccountCollection(), relationAlias, 45, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaEmployeeReceiptVoucher"), "CashAccountCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CashAccountCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaEmployeeReceiptVoucher"), "CashAccountCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -54,7 +54,7 @@ Partial Public MustInherit Class EmployeeEntityBase
 				' with the alias "EmployeePaymentVoucher_".
 				Dim relationAlias As IEntityRelation = Relations.EmployeePaymentVoucherEntityUsingStrEmployeeId
 				relationAlias.SetAliases(String.Empty, "EmployeePaymentVoucher_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CashAccountCollection(), relationAlias, 45, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaEmployeePaymentVoucher"), "CashAccountCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CashAccountCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaEmployeePaymentVoucher"), "CashAccountCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -64,7 +64,7 @@ Partial Public MustInherit Class EmployeeEntityBase
 				' aliased "EmployeeSalaryDetail_".
 				Dim relationAlias As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingStrEmployeeId
 				relationAlias.SetAliases(String.Empty, "EmployeeSalaryDetail_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CashAccountCollection(), relationAlias, 45, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaEmployeeSalaryDetail"), "CashAccountCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CashAccountCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaEmployeeSalaryDetail"), "CashAccountCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -74,7 +74,7 @@ Partial Public MustInherit Class EmployeeEntityBase
 				' paths, aliased "CustomerServiceSale_".
 				Dim relationAlias As IEntityRelation = Relations.CustomerServiceSaleEntityUsingStrSalesEmployeeId
 				relationAlias.SetAliases(String.Empty, "CustomerServiceSale_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CashAccountCollection(), relationAlias, 45, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaCustomerServiceSale"), "CashAccountCollectionViaCustomerServiceSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CashAccountCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaCustomerServiceSale"), "CashAccountCollectionViaCustomerServiceSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -84,17 +84,17 @@ Partial Public MustInherit Class EmployeeEntityBase
 				' paths, and all three share the alias "CustomerSale_".
 				Dim relationAlias As IEntityRelation = Relations.CustomerSaleEntityUsingStrSalesEmployeeId
 				relationAlias.SetAliases(String.Empty, "CustomerSale_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CashAccountCollection(), relationAlias, 45, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaCustomerSale"), "CashAccountCollectionViaCustomerSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CashAccountCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaCustomerSale"), "CashAccountCollectionViaCustomerSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
 		Public Shared ReadOnly Property PrefetchPathCurrencyCollectionViaEmployeePaymentVoucher() As IPrefetchPathElement
 			Get
-				' The second number is 26 in every currency path, whichever intermediate entity
-				' the path runs through.
+				' The second entity type is CurrencyEntity in every currency path, whichever
+				' intermediate entity the path runs through.
 				Dim relationAlias As IEntityRelation = Relations.EmployeePaymentVoucherEntityUsingStrEmployeeId
 				relationAlias.SetAliases(String.Empty, "EmployeePaymentVoucher_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relationAlias, 45, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeePaymentVoucher"), "CurrencyCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeePaymentVoucher"), "CurrencyCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -102,7 +102,7 @@ Partial Public MustInherit Class EmployeeEntityBase
 			Get
 				Dim relationAlias As IEntityRelation = Relations.EmployeeReceiptVoucherEntityUsingStrEmployeeId
 				relationAlias.SetAliases(String.Empty, "EmployeeReceiptVoucher_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relationAlias, 45, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeeReceiptVoucher"), "CurrencyCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeeReceiptVoucher"), "CurrencyCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -110,7 +110,7 @@ Partial Public MustInherit Class EmployeeEntityBase
 			Get
 				Dim relationAlias As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingStrEmployeeId
 				relationAlias.SetAliases(String.Empty, "EmployeeSalaryDetail_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relationAlias, 45, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeeSalaryDetail"), "CurrencyCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeeSalaryDetail"), "CurrencyCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -120,7 +120,7 @@ Partial Public MustInherit Class EmployeeEntityBase
 				' currency path alone.
 				Dim relationAlias As IEntityRelation = Relations.EmployeeBenefitsCalculationEntityUsingStrEmployeeId
 				relationAlias.SetAliases(String.Empty, "EmployeeBenefitsCalculation_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relationAlias, 45, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeeBenefitsCalculation"), "CurrencyCollectionViaEmployeeBenefitsCalculation", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeeBenefitsCalculation"), "CurrencyCollectionViaEmployeeBenefitsCalculation", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -130,7 +130,7 @@ Partial Public MustInherit Class EmployeeEntityBase
 				' alias recurs in the addition type path below.
 				Dim relationAlias As IEntityRelation = Relations.EmployeeAdditionEntityUsingStrEmployeeId
 				relationAlias.SetAliases(String.Empty, "EmployeeAddition_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relationAlias, 45, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeeAddition"), "CurrencyCollectionViaEmployeeAddition", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeeAddition"), "CurrencyCollectionViaEmployeeAddition", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -140,18 +140,18 @@ Partial Public MustInherit Class EmployeeEntityBase
 				' "EmployeeDeduction_" alias recurs in the deduction type path below.
 				Dim relationAlias As IEntityRelation = Relations.EmployeeDeductionEntityUsingStrEmployeeId
 				relationAlias.SetAliases(String.Empty, "EmployeeDeduction_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relationAlias, 45, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeeDeduction"), "CurrencyCollectionViaEmployeeDeduction", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeeDeduction"), "CurrencyCollectionViaEmployeeDeduction", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
 		Public Shared ReadOnly Property PrefetchPathCustomerCollectionViaCustomerSale() As IPrefetchPathElement
 			Get
-				' The second number is 27 in every customer path. Customers are reached through
-				' sales, quotations, service sales and asset sales, each through the
+				' The second entity type is CustomerEntity in every customer path. Customers are
+				' reached through sales, quotations, service sales and asset sales, each through the
 				' sales-employee column.
 				Dim relationAlias As IEntityRelation = Relations.CustomerSaleEntityUsingStrSalesEmployeeId
 				relationAlias.SetAliases(String.Empty, "CustomerSale_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CustomerCollection(), relationAlias, 45, 27, 0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerSale"), "CustomerCollectionViaCustomerSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CustomerCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.CustomerEntity), 0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerSale"), "CustomerCollectionViaCustomerSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -161,7 +161,7 @@ Partial Public MustInherit Class EmployeeEntityBase
 				' aliased "CustomerQuotation_".
 				Dim relationAlias As IEntityRelation = Relations.CustomerQuotationEntityUsingStrSalesEmployeeId
 				relationAlias.SetAliases(String.Empty, "CustomerQuotation_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CustomerCollection(), relationAlias, 45, 27, 0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerQuotation"), "CustomerCollectionViaCustomerQuotation", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CustomerCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.CustomerEntity), 0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerQuotation"), "CustomerCollectionViaCustomerQuotation", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -169,7 +169,7 @@ Partial Public MustInherit Class EmployeeEntityBase
 			Get
 				Dim relationAlias As IEntityRelation = Relations.CustomerServiceSaleEntityUsingStrSalesEmployeeId
 				relationAlias.SetAliases(String.Empty, "CustomerServiceSale_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CustomerCollection(), relationAlias, 45, 27, 0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerServiceSale"), "CustomerCollectionViaCustomerServiceSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CustomerCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.CustomerEntity), 0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerServiceSale"), "CustomerCollectionViaCustomerServiceSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -177,7 +177,7 @@ Partial Public MustInherit Class EmployeeEntityBase
 			Get
 				Dim relationAlias As IEntityRelation = Relations.CustomerAssetSaleEntityUsingStrSalesEmployeeId
 				relationAlias.SetAliases(String.Empty, "CustomerAssetSale_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CustomerCollection(), relationAlias, 45, 27, 0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerAssetSale"), "CustomerCollectionViaCustomerAssetSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CustomerCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.CustomerEntity), 0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerAssetSale"), "CustomerCollectionViaCustomerAssetSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -185,8 +185,9 @@ Partial Public MustInherit Class EmployeeEntityBase
 			Get
 				Dim relationAlias As IEntityRelation = Relations.EmployeeAdditionEntityUsingStrEmployeeId
 				relationAlias.SetAliases(String.Empty, "EmployeeAddition_")
-				' Addition types use 47 as the second number and run through EmployeeAddition.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeeAdditionTypeCollection(), relationAlias, 45, 47, 0, Nothing, Nothing, GetRelationsForField("EmployeeAdditionTypeCollectionViaEmployeeAddition"), "EmployeeAdditionTypeCollectionViaEmployeeAddition", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' Addition types use EmployeeAdditionTypeEntity as the second entity type and run
+				' through EmployeeAddition.
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeeAdditionTypeCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.EmployeeAdditionTypeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeAdditionTypeCollectionViaEmployeeAddition"), "EmployeeAdditionTypeCollectionViaEmployeeAddition", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -194,8 +195,9 @@ Partial Public MustInherit Class EmployeeEntityBase
 			Get
 				Dim relationAlias As IEntityRelation = Relations.EmployeeDeductionEntityUsingStrEmployeeId
 				relationAlias.SetAliases(String.Empty, "EmployeeDeduction_")
-				' Deduction types use 50 as the second number and run through EmployeeDeduction.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeeDeductionTypeCollection(), relationAlias, 45, 50, 0, Nothing, Nothing, GetRelationsForField("EmployeeDeductionTypeCollectionViaEmployeeDeduction"), "EmployeeDeductionTypeCollectionViaEmployeeDeduction", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' Deduction types use EmployeeDeductionTypeEntity as the second entity type and run
+				' through EmployeeDeduction.
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeeDeductionTypeCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.EmployeeDeductionTypeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeDeductionTypeCollectionViaEmployeeDeduction"), "EmployeeDeductionTypeCollectionViaEmployeeDeduction", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -203,9 +205,9 @@ Partial Public MustInherit Class EmployeeEntityBase
 			Get
 				Dim relationAlias As IEntityRelation = Relations.EmployeePaymentVoucherEntityUsingStrEmployeeId
 				relationAlias.SetAliases(String.Empty, "EmployeePaymentVoucher_")
-				' Purposes use 55 as the second number and run through payment or receipt
-				' vouchers.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeePurposeCollection(), relationAlias, 45, 55, 0, Nothing, Nothing, GetRelationsForField("EmployeePurposeCollectionViaEmployeePaymentVoucher"), "EmployeePurposeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' Purposes use EmployeePurposeEntity as the second entity type and run through
+				' payment or receipt vouchers.
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeePurposeCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.EmployeePurposeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeePurposeCollectionViaEmployeePaymentVoucher"), "EmployeePurposeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -213,7 +215,7 @@ Partial Public MustInherit Class EmployeeEntityBase
 			Get
 				Dim relationAlias As IEntityRelation = Relations.EmployeeReceiptVoucherEntityUsingStrEmployeeId
 				relationAlias.SetAliases(String.Empty, "EmployeeReceiptVoucher_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeePurposeCollection(), relationAlias, 45, 55, 0, Nothing, Nothing, GetRelationsForField("EmployeePurposeCollectionViaEmployeeReceiptVoucher"), "EmployeePurposeCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeePurposeCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.EmployeePurposeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeePurposeCollectionViaEmployeeReceiptVoucher"), "EmployeePurposeCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -221,8 +223,9 @@ Partial Public MustInherit Class EmployeeEntityBase
 			Get
 				Dim relationAlias As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingStrEmployeeId
 				relationAlias.SetAliases(String.Empty, "EmployeeSalaryDetail_")
-				' Salaries use 57 as the second number and run through salary details.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeeSalaryCollection(), relationAlias, 45, 57, 0, Nothing, Nothing, GetRelationsForField("EmployeeSalaryCollectionViaEmployeeSalaryDetail"), "EmployeeSalaryCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' Salaries use EmployeeSalaryEntity as the second entity type and run through
+				' salary details.
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.EmployeeSalaryCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.EmployeeSalaryEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeSalaryCollectionViaEmployeeSalaryDetail"), "EmployeeSalaryCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -230,9 +233,9 @@ Partial Public MustInherit Class EmployeeEntityBase
 			Get
 				Dim relationAlias As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingStrEmployeeId
 				relationAlias.SetAliases(String.Empty, "EmployeeSalaryDetail_")
-				' Payment types use 78 as the second number and run through salary details,
-				' receipt vouchers or payment vouchers.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), relationAlias, 45, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeeSalaryDetail"), "PaymentTypeCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' Payment types use PaymentTypeEntity as the second entity type and run through
+				' salary details, receipt vouchers or payment vouchers.
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeeSalaryDetail"), "PaymentTypeCollectionViaEmployeeSalaryDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -240,7 +243,7 @@ Partial Public MustInherit Class EmployeeEntityBase
 			Get
 				Dim relationAlias As IEntityRelation = Relations.EmployeeReceiptVoucherEntityUsingStrEmployeeId
 				relationAlias.SetAliases(String.Empty, "EmployeeReceiptVoucher_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), relationAlias, 45, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeeReceiptVoucher"), "PaymentTypeCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeeReceiptVoucher"), "PaymentTypeCollectionViaEmployeeReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -248,7 +251,7 @@ Partial Public MustInherit Class EmployeeEntityBase
 			Get
 				Dim relationAlias As IEntityRelation = Relations.EmployeePaymentVoucherEntityUsingStrEmployeeId
 				relationAlias.SetAliases(String.Empty, "EmployeePaymentVoucher_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), relationAlias, 45, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeePaymentVoucher"), "PaymentTypeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeePaymentVoucher"), "PaymentTypeCollectionViaEmployeePaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -256,9 +259,9 @@ Partial Public MustInherit Class EmployeeEntityBase
 			Get
 				Dim relationAlias As IEntityRelation = Relations.CustomerSaleEntityUsingStrSalesEmployeeId
 				relationAlias.SetAliases(String.Empty, "CustomerSale_")
-				' Warehouses use 120 as the second number. In this class they run through sales,
-				' asset sales and quotations, all on the sales-employee column.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.WarehouseCollection(), relationAlias, 45, 120, 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaCustomerSale"), "WarehouseCollectionViaCustomerSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' Warehouses use WarehouseEntity as the second entity type. In this class they run
+				' through sales, asset sales and quotations, all on the sales-employee column.
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.WarehouseCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.WarehouseEntity), 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaCustomerSale"), "WarehouseCollectionViaCustomerSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -266,7 +269,7 @@ Partial Public MustInherit Class EmployeeEntityBase
 			Get
 				Dim relationAlias As IEntityRelation = Relations.CustomerAssetSaleEntityUsingStrSalesEmployeeId
 				relationAlias.SetAliases(String.Empty, "CustomerAssetSale_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.WarehouseCollection(), relationAlias, 45, 120, 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaCustomerAssetSale"), "WarehouseCollectionViaCustomerAssetSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.WarehouseCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.WarehouseEntity), 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaCustomerAssetSale"), "WarehouseCollectionViaCustomerAssetSale", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -274,7 +277,7 @@ Partial Public MustInherit Class EmployeeEntityBase
 			Get
 				Dim relationAlias As IEntityRelation = Relations.CustomerQuotationEntityUsingStrSalesEmployeeId
 				relationAlias.SetAliases(String.Empty, "CustomerQuotation_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.WarehouseCollection(), relationAlias, 45, 120, 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaCustomerQuotation"), "WarehouseCollectionViaCustomerQuotation", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.WarehouseCollection(), relationAlias, CInt(EntityType.EmployeeEntity), CInt(EntityType.WarehouseEntity), 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaCustomerQuotation"), "WarehouseCollectionViaCustomerQuotation", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 

@@ -771,7 +771,7 @@ Namespace EntityClasses
 		<Browsable(False), XmlIgnore()>
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				Return 45
+				Return CInt(EntityType.EmployeeEntity)
 			End Get
 		End Property
 		

@@ -293,70 +293,70 @@ Namespace EntityClasses
 				' The field name string appears twice: once to look up the relation and once as
 				' the name the fetched collection is stored under. Both must stay in step. Only
 				' the first relation found for the field is used.
-				Return New PrefetchPathElement(New CustomerAssetSaleCollection(), CType(GetRelationsForField("CustomerAssetSale")(0), IEntityRelation), 45, 28, 0, Nothing, Nothing, Nothing, "CustomerAssetSale", RelationType.OneToMany)
+				Return New PrefetchPathElement(New CustomerAssetSaleCollection(), CType(GetRelationsForField("CustomerAssetSale")(0), IEntityRelation), CInt(EntityType.EmployeeEntity), CInt(EntityType.CustomerAssetSaleEntity), 0, Nothing, Nothing, Nothing, "CustomerAssetSale", RelationType.OneToMany)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'CustomerQuotation'</summary>
 		Public Shared ReadOnly Property PrefetchPathCustomerQuotation() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New CustomerQuotationCollection(), CType(GetRelationsForField("CustomerQuotation")(0), IEntityRelation), 45, 35, 0, Nothing, Nothing, Nothing, "CustomerQuotation", RelationType.OneToMany)
+				Return New PrefetchPathElement(New CustomerQuotationCollection(), CType(GetRelationsForField("CustomerQuotation")(0), IEntityRelation), CInt(EntityType.EmployeeEntity), CInt(EntityType.CustomerQuotationEntity), 0, Nothing, Nothing, Nothing, "CustomerQuotation", RelationType.OneToMany)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'CustomerSale'</summary>
 		Public Shared ReadOnly Property PrefetchPathCustomerSale() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New CustomerSaleCollection(), CType(GetRelationsForField("CustomerSale")(0), IEntityRelation), 45, 40, 0, Nothing, Nothing, Nothing, "CustomerSale", RelationType.OneToMany)
+				Return New PrefetchPathElement(New CustomerSaleCollection(), CType(GetRelationsForField("CustomerSale")(0), IEntityRelation), CInt(EntityType.EmployeeEntity), CInt(EntityType.CustomerSaleEntity), 0, Nothing, Nothing, Nothing, "CustomerSale", RelationType.OneToMany)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'CustomerServiceSale'</summary>
 		Public Shared ReadOnly Property PrefetchPathCustomerServiceSale() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New CustomerServiceSaleCollection(), CType(GetRelationsForField("CustomerServiceSale")(0), IEntityRelation), 45, 42, 0, Nothing, Nothing, Nothing, "CustomerServiceSale", RelationType.OneToMany)
+				Return New PrefetchPathElement(New CustomerServiceSaleCollection(), CType(GetRelationsForField("CustomerServiceSale")(0), IEntityRelation), CInt(EntityType.EmployeeEntity), CInt(EntityType.CustomerServiceSaleEntity), 0, Nothing, Nothing, Nothing, "CustomerServiceSale", RelationType.OneToMany)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'EmployeeAddition'</summary>
 		Public Shared ReadOnly Property PrefetchPathEmployeeAddition() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New EmployeeAdditionCollection(), CType(GetRelationsForField("EmployeeAddition")(0), IEntityRelation), 45, 46, 0, Nothing, Nothing, Nothing, "EmployeeAddition", RelationType.OneToMany)
+				Return New PrefetchPathElement(New EmployeeAdditionCollection(), CType(GetRelationsForField("EmployeeAddition")(0), IEntityRelation), CInt(EntityType.EmployeeEntity), CInt(EntityType.EmployeeAdditionEntity), 0, Nothing, Nothing, Nothing, "EmployeeAddition", RelationType.OneToMany)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'EmployeeBenefitsCalculation'</summary>
 		Public Shared ReadOnly Property PrefetchPathEmployeeBenefitsCalculation() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New EmployeeBenefitsCalculationCollection(), CType(GetRelationsForField("EmployeeBenefitsCalculation")(0), IEntityRelation), 45, 48, 0, Nothing, Nothing, Nothing, "EmployeeBenefitsCalculation", RelationType.OneToMany)
+				Return New PrefetchPathElement(New EmployeeBenefitsCalculationCollection(), CType(GetRelationsForField("EmployeeBenefitsCalculation")(0), IEntityRelation), CInt(EntityType.EmployeeEntity), CInt(EntityType.EmployeeBenefitsCalculationEntity), 0, Nothing, Nothing, Nothing, "EmployeeBenefitsCalculation", RelationType.OneToMany)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'EmployeeDeduction'</summary>
 		Public Shared ReadOnly Property PrefetchPathEmployeeDeduction() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New EmployeeDeductionCollection(), CType(GetRelationsForField("EmployeeDeduction")(0), IEntityRelation), 45, 49, 0, Nothing, Nothing, Nothing, "EmployeeDeduction", RelationType.OneToMany)
+				Return New PrefetchPathElement(New EmployeeDeductionCollection(), CType(GetRelationsForField("EmployeeDeduction")(0), IEntityRelation), CInt(EntityType.EmployeeEntity), CInt(EntityType.EmployeeDeductionEntity), 0, Nothing, Nothing, Nothing, "EmployeeDeduction", RelationType.OneToMany)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'EmployeePaymentVoucher'</summary>
 		Public Shared ReadOnly Property PrefetchPathEmployeePaymentVoucher() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New EmployeePaymentVoucherCollection(), CType(GetRelationsForField("EmployeePaymentVoucher")(0), IEntityRelation), 45, 54, 0, Nothing, Nothing, Nothing, "EmployeePaymentVoucher", RelationType.OneToMany)
+				Return New PrefetchPathElement(New EmployeePaymentVoucherCollection(), CType(GetRelationsForField("EmployeePaymentVoucher")(0), IEntityRelation), CInt(EntityType.EmployeeEntity), CInt(EntityType.EmployeePaymentVoucherEntity), 0, Nothing, Nothing, Nothing, "EmployeePaymentVoucher", RelationType.OneToMany)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'EmployeeReceiptVoucher'</summary>
 		Public Shared ReadOnly Property PrefetchPathEmployeeReceiptVoucher() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New EmployeeReceiptVoucherCollection(), CType(GetRelationsForField("EmployeeReceiptVoucher")(0), IEntityRelation), 45, 56, 0, Nothing, Nothing, Nothing, "EmployeeReceiptVoucher", RelationType.OneToMany)
+				Return New PrefetchPathElement(New EmployeeReceiptVoucherCollection(), CType(GetRelationsForField("EmployeeReceiptVoucher")(0), IEntityRelation), CInt(EntityType.EmployeeEntity), CInt(EntityType.EmployeeReceiptVoucherEntity), 0, Nothing, Nothing, Nothing, "EmployeeReceiptVoucher", RelationType.OneToMany)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'EmployeeSalaryDetail'</summary>
 		Public Shared ReadOnly Property PrefetchPathEmployeeSalaryDetail() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New EmployeeSalaryDetailCollection(), CType(GetRelationsForField("EmployeeSalaryDetail")(0), IEntityRelation), 45, 58, 0, Nothing, Nothing, Nothing, "EmployeeSalaryDetail", RelationType.OneToMany)
+				Return New PrefetchPathElement(New EmployeeSalaryDetailCollection(), CType(GetRelationsForField("EmployeeSalaryDetail")(0), IEntityRelation), CInt(EntityType.EmployeeEntity), CInt(EntityType.EmployeeSalaryDetailEntity), 0, Nothing, Nothing, Nothing, "EmployeeSalaryDetail", RelationType.OneToMany)
 			End Get
 		End Property
 
@@ -370,7 +370,7 @@ Namespace EntityClasses
 				' The Employee side keeps no alias. The intermediate entity gets
 				' "EmployeeSalaryDetail_" so its joins are named apart from the target entity's.
 				intermediateRelation.SetAliases(String.Empty, "EmployeeSalaryDetail_")
-				Return New PrefetchPathElement(New AccountChequeCollection(), intermediateRelation, 45, 1, 0, Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaEmployeeSalaryDetail"), "AccountChequeCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New AccountChequeCollection(), intermediateRelation, CInt(EntityType.EmployeeEntity), CInt(EntityType.AccountChequeEntity), 0, Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaEmployeeSalaryDetail"), "AccountChequeCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -384,7 +384,7 @@ Namespace EntityClasses
 				' The alias names the payment voucher entity in the join. It is the same alias
 				' used by the BankAccount path through payment vouchers.
 				intermediateRelation.SetAliases(String.Empty, "EmployeePaymentVoucher_")
-				Return New PrefetchPathElement(New AccountChequeCollection(), intermediateRelation, 45, 1, 0, Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaEmployeePaymentVoucher"), "AccountChequeCollectionViaEmployeePaymentVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New AccountChequeCollection(), intermediateRelation, CInt(EntityType.EmployeeEntity), CInt(EntityType.AccountChequeEntity), 0, Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaEmployeePaymentVoucher"), "AccountChequeCollectionViaEmployeePaymentVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -395,7 +395,7 @@ Namespace EntityClasses
 				' paths. Each getter builds and aliases its own relation.
 				Dim intermediateRelation As IEntityRelation = Relations.EmployeeReceiptVoucherEntityUsingStrEmployeeId
 				intermediateRelation.SetAliases(String.Empty, "EmployeeReceiptVoucher_")
-				Return New PrefetchPathElement(New BankCollection(), intermediateRelation, 45, 14, 0, Nothing, Nothing, GetRelationsForField("BankCollectionViaEmployeeReceiptVoucher"), "BankCollectionViaEmployeeReceiptVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New BankCollection(), intermediateRelation, CInt(EntityType.EmployeeEntity), CInt(EntityType.BankEntity), 0, Nothing, Nothing, GetRelationsForField("BankCollectionViaEmployeeReceiptVoucher"), "BankCollectionViaEmployeeReceiptVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -406,7 +406,7 @@ Namespace EntityClasses
 				' shared, because each getter reads it through Relations afresh.
 				Dim intermediateRelation As IEntityRelation = Relations.EmployeeReceiptVoucherEntityUsingStrEmployeeId
 				intermediateRelation.SetAliases(String.Empty, "EmployeeReceiptVoucher_")
-				Return New PrefetchPathElement(New BankAccountCollection(), intermediateRelation, 45, 15, 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaEmployeeReceiptVoucher"), "BankAccountCollectionViaEmployeeReceiptVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New BankAccountCollection(), intermediateRelation, CInt(EntityType.EmployeeEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaEmployeeReceiptVoucher"), "BankAccountCollectionViaEmployeeReceiptVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -418,7 +418,7 @@ Namespace EntityClasses
 				' of bank accounts is loaded.
 				Dim intermediateRelation As IEntityRelation = Relations.EmployeePaymentVoucherEntityUsingStrEmployeeId
 				intermediateRelation.SetAliases(String.Empty, "EmployeePaymentVoucher_")
-				Return New PrefetchPathElement(New BankAccountCollection(), intermediateRelation, 45, 15, 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaEmployeePaymentVoucher"), "BankAccountCollectionViaEmployeePaymentVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New BankAccountCollection(), intermediateRelation, CInt(EntityType.EmployeeEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaEmployeePaymentVoucher"), "BankAccountCollectionViaEmployeePaymentVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -429,7 +429,7 @@ Namespace EntityClasses
 				' employee's salary detail rows are loaded.
 				Dim intermediateRelation As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingStrEmployeeId
 				intermediateRelation.SetAliases(String.Empty, "EmployeeSalaryDetail_")
-				Return New PrefetchPathElement(New BankAccountCollection(), intermediateRelation, 45, 15, 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaEmployeeSalaryDetail"), "BankAccountCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New BankAccountCollection(), intermediateRelation, CInt(EntityType.EmployeeEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaEmployeeSalaryDetail"), "BankAccountCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -440,7 +440,7 @@ Namespace EntityClasses
 				' with no calculations loads an empty collection.
 				Dim intermediateRelation As IEntityRelation = Relations.EmployeeBenefitsCalculationEntityUsingStrEmployeeId
 				intermediateRelation.SetAliases(String.Empty, "EmployeeBenefitsCalculation_")
-				Return New PrefetchPathElement(New BenefitTypeCollection(), intermediateRelation, 45, 19, 0, Nothing, Nothing, GetRelationsForField("BenefitTypeCollectionViaEmployeeBenefitsCalculation"), "BenefitTypeCollectionViaEmployeeBenefitsCalculation", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New BenefitTypeCollection(), intermediateRelation, CInt(EntityType.EmployeeEntity), CInt(EntityType.BenefitTypeEntity), 0, Nothing, Nothing, GetRelationsForField("BenefitTypeCollectionViaEmployeeBenefitsCalculation"), "BenefitTypeCollectionViaEmployeeBenefitsCalculation", RelationType.ManyToMany)
 			End Get
 		End Property
 

@@ -1037,10 +1037,10 @@ Namespace EntityClasses
 		''' <summary> Returns the prefetch path element which will load the related Employee entities when executing a prefetch path.</summary>
 		Public Shared ReadOnly Property PrefetchPathEmployee() As IPrefetchPathElement
 			Get
-				' Element 0 of the "Employee" relations is used directly. The leading 53 equals
-				' LLBLGenProEntityTypeValue of this entity.
+				' Element 0 of the "Employee" relations is used directly. The leading entity type,
+				' EmployeeNationalityEntity, equals LLBLGenProEntityTypeValue of this entity.
 				Return New PrefetchPathElement(New EmployeeCollection(), _
-						 CType(GetRelationsForField("Employee")(0), IEntityRelation), 53, 45, 0, Nothing, Nothing, Nothing, "Employee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
+						 CType(GetRelationsForField("Employee")(0), IEntityRelation), CInt(EntityType.EmployeeNationalityEntity), CInt(EntityType.EmployeeEntity), 0, Nothing, Nothing, Nothing, "Employee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
 
 			end Get
 		End Property
@@ -1053,9 +1053,9 @@ Namespace EntityClasses
 				' in GetRelationsForField. That method supplies the rest of the m:n join to the
 				' element.
 				relation.SetAliases(String.Empty, "Employee_")
-				' 53 equals LLBLGenProEntityTypeValue of this entity. The relations from
-				' GetRelationsForField complete the join from employee to account.
-				toReturn = new PrefetchPathElement(New AccountCollection(),relation, 53, 0, 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaEmployee____"), "AccountCollectionViaEmployee____", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				' EmployeeNationalityEntity equals LLBLGenProEntityTypeValue of this entity. The
+				' relations from GetRelationsForField complete the join from employee to account.
+				toReturn = new PrefetchPathElement(New AccountCollection(),relation, CInt(EntityType.EmployeeNationalityEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaEmployee____"), "AccountCollectionViaEmployee____", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 				Return toReturn
 			end Get
 		End Property
@@ -1065,7 +1065,7 @@ Namespace EntityClasses
 				Dim toReturn as IPrefetchPathElement
 				Dim relation as IEntityRelation = Relations.EmployeeEntityUsingStrEmployeeNationalityId
 				relation.SetAliases(String.Empty, "Employee_")
-				toReturn = new PrefetchPathElement(New AccountCollection(),relation, 53, 0, 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaEmployee__"), "AccountCollectionViaEmployee__", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				toReturn = new PrefetchPathElement(New AccountCollection(),relation, CInt(EntityType.EmployeeNationalityEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaEmployee__"), "AccountCollectionViaEmployee__", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 				Return toReturn
 			end Get
 		End Property
@@ -1075,7 +1075,7 @@ Namespace EntityClasses
 				Dim toReturn as IPrefetchPathElement
 				Dim relation as IEntityRelation = Relations.EmployeeEntityUsingStrEmployeeNationalityId
 				relation.SetAliases(String.Empty, "Employee_")
-				toReturn = new PrefetchPathElement(New AccountCollection(),relation, 53, 0, 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaEmployee___"), "AccountCollectionViaEmployee___", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				toReturn = new PrefetchPathElement(New AccountCollection(),relation, CInt(EntityType.EmployeeNationalityEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaEmployee___"), "AccountCollectionViaEmployee___", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 				Return toReturn
 			end Get
 		End Property
@@ -1085,7 +1085,7 @@ Namespace EntityClasses
 				Dim toReturn as IPrefetchPathElement
 				Dim relation as IEntityRelation = Relations.EmployeeEntityUsingStrEmployeeNationalityId
 				relation.SetAliases(String.Empty, "Employee_")
-				toReturn = new PrefetchPathElement(New AccountCollection(),relation, 53, 0, 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaEmployee_"), "AccountCollectionViaEmployee_", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				toReturn = new PrefetchPathElement(New AccountCollection(),relation, CInt(EntityType.EmployeeNationalityEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaEmployee_"), "AccountCollectionViaEmployee_", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 				Return toReturn
 			end Get
 		End Property
@@ -1095,7 +1095,7 @@ Namespace EntityClasses
 				Dim toReturn as IPrefetchPathElement
 				Dim relation as IEntityRelation = Relations.EmployeeEntityUsingStrEmployeeNationalityId
 				relation.SetAliases(String.Empty, "Employee_")
-				toReturn = new PrefetchPathElement(New AccountCollection(),relation, 53, 0, 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaEmployee"), "AccountCollectionViaEmployee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				toReturn = new PrefetchPathElement(New AccountCollection(),relation, CInt(EntityType.EmployeeNationalityEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaEmployee"), "AccountCollectionViaEmployee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 				Return toReturn
 			end Get
 		End Property
@@ -1105,7 +1105,7 @@ Namespace EntityClasses
 				Dim toReturn as IPrefetchPathElement
 				Dim relation as IEntityRelation = Relations.EmployeeEntityUsingStrEmployeeNationalityId
 				relation.SetAliases(String.Empty, "Employee_")
-				toReturn = new PrefetchPathElement(New EmployeeDepartmentCollection(),relation, 53, 51, 0, Nothing, Nothing, GetRelationsForField("EmployeeDepartmentCollectionViaEmployee"), "EmployeeDepartmentCollectionViaEmployee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				toReturn = new PrefetchPathElement(New EmployeeDepartmentCollection(),relation, CInt(EntityType.EmployeeNationalityEntity), CInt(EntityType.EmployeeDepartmentEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeDepartmentCollectionViaEmployee"), "EmployeeDepartmentCollectionViaEmployee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 				Return toReturn
 			end Get
 		End Property
@@ -1115,7 +1115,7 @@ Namespace EntityClasses
 				Dim toReturn as IPrefetchPathElement
 				Dim relation as IEntityRelation = Relations.EmployeeEntityUsingStrEmployeeNationalityId
 				relation.SetAliases(String.Empty, "Employee_")
-				toReturn = new PrefetchPathElement(New EmployeeJobTitleCollection(),relation, 53, 52, 0, Nothing, Nothing, GetRelationsForField("EmployeeJobTitleCollectionViaEmployee"), "EmployeeJobTitleCollectionViaEmployee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				toReturn = new PrefetchPathElement(New EmployeeJobTitleCollection(),relation, CInt(EntityType.EmployeeNationalityEntity), CInt(EntityType.EmployeeJobTitleEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeJobTitleCollectionViaEmployee"), "EmployeeJobTitleCollectionViaEmployee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 				Return toReturn
 			end Get
 		End Property
@@ -1557,7 +1557,7 @@ Namespace EntityClasses
 			Get
 				' The same number is the first type argument of every prefetch path element in
 				' this class, so a change here has to be made there too.
-				Return 53
+				Return CInt(EntityType.EmployeeNationalityEntity)
 			End Get
 		End Property
 

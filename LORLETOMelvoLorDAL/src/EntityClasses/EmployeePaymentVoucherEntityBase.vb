@@ -837,9 +837,9 @@ Namespace EntityClasses
 		''' <summary>Returns a new IPrefetchPathElement object which targets the AccountCheque relation of this entity.</summary>
 		Public Shared ReadOnly Property PrefetchPathAccountCheque() As IPrefetchPathElement
 			Get
-				' The first number equals LLBLGenProEntityTypeValue (54). Index (0) relies on
-				' GetRelationsForField returning exactly one relation for this name.
-				Return New PrefetchPathElement(New AccountChequeCollection(), CType(GetRelationsForField("AccountCheque")(0), IEntityRelation), 54, 1, 0, Nothing, Nothing, Nothing, "AccountCheque", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				' The first entity type is the one LLBLGenProEntityTypeValue returns. Index (0)
+				' relies on GetRelationsForField returning exactly one relation for this name.
+				Return New PrefetchPathElement(New AccountChequeCollection(), CType(GetRelationsForField("AccountCheque")(0), IEntityRelation), CInt(EntityType.EmployeePaymentVoucherEntity), CInt(EntityType.AccountChequeEntity), 0, Nothing, Nothing, Nothing, "AccountCheque", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -847,7 +847,7 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathBankAccount() As IPrefetchPathElement
 			Get
 				' Relies on GetRelationsForField("BankAccount") returning exactly one relation.
-				Return New PrefetchPathElement(New BankAccountCollection(), CType(GetRelationsForField("BankAccount")(0), IEntityRelation), 54, 15, 0, Nothing, Nothing, Nothing, "BankAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New BankAccountCollection(), CType(GetRelationsForField("BankAccount")(0), IEntityRelation), CInt(EntityType.EmployeePaymentVoucherEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, Nothing, "BankAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -855,7 +855,7 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathCashAccount() As IPrefetchPathElement
 			Get
 				' Relies on GetRelationsForField("CashAccount") returning exactly one relation.
-				Return New PrefetchPathElement(New CashAccountCollection(), CType(GetRelationsForField("CashAccount")(0), IEntityRelation), 54, 20, 0, Nothing, Nothing, Nothing, "CashAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New CashAccountCollection(), CType(GetRelationsForField("CashAccount")(0), IEntityRelation), CInt(EntityType.EmployeePaymentVoucherEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, Nothing, "CashAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -863,7 +863,7 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathCurrency() As IPrefetchPathElement
 			Get
 				' Relies on GetRelationsForField("Currency") returning exactly one relation.
-				Return New PrefetchPathElement(New CurrencyCollection(), CType(GetRelationsForField("Currency")(0), IEntityRelation), 54, 26, 0, Nothing, Nothing, Nothing, "Currency", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New CurrencyCollection(), CType(GetRelationsForField("Currency")(0), IEntityRelation), CInt(EntityType.EmployeePaymentVoucherEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, Nothing, "Currency", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -871,7 +871,7 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathEmployee() As IPrefetchPathElement
 			Get
 				' Relies on GetRelationsForField("Employee") returning exactly one relation.
-				Return New PrefetchPathElement(New EmployeeCollection(), CType(GetRelationsForField("Employee")(0), IEntityRelation), 54, 45, 0, Nothing, Nothing, Nothing, "Employee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New EmployeeCollection(), CType(GetRelationsForField("Employee")(0), IEntityRelation), CInt(EntityType.EmployeePaymentVoucherEntity), CInt(EntityType.EmployeeEntity), 0, Nothing, Nothing, Nothing, "Employee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -880,7 +880,7 @@ Namespace EntityClasses
 			Get
 				' Relies on GetRelationsForField("EmployeePurpose") returning exactly one
 				' relation.
-				Return New PrefetchPathElement(New EmployeePurposeCollection(), CType(GetRelationsForField("EmployeePurpose")(0), IEntityRelation), 54, 55, 0, Nothing, Nothing, Nothing, "EmployeePurpose", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New EmployeePurposeCollection(), CType(GetRelationsForField("EmployeePurpose")(0), IEntityRelation), CInt(EntityType.EmployeePaymentVoucherEntity), CInt(EntityType.EmployeePurposeEntity), 0, Nothing, Nothing, Nothing, "EmployeePurpose", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -888,7 +888,7 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathPaymentType() As IPrefetchPathElement
 			Get
 				' Relies on GetRelationsForField("PaymentType") returning exactly one relation.
-				Return New PrefetchPathElement(New PaymentTypeCollection(), CType(GetRelationsForField("PaymentType")(0), IEntityRelation), 54, 78, 0, Nothing, Nothing, Nothing, "PaymentType", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New PaymentTypeCollection(), CType(GetRelationsForField("PaymentType")(0), IEntityRelation), CInt(EntityType.EmployeePaymentVoucherEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, Nothing, "PaymentType", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -1693,8 +1693,8 @@ Namespace EntityClasses
 		<XmlIgnore(), Browsable(False)> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				' Matches the first number in every PrefetchPath property of this class.
-				Return 54
+				' Matches the first entity type in every PrefetchPath property of this class.
+				Return CInt(EntityType.EmployeePaymentVoucherEntity)
 			End Get
 		End Property
 #End Region

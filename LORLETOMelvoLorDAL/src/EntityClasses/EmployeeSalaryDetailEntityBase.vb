@@ -1358,8 +1358,8 @@ Namespace EntityClasses
 			Get
 				' Indexing with (0) depends on "AccountCheque" matching a case in
 				' GetRelationsForField; a mismatch leaves the collection empty and the indexer
-				' fails. The 58 equals LLBLGenProEntityTypeValue.
-				Return New SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New CollectionClasses.AccountChequeCollection(), CType(GetRelationsForField("AccountCheque")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), 58, 1, 0, Nothing, Nothing, Nothing, "AccountCheque", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				' fails. The first entity type is the one LLBLGenProEntityTypeValue returns.
+				Return New SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New CollectionClasses.AccountChequeCollection(), CType(GetRelationsForField("AccountCheque")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), CInt(EntityType.EmployeeSalaryDetailEntity), CInt(EntityType.AccountChequeEntity), 0, Nothing, Nothing, Nothing, "AccountCheque", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -1369,7 +1369,7 @@ Namespace EntityClasses
 			Get
 				' Indexing with (0) depends on "BankAccount" matching a case in
 				' GetRelationsForField.
-				Return New SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New CollectionClasses.BankAccountCollection(), CType(GetRelationsForField("BankAccount")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), 58, 15, 0, Nothing, Nothing, Nothing, "BankAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New CollectionClasses.BankAccountCollection(), CType(GetRelationsForField("BankAccount")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), CInt(EntityType.EmployeeSalaryDetailEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, Nothing, "BankAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -1379,7 +1379,7 @@ Namespace EntityClasses
 			Get
 				' Indexing with (0) depends on "CashAccount" matching a case in
 				' GetRelationsForField.
-				Return New SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New CollectionClasses.CashAccountCollection(), CType(GetRelationsForField("CashAccount")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), 58, 20, 0, Nothing, Nothing, Nothing, "CashAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New CollectionClasses.CashAccountCollection(), CType(GetRelationsForField("CashAccount")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), CInt(EntityType.EmployeeSalaryDetailEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, Nothing, "CashAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -1388,7 +1388,7 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathCurrency() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 			Get
 				' Indexing with (0) depends on "Currency" matching a case in GetRelationsForField.
-				Return New SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New CollectionClasses.CurrencyCollection(), CType(GetRelationsForField("Currency")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), 58, 26, 0, Nothing, Nothing, Nothing, "Currency", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New CollectionClasses.CurrencyCollection(), CType(GetRelationsForField("Currency")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), CInt(EntityType.EmployeeSalaryDetailEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, Nothing, "Currency", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -1397,7 +1397,7 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathEmployee() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 			Get
 				' Indexing with (0) depends on "Employee" matching a case in GetRelationsForField.
-				Return New SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New CollectionClasses.EmployeeCollection(), CType(GetRelationsForField("Employee")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), 58, 45, 0, Nothing, Nothing, Nothing, "Employee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New CollectionClasses.EmployeeCollection(), CType(GetRelationsForField("Employee")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), CInt(EntityType.EmployeeSalaryDetailEntity), CInt(EntityType.EmployeeEntity), 0, Nothing, Nothing, Nothing, "Employee", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -1407,7 +1407,7 @@ Namespace EntityClasses
 			Get
 				' Indexing with (0) depends on "EmployeeSalary" matching a case in
 				' GetRelationsForField.
-				Return New SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New CollectionClasses.EmployeeSalaryCollection(), CType(GetRelationsForField("EmployeeSalary")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), 58, 57, 0, Nothing, Nothing, Nothing, "EmployeeSalary", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New CollectionClasses.EmployeeSalaryCollection(), CType(GetRelationsForField("EmployeeSalary")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), CInt(EntityType.EmployeeSalaryDetailEntity), CInt(EntityType.EmployeeSalaryEntity), 0, Nothing, Nothing, Nothing, "EmployeeSalary", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -1417,7 +1417,7 @@ Namespace EntityClasses
 			Get
 				' Indexing with (0) depends on "PaymentType" matching a case in
 				' GetRelationsForField.
-				Return New SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New CollectionClasses.PaymentTypeCollection(), CType(GetRelationsForField("PaymentType")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), 58, 78, 0, Nothing, Nothing, Nothing, "PaymentType", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New CollectionClasses.PaymentTypeCollection(), CType(GetRelationsForField("PaymentType")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), CInt(EntityType.EmployeeSalaryDetailEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, Nothing, "PaymentType", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -2141,9 +2141,9 @@ Namespace EntityClasses
 		<Browsable(False), System.Xml.Serialization.XmlIgnore()> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				' The same 58 is passed as the first numeric argument of every prefetch path
-				' element above. Changing one means changing all of them.
-				Return 58
+				' The same entity type (EmployeeSalaryDetailEntity) is passed as the first argument
+				' of every prefetch path element above. Changing one means changing all of them.
+				Return CInt(EntityType.EmployeeSalaryDetailEntity)
 			End Get
 		End Property
 		#End Region

@@ -117,9 +117,9 @@ Namespace EntityClasses
 			Get
 				' Index 0 reads the single relation from the "EmployeeSalaryDetail" case of
 				' GetRelationsForField. If that case is renamed or removed, the collection comes
-				' back empty and this index fails. 57 is this entity's type value, the same as
-				' LLBLGenProEntityTypeValue, and 0 puts no cap on the number of lines fetched.
-				Return New PrefetchPathElement(New EmployeeSalaryDetailCollection(), CType(GetRelationsForField("EmployeeSalaryDetail")(0), IEntityRelation), 57, 58, 0, Nothing, Nothing, Nothing, "EmployeeSalaryDetail", RelationType.OneToMany)
+				' back empty and this index fails. EmployeeSalaryEntity is this entity's type, the
+				' same as LLBLGenProEntityTypeValue, and 0 puts no cap on the number of lines fetched.
+				Return New PrefetchPathElement(New EmployeeSalaryDetailCollection(), CType(GetRelationsForField("EmployeeSalaryDetail")(0), IEntityRelation), CInt(EntityType.EmployeeSalaryEntity), CInt(EntityType.EmployeeSalaryDetailEntity), 0, Nothing, Nothing, Nothing, "EmployeeSalaryDetail", RelationType.OneToMany)
 			End Get
 		End Property
 
@@ -131,9 +131,9 @@ Namespace EntityClasses
 				' GetRelationsForField uses as its start alias, so the two join into one path.
 				Dim intermediateRelation As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingStrEmployeeSalaryId
 				intermediateRelation.SetAliases(String.Empty, "EmployeeSalaryDetail_")
-				' 57 must stay equal to LLBLGenProEntityTypeValue. The relation collection
-				' supplies the second hop from the lines to the cheques.
-				Return New PrefetchPathElement(New AccountChequeCollection(), intermediateRelation, 57, 1, 0, Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaEmployeeSalaryDetail"), "AccountChequeCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
+				' EmployeeSalaryEntity must stay equal to LLBLGenProEntityTypeValue. The relation
+				' collection supplies the second hop from the lines to the cheques.
+				Return New PrefetchPathElement(New AccountChequeCollection(), intermediateRelation, CInt(EntityType.EmployeeSalaryEntity), CInt(EntityType.AccountChequeEntity), 0, Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaEmployeeSalaryDetail"), "AccountChequeCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -144,7 +144,7 @@ Namespace EntityClasses
 				' second hop from GetRelationsForField.
 				Dim intermediateRelation As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingStrEmployeeSalaryId
 				intermediateRelation.SetAliases(String.Empty, "EmployeeSalaryDetail_")
-				Return New PrefetchPathElement(New BankAccountCollection(), intermediateRelation, 57, 15, 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaEmployeeSalaryDetail"), "BankAccountCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New BankAccountCollection(), intermediateRelation, CInt(EntityType.EmployeeSalaryEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaEmployeeSalaryDetail"), "BankAccountCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -155,7 +155,7 @@ Namespace EntityClasses
 				' second hop from GetRelationsForField.
 				Dim intermediateRelation As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingStrEmployeeSalaryId
 				intermediateRelation.SetAliases(String.Empty, "EmployeeSalaryDetail_")
-				Return New PrefetchPathElement(New CashAccountCollection(), intermediateRelation, 57, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaEmployeeSalaryDetail"), "CashAccountCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CashAccountCollection(), intermediateRelation, CInt(EntityType.EmployeeSalaryEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaEmployeeSalaryDetail"), "CashAccountCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -166,7 +166,7 @@ Namespace EntityClasses
 				' second hop from GetRelationsForField.
 				Dim intermediateRelation As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingStrEmployeeSalaryId
 				intermediateRelation.SetAliases(String.Empty, "EmployeeSalaryDetail_")
-				Return New PrefetchPathElement(New CurrencyCollection(), intermediateRelation, 57, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeeSalaryDetail"), "CurrencyCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CurrencyCollection(), intermediateRelation, CInt(EntityType.EmployeeSalaryEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeeSalaryDetail"), "CurrencyCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -177,7 +177,7 @@ Namespace EntityClasses
 				' second hop from GetRelationsForField.
 				Dim intermediateRelation As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingStrEmployeeSalaryId
 				intermediateRelation.SetAliases(String.Empty, "EmployeeSalaryDetail_")
-				Return New PrefetchPathElement(New EmployeeCollection(), intermediateRelation, 57, 45, 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeeSalaryDetail"), "EmployeeCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New EmployeeCollection(), intermediateRelation, CInt(EntityType.EmployeeSalaryEntity), CInt(EntityType.EmployeeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeeSalaryDetail"), "EmployeeCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -188,7 +188,7 @@ Namespace EntityClasses
 				' second hop from GetRelationsForField.
 				Dim intermediateRelation As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingStrEmployeeSalaryId
 				intermediateRelation.SetAliases(String.Empty, "EmployeeSalaryDetail_")
-				Return New PrefetchPathElement(New PaymentTypeCollection(), intermediateRelation, 57, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeeSalaryDetail"), "PaymentTypeCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New PaymentTypeCollection(), intermediateRelation, CInt(EntityType.EmployeeSalaryEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaEmployeeSalaryDetail"), "PaymentTypeCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -660,9 +660,9 @@ Namespace EntityClasses
 		<XmlIgnoreAttribute(), Browsable(False)> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				' 57 identifies this entity type. Every prefetch path property above passes the
-				' same 57 as its head type and must change with it.
-				Return 57
+				' EmployeeSalaryEntity identifies this entity type. Every prefetch path property above passes the
+				' same value as its head type and must change with it.
+				Return CInt(EntityType.EmployeeSalaryEntity)
 			End Get
 		End Property
 

@@ -67,8 +67,8 @@ Namespace EntityClasses
 			Get
 				' Takes the first and only relation returned for "Account". If that case is
 				' removed from GetRelationsForField, the empty collection makes this index throw.
-				' The value 59 matches LLBLGenProEntityTypeValue.
-				return new PrefetchPathElement(New AccountCollection(), CType(GetRelationsForField("Account")(0), IEntityRelation), 59, 0, 0, Nothing, Nothing, Nothing, "Account", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
+				' The entity type FinalAccountEntity matches LLBLGenProEntityTypeValue.
+				return new PrefetchPathElement(New AccountCollection(), CType(GetRelationsForField("Account")(0), IEntityRelation), CInt(EntityType.FinalAccountEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, Nothing, "Account", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
 			End Get
 		End Property
 
@@ -717,7 +717,7 @@ Namespace EntityClasses
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer 
 			Get
 				' Must stay equal to the type value used in PrefetchPathAccount.
-				return 59
+				return CInt(EntityType.FinalAccountEntity)
 			End Get
 		End Property
 

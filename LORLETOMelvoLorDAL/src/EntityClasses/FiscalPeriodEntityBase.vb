@@ -631,7 +631,7 @@ Namespace EntityClasses
 		<Browsable(false)> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				Return CInt(60)
+				Return CInt(EntityType.FiscalPeriodEntity)
 			End Get
 		End Property
 

@@ -569,7 +569,7 @@ Namespace EntityClasses
 		<System.ComponentModel.Browsable(False), System.Xml.Serialization.XmlIgnore(), System.Diagnostics.CodeAnalysis.SuppressMessage("Microsoft.Design", "CA1020")>  _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				Return 61
+				Return CInt(EntityType.FiscalYearEntity)
 			End Get
 		End Property
 

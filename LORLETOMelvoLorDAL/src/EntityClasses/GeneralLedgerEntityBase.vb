@@ -718,7 +718,7 @@ Namespace EntityClasses
 			Get
 				' Relies on GetRelationsForField("Account") returning at least one relation,
 				' because element 0 is read directly.
-				Return New PrefetchPathElement((New AccountCollection()), CType(GetRelationsForField("Account")(0), IEntityRelation), 63, 0, 0, Nothing, Nothing, Nothing, "Account", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement((New AccountCollection()), CType(GetRelationsForField("Account")(0), IEntityRelation), CInt(EntityType.GeneralLedgerEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, Nothing, "Account", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 

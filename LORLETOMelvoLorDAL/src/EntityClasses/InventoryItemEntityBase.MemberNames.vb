@@ -85,7 +85,7 @@ Namespace EntityClasses
 			Get
                 ' Fixed type code for this entity, returned for every instance. It has to match
                 ' the value the data mapper expects for inventory items.
-                Return 64
+                Return CInt(EntityType.InventoryItemEntity)
 			End Get
 		End Property
 

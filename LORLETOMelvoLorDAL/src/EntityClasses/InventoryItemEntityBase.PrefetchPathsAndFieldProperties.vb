@@ -25,7 +25,7 @@ Partial Public MustInherit Class InventoryItemEntityBase
 			' GetRelationsForField returns for "PurchaseOrderDetail" is used. The field name
 			' string must stay in step with that lookup, and it also names the property the
 			' fetched rows are attached to.
-			Return New PrefetchPathElement(New PurchaseOrderDetailCollection(), CType(InventoryItemEntityBase.GetRelationsForField("PurchaseOrderDetail")(0), IEntityRelation), 64, 89, 0, Nothing, Nothing, Nothing, "PurchaseOrderDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany )
+			Return New PrefetchPathElement(New PurchaseOrderDetailCollection(), CType(InventoryItemEntityBase.GetRelationsForField("PurchaseOrderDetail")(0), IEntityRelation), CInt(EntityType.InventoryItemEntity), CInt(EntityType.PurchaseOrderDetailEntity), 0, Nothing, Nothing, Nothing, "PurchaseOrderDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany )
 		End Get
 	End Property
 
@@ -34,35 +34,35 @@ Partial Public MustInherit Class InventoryItemEntityBase
 		Get
 			' As with PurchaseOrderDetail, this is a new element around a new collection on each
 			' read, and it uses only the first relation found for the field name.
-			Return New PrefetchPathElement(New PurchaseReturnDetailCollection(), CType(InventoryItemEntityBase.GetRelationsForField("PurchaseReturnDetail")(0), IEntityRelation), 64, 91, 0, Nothing, Nothing, Nothing, "PurchaseReturnDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany )
+			Return New PrefetchPathElement(New PurchaseReturnDetailCollection(), CType(InventoryItemEntityBase.GetRelationsForField("PurchaseReturnDetail")(0), IEntityRelation), CInt(EntityType.InventoryItemEntity), CInt(EntityType.PurchaseReturnDetailEntity), 0, Nothing, Nothing, Nothing, "PurchaseReturnDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany )
 		End Get
 	End Property
 
     ''' <summary> Creates a prefetch path element for the related RequestForProposalDetail entities. </summary>
     Public Overloads Shared ReadOnly Property PrefetchPathRequestForProposalDetail() As IPrefetchPathElement
 		Get
-			Return New PrefetchPathElement(New RequestForProposalDetailCollection(), CType(InventoryItemEntityBase.GetRelationsForField("RequestForProposalDetail")(0), IEntityRelation), 64, 96, 0, Nothing, Nothing, Nothing, "RequestForProposalDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany )
+			Return New PrefetchPathElement(New RequestForProposalDetailCollection(), CType(InventoryItemEntityBase.GetRelationsForField("RequestForProposalDetail")(0), IEntityRelation), CInt(EntityType.InventoryItemEntity), CInt(EntityType.RequestForProposalDetailEntity), 0, Nothing, Nothing, Nothing, "RequestForProposalDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany )
 		End Get
 	End Property
 
     ''' <summary> Creates a prefetch path element for the related StockAdjustmentDetail entities. </summary>
     Public Overloads Shared ReadOnly Property PrefetchPathStockAdjustmentDetail() As IPrefetchPathElement
 		Get
-			Return New PrefetchPathElement(New StockAdjustmentDetailCollection(), CType(InventoryItemEntityBase.GetRelationsForField("StockAdjustmentDetail")(0), IEntityRelation), 64, 100, 0, Nothing, Nothing, Nothing, "StockAdjustmentDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany )
+			Return New PrefetchPathElement(New StockAdjustmentDetailCollection(), CType(InventoryItemEntityBase.GetRelationsForField("StockAdjustmentDetail")(0), IEntityRelation), CInt(EntityType.InventoryItemEntity), CInt(EntityType.StockAdjustmentDetailEntity), 0, Nothing, Nothing, Nothing, "StockAdjustmentDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany )
 		End Get
 	End Property
 
     ''' <summary> Creates a prefetch path element for the related StockTransferDetail entities. </summary>
     Public Overloads Shared ReadOnly Property PrefetchPathStockTransferDetail() As IPrefetchPathElement
 		Get
-			Return New PrefetchPathElement(New StockTransferDetailCollection(), CType(InventoryItemEntityBase.GetRelationsForField("StockTransferDetail")(0), IEntityRelation), 64, 102, 0, Nothing, Nothing, Nothing, "StockTransferDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany )
+			Return New PrefetchPathElement(New StockTransferDetailCollection(), CType(InventoryItemEntityBase.GetRelationsForField("StockTransferDetail")(0), IEntityRelation), CInt(EntityType.InventoryItemEntity), CInt(EntityType.StockTransferDetailEntity), 0, Nothing, Nothing, Nothing, "StockTransferDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany )
 		End Get
 	End Property
 
     ''' <summary> Creates a prefetch path element for the related StockWasteDetail entities. </summary>
     Public Overloads Shared ReadOnly Property PrefetchPathStockWasteDetail() As IPrefetchPathElement
 		Get
-			Return New PrefetchPathElement(New StockWasteDetailCollection(), CType(InventoryItemEntityBase.GetRelationsForField("StockWasteDetail")(0), IEntityRelation), 64, 104, 0, Nothing, Nothing, Nothing, "StockWasteDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany )
+			Return New PrefetchPathElement(New StockWasteDetailCollection(), CType(InventoryItemEntityBase.GetRelationsForField("StockWasteDetail")(0), IEntityRelation), CInt(EntityType.InventoryItemEntity), CInt(EntityType.StockWasteDetailEntity), 0, Nothing, Nothing, Nothing, "StockWasteDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany )
 		End Get
 	End Property
 
@@ -82,7 +82,7 @@ Partial Public MustInherit Class InventoryItemEntityBase
 			' aliased entry relation from the item to its detail rows on StrProductId. The other
 			' is the whole relation set for the field name, which carries the hop from the detail
 			' rows on to the target entity. The element is marked ManyToMany.
-			Return New PrefetchPathElement(New CustomerDeliveryNoteCollection(), relation, 64, 32, 0, Nothing, Nothing, _
+			Return New PrefetchPathElement(New CustomerDeliveryNoteCollection(), relation, CInt(EntityType.InventoryItemEntity), CInt(EntityType.CustomerDeliveryNoteEntity), 0, Nothing, Nothing, _
 				InventoryItemEntityBase.GetRelationsForField("CustomerDeliveryNoteCollectionViaCustomerDeliveryNoteDetail"), "CustomerDeliveryNoteCollectionViaCustomerDeliveryNoteDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany )
 		End Get
 	End Property
@@ -93,7 +93,7 @@ Partial Public MustInherit Class InventoryItemEntityBase
             Dim relation As IEntityRelation = Relations.CustomerQuotationDetailEntityUsingStrProductId
             relation.SetAliases(string.Empty, "CustomerQuotationDetail_")
 
-			Return New PrefetchPathElement(New CustomerQuotationCollection(), relation, 64, 35, 0, Nothing, Nothing, _
+			Return New PrefetchPathElement(New CustomerQuotationCollection(), relation, CInt(EntityType.InventoryItemEntity), CInt(EntityType.CustomerQuotationEntity), 0, Nothing, Nothing, _
 				InventoryItemEntityBase.GetRelationsForField("CustomerQuotationCollectionViaCustomerQuotationDetail"), "CustomerQuotationCollectionViaCustomerQuotationDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany )
 		End Get
 	End Property
@@ -104,7 +104,7 @@ Partial Public MustInherit Class InventoryItemEntityBase
             Dim relation As IEntityRelation = Relations.CustomerReturnDetailEntityUsingStrProductId
             relation.SetAliases(string.Empty, "CustomerReturnDetail_")
 
-			Return New PrefetchPathElement(New CustomerReturnCollection(), relation, 64, 38, 0, Nothing, Nothing, _
+			Return New PrefetchPathElement(New CustomerReturnCollection(), relation, CInt(EntityType.InventoryItemEntity), CInt(EntityType.CustomerReturnEntity), 0, Nothing, Nothing, _
 				InventoryItemEntityBase.GetRelationsForField("CustomerReturnCollectionViaCustomerReturnDetail"), "CustomerReturnCollectionViaCustomerReturnDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany )
 		End Get
 	End Property
@@ -115,7 +115,7 @@ Partial Public MustInherit Class InventoryItemEntityBase
             Dim relation As IEntityRelation = Relations.CustomerSaleDetailEntityUsingStrProductId
             relation.SetAliases(string.Empty, "CustomerSaleDetail_")
 
-			Return New PrefetchPathElement(New CustomerSaleCollection(), relation, 64, 40, 0, Nothing, Nothing, _
+			Return New PrefetchPathElement(New CustomerSaleCollection(), relation, CInt(EntityType.InventoryItemEntity), CInt(EntityType.CustomerSaleEntity), 0, Nothing, Nothing, _
 				InventoryItemEntityBase.GetRelationsForField("CustomerSaleCollectionViaCustomerSaleDetail"), "CustomerSaleCollectionViaCustomerSaleDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany )
 		End Get
 	End Property
@@ -126,7 +126,7 @@ Partial Public MustInherit Class InventoryItemEntityBase
             Dim relation As IEntityRelation = Relations.PosdetailEntityUsingStrProductId
             relation.SetAliases(string.Empty, "Posdetail_")
 
-			Return New PrefetchPathElement(New PosCollection(), relation, 64, 81, 0, Nothing, Nothing, _
+			Return New PrefetchPathElement(New PosCollection(), relation, CInt(EntityType.InventoryItemEntity), CInt(EntityType.PosEntity), 0, Nothing, Nothing, _
 				InventoryItemEntityBase.GetRelationsForField("PosCollectionViaPosdetail"), "PosCollectionViaPosdetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany )
 		End Get
 	End Property
@@ -137,7 +137,7 @@ Partial Public MustInherit Class InventoryItemEntityBase
             Dim relation As IEntityRelation = Relations.PurchaseDetailEntityUsingStrProductId
             relation.SetAliases(string.Empty, "PurchaseDetail_")
 
-			Return New PrefetchPathElement(New PurchaseCollection(), relation, 64, 84, 0, Nothing, Nothing, _
+			Return New PrefetchPathElement(New PurchaseCollection(), relation, CInt(EntityType.InventoryItemEntity), CInt(EntityType.PurchaseEntity), 0, Nothing, Nothing, _
 				InventoryItemEntityBase.GetRelationsForField("PurchaseCollectionViaPurchaseDetail"), "PurchaseCollectionViaPurchaseDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany )
 		End Get
 	End Property
@@ -148,7 +148,7 @@ Partial Public MustInherit Class InventoryItemEntityBase
             Dim relation As IEntityRelation = Relations.PurchaseOrderDetailEntityUsingStrProductId
             relation.SetAliases(string.Empty, "PurchaseOrderDetail_")
 
-			Return New PrefetchPathElement(New PurchaseOrderCollection(), relation, 64, 88, 0, Nothing, Nothing, _
+			Return New PrefetchPathElement(New PurchaseOrderCollection(), relation, CInt(EntityType.InventoryItemEntity), CInt(EntityType.PurchaseOrderEntity), 0, Nothing, Nothing, _
 				InventoryItemEntityBase.GetRelationsForField("PurchaseOrderCollectionViaPurchaseOrderDetail"), "PurchaseOrderCollectionViaPurchaseOrderDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany )
 		End Get
 	End Property
@@ -159,7 +159,7 @@ Partial Public MustInherit Class InventoryItemEntityBase
             Dim relation As IEntityRelation = Relations.PurchaseReturnDetailEntityUsingStrProductId
             relation.SetAliases(string.Empty, "PurchaseReturnDetail_")
 
-			Return New PrefetchPathElement(New PurchaseReturnCollection(), relation, 64, 90, 0, Nothing, Nothing, _
+			Return New PrefetchPathElement(New PurchaseReturnCollection(), relation, CInt(EntityType.InventoryItemEntity), CInt(EntityType.PurchaseReturnEntity), 0, Nothing, Nothing, _
 				InventoryItemEntityBase.GetRelationsForField("PurchaseReturnCollectionViaPurchaseReturnDetail"), "PurchaseReturnCollectionViaPurchaseReturnDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany )
 		End Get
 	End Property
@@ -170,7 +170,7 @@ Partial Public MustInherit Class InventoryItemEntityBase
             Dim relation As IEntityRelation = Relations.RequestForProposalDetailEntityUsingStrProductId
             relation.SetAliases(string.Empty, "RequestForProposalDetail_")
 
-			Return New PrefetchPathElement(New RequestForProposalCollection(), relation, 64, 95, 0, Nothing, Nothing, _
+			Return New PrefetchPathElement(New RequestForProposalCollection(), relation, CInt(EntityType.InventoryItemEntity), CInt(EntityType.RequestForProposalEntity), 0, Nothing, Nothing, _
 				InventoryItemEntityBase.GetRelationsForField("RequestForProposalCollectionViaRequestForProposalDetail"), "RequestForProposalCollectionViaRequestForProposalDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany )
 		End Get
 	End Property
@@ -181,7 +181,7 @@ Partial Public MustInherit Class InventoryItemEntityBase
             Dim relation As IEntityRelation = Relations.StockAdjustmentDetailEntityUsingStrProductId
             relation.SetAliases(string.Empty, "StockAdjustmentDetail_")
 
-			Return New PrefetchPathElement(New StockAdjustmentCollection(), relation, 64, 99, 0, Nothing, Nothing, _
+			Return New PrefetchPathElement(New StockAdjustmentCollection(), relation, CInt(EntityType.InventoryItemEntity), CInt(EntityType.StockAdjustmentEntity), 0, Nothing, Nothing, _
 				InventoryItemEntityBase.GetRelationsForField("StockAdjustmentCollectionViaStockAdjustmentDetail"), "StockAdjustmentCollectionViaStockAdjustmentDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany )
 		End Get
 	End Property
@@ -192,7 +192,7 @@ Partial Public MustInherit Class InventoryItemEntityBase
             Dim relation As IEntityRelation = Relations.StockTransferDetailEntityUsingStrProductId
             relation.SetAliases(string.Empty, "StockTransferDetail_")
 
-			Return New PrefetchPathElement(New StockTransferCollection(), relation, 64, 101, 0, Nothing, Nothing, _
+			Return New PrefetchPathElement(New StockTransferCollection(), relation, CInt(EntityType.InventoryItemEntity), CInt(EntityType.StockTransferEntity), 0, Nothing, Nothing, _
 				InventoryItemEntityBase.GetRelationsForField("StockTransferCollectionViaStockTransferDetail"), "StockTransferCollectionViaStockTransferDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany )
 		End Get
 	End Property
@@ -203,7 +203,7 @@ Partial Public MustInherit Class InventoryItemEntityBase
             Dim relation As IEntityRelation = Relations.StockWasteDetailEntityUsingStrProductId
             relation.SetAliases(string.Empty, "StockWasteDetail_")
 
-			Return New PrefetchPathElement(New StockWasteCollection(), relation, 64, 103, 0, Nothing, Nothing, _
+			Return New PrefetchPathElement(New StockWasteCollection(), relation, CInt(EntityType.InventoryItemEntity), CInt(EntityType.StockWasteEntity), 0, Nothing, Nothing, _
 				InventoryItemEntityBase.GetRelationsForField("StockWasteCollectionViaStockWasteDetail"), "StockWasteCollectionViaStockWasteDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany )
 		End Get
 	End Property
@@ -216,7 +216,7 @@ Partial Public MustInherit Class InventoryItemEntityBase
             Dim relation As IEntityRelation = Relations.InventoryStockEntityUsingStrProductId
             relation.SetAliases(string.Empty, "InventoryStock_")
 
-			Return New PrefetchPathElement(New WarehouseCollection(), relation, 64, 120, 0, Nothing, Nothing, _
+			Return New PrefetchPathElement(New WarehouseCollection(), relation, CInt(EntityType.InventoryItemEntity), CInt(EntityType.WarehouseEntity), 0, Nothing, Nothing, _
 				InventoryItemEntityBase.GetRelationsForField("WarehouseCollectionViaInventoryStock"), "WarehouseCollectionViaInventoryStock", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany )
 		End Get
 	End Property
@@ -226,7 +226,7 @@ Partial Public MustInherit Class InventoryItemEntityBase
 		Get
 			' The element is marked ManyToOne, so it fills at most one Category per item rather
 			' than a collection per item.
-			Return New PrefetchPathElement(New CategoryCollection(), CType(InventoryItemEntityBase.GetRelationsForField("Category")(0), IEntityRelation), 64, 21, 0, Nothing, Nothing, Nothing, "Category", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne )
+			Return New PrefetchPathElement(New CategoryCollection(), CType(InventoryItemEntityBase.GetRelationsForField("Category")(0), IEntityRelation), CInt(EntityType.InventoryItemEntity), CInt(EntityType.CategoryEntity), 0, Nothing, Nothing, Nothing, "Category", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne )
 		End Get
 	End Property
 
@@ -235,7 +235,7 @@ Partial Public MustInherit Class InventoryItemEntityBase
 		Get
             ' As with Category, this is a ManyToOne path, so each item gets at most one
             ' Manufacturer.
-            Return New PrefetchPathElement(New ManufacturerCollection(), CType(InventoryItemEntityBase.GetRelationsForField("Manufacturer")(0), IEntityRelation), 64, 70, 0, Nothing, Nothing, Nothing, "Manufacturer", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne )
+            Return New PrefetchPathElement(New ManufacturerCollection(), CType(InventoryItemEntityBase.GetRelationsForField("Manufacturer")(0), IEntityRelation), CInt(EntityType.InventoryItemEntity), CInt(EntityType.ManufacturerEntity), 0, Nothing, Nothing, Nothing, "Manufacturer", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne )
         End Get
 	End Property
 
@@ -244,7 +244,7 @@ Partial Public MustInherit Class InventoryItemEntityBase
 		Get
             ' As with Category, this is a ManyToOne path, so each item gets at most one
             ' UnitOfMeasurement.
-            Return New PrefetchPathElement(New UnitOfMeasurementCollection(), CType(InventoryItemEntityBase.GetRelationsForField("UnitOfMeasurement")(0), IEntityRelation), 64, 113, 0, Nothing, Nothing, Nothing, "UnitOfMeasurement", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne )
+            Return New PrefetchPathElement(New UnitOfMeasurementCollection(), CType(InventoryItemEntityBase.GetRelationsForField("UnitOfMeasurement")(0), IEntityRelation), CInt(EntityType.InventoryItemEntity), CInt(EntityType.UnitOfMeasurementEntity), 0, Nothing, Nothing, Nothing, "UnitOfMeasurement", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne )
         End Get
 	End Property
 

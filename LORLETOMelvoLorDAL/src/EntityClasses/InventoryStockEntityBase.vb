@@ -715,16 +715,16 @@ Namespace EntityClasses
 		''' <summary>Returns the prefetch path element for the related InventoryItem entity</summary>
 		Public Shared ReadOnly Property PrefetchPathInventoryItem() as IPrefetchPathElement
 			Get
-				' 65 is the same value LLBLGenProEntityTypeValue returns for this entity.
-				return New PrefetchPathElement(New InventoryItemCollection(), CType(GetRelationsForField("InventoryItem")(0), IEntityRelation), 65, 64, 0, Nothing, Nothing, Nothing, "InventoryItem", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				' The first entity type is the one LLBLGenProEntityTypeValue returns for this entity.
+				return New PrefetchPathElement(New InventoryItemCollection(), CType(GetRelationsForField("InventoryItem")(0), IEntityRelation), CInt(EntityType.InventoryStockEntity), CInt(EntityType.InventoryItemEntity), 0, Nothing, Nothing, Nothing, "InventoryItem", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
 		''' <summary>Returns the prefetch path element for the related Warehouse entity</summary>
 		Public Shared ReadOnly Property PrefetchPathWarehouse() as IPrefetchPathElement
 			Get
-				' 65 is this entity's type value, as returned by LLBLGenProEntityTypeValue.
-				return New PrefetchPathElement(New WarehouseCollection(), CType(GetRelationsForField("Warehouse")(0), IEntityRelation), 65, 120, 0, Nothing, Nothing, Nothing, "Warehouse", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				' InventoryStockEntity is this entity's type, as returned by LLBLGenProEntityTypeValue.
+				return New PrefetchPathElement(New WarehouseCollection(), CType(GetRelationsForField("Warehouse")(0), IEntityRelation), CInt(EntityType.InventoryStockEntity), CInt(EntityType.WarehouseEntity), 0, Nothing, Nothing, Nothing, "Warehouse", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -948,7 +948,7 @@ Namespace EntityClasses
 		<System.ComponentModel.Browsable(False), System.Xml.Serialization.XmlIgnoreAttribute()> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				Return 65
+				Return CInt(EntityType.InventoryStockEntity)
 			End Get
 		End Property
 

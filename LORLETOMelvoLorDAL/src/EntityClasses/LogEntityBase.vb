@@ -606,7 +606,7 @@ Namespace EntityClasses
 		<System.ComponentModel.Browsable(False)> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				Return CInt(69)
+				Return CInt(EntityType.LogEntity)
 			End Get
 		End Property
 #End Region

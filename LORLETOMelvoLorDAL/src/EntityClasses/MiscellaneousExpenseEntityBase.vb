@@ -798,7 +798,7 @@ Namespace EntityClasses
 			Get
 				' GetRelationsForField returns exactly one relation for this name, so element 0 is
 				' that relation.
-				Return New PrefetchPathElement(New MiscellaneousPaymentDetailCollection(), CType(GetRelationsForField("MiscellaneousPaymentDetail")(0), IEntityRelation), CInt(EntityType.MiscellaneousExpenseEntity), 74, 0, Nothing, Nothing, Nothing, "MiscellaneousPaymentDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
+				Return New PrefetchPathElement(New MiscellaneousPaymentDetailCollection(), CType(GetRelationsForField("MiscellaneousPaymentDetail")(0), IEntityRelation), CInt(EntityType.MiscellaneousExpenseEntity), CInt(EntityType.MiscellaneousPaymentDetailEntity), 0, Nothing, Nothing, Nothing, "MiscellaneousPaymentDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
 			End Get
 		End Property
 
@@ -809,7 +809,7 @@ Namespace EntityClasses
 				' The aliases set here match the detail alias used in GetRelationsForField for the
 				' m:n field. Relations builds a new MiscellaneousExpenseRelations on each access.
 				relationToUse.SetAliases(string.Empty, "MiscellaneousPaymentDetail_")
-				return New PrefetchPathElement(New MiscellaneousPaymentCollection(), relationToUse, CInt(EntityType.MiscellaneousExpenseEntity), 73, 0, Nothing, Nothing, GetRelationsForField("MiscellaneousPaymentCollectionViaMiscellaneousPaymentDetail"), "MiscellaneousPaymentCollectionViaMiscellaneousPaymentDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+				return New PrefetchPathElement(New MiscellaneousPaymentCollection(), relationToUse, CInt(EntityType.MiscellaneousExpenseEntity), CInt(EntityType.MiscellaneousPaymentEntity), 0, Nothing, Nothing, GetRelationsForField("MiscellaneousPaymentCollectionViaMiscellaneousPaymentDetail"), "MiscellaneousPaymentCollectionViaMiscellaneousPaymentDetail", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -818,7 +818,7 @@ Namespace EntityClasses
 			Get
 				' GetRelationsForField returns exactly one relation for "Account", so element 0 is
 				' that relation.
-				Return New PrefetchPathElement(New AccountCollection(), CType(GetRelationsForField("Account")(0), IEntityRelation), CInt(EntityType.MiscellaneousExpenseEntity), 0, 0, Nothing, Nothing, Nothing, "Account", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New AccountCollection(), CType(GetRelationsForField("Account")(0), IEntityRelation), CInt(EntityType.MiscellaneousExpenseEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, Nothing, "Account", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 #End Region

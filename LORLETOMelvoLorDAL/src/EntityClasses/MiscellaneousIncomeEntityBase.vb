@@ -344,7 +344,7 @@ Set(value As String)
     	Get
 			Return New PrefetchPathElement(New MiscellaneousRevenueDetailCollection(), _
 				CType(GetRelationsForField("MiscellaneousRevenueDetail")(0), IEntityRelation), _
-				CInt(EntityType.MiscellaneousIncomeEntity), 76, 0, Nothing, Nothing, Nothing, "MiscellaneousRevenueDetail", _
+				CInt(EntityType.MiscellaneousIncomeEntity), CInt(EntityType.MiscellaneousRevenueDetailEntity), 0, Nothing, Nothing, Nothing, "MiscellaneousRevenueDetail", _
 				SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
 			End Get
     	End Property
@@ -360,7 +360,7 @@ Set(value As String)
 			' GetRelationsForField.
 			intermediateRelation.SetAliases(String.Empty, "MiscellaneousRevenueDetail_")
 			Return New PrefetchPathElement(New MiscellaneousRevenueCollection(), intermediateRelation, _
-				CInt(EntityType.MiscellaneousIncomeEntity), 75, 0, Nothing, Nothing, GetRelationsForField("MiscellaneousRevenueCollectionViaMiscellaneousRevenueDetail"), "MiscellaneousRevenueCollectionViaMiscellaneousRevenueDetail", _
+				CInt(EntityType.MiscellaneousIncomeEntity), CInt(EntityType.MiscellaneousRevenueEntity), 0, Nothing, Nothing, GetRelationsForField("MiscellaneousRevenueCollectionViaMiscellaneousRevenueDetail"), "MiscellaneousRevenueCollectionViaMiscellaneousRevenueDetail", _
 				SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
     	End Property
@@ -372,7 +372,7 @@ Set(value As String)
     	Get
 			Return New PrefetchPathElement(New AccountCollection(), _
 				CType(GetRelationsForField("Account")(0), IEntityRelation), _
-				CInt(EntityType.MiscellaneousIncomeEntity), 0, 0, Nothing, Nothing, Nothing, "Account", _
+				CInt(EntityType.MiscellaneousIncomeEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, Nothing, "Account", _
 				SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
     	End Property

@@ -657,9 +657,9 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathMiscellaneousExpense() As IPrefetchPathElement
 			Get
 				' The relation is taken as item 0 of GetRelationsForField, which relies on the
-				' "MiscellaneousExpense" case adding a relation. The first number equals the value
+				' "MiscellaneousExpense" case adding a relation. The first entity type is the one
 				' LLBLGenProEntityTypeValue returns.
-				Return New PrefetchPathElement(New MiscellaneousExpenseCollection(), CType(GetRelationsForField("MiscellaneousExpense")(0), IEntityRelation), 74, 71, 0, Nothing, Nothing, Nothing, "MiscellaneousExpense", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New MiscellaneousExpenseCollection(), CType(GetRelationsForField("MiscellaneousExpense")(0), IEntityRelation), CInt(EntityType.MiscellaneousPaymentDetailEntity), CInt(EntityType.MiscellaneousExpenseEntity), 0, Nothing, Nothing, Nothing, "MiscellaneousExpense", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -667,8 +667,8 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathMiscellaneousPayment() As IPrefetchPathElement
 			Get
 				' Item 0 relies on the "MiscellaneousPayment" case of GetRelationsForField adding
-				' a relation. The first number equals LLBLGenProEntityTypeValue.
-				Return New PrefetchPathElement(New MiscellaneousPaymentCollection(), CType(GetRelationsForField("MiscellaneousPayment")(0), IEntityRelation), 74, 73, 0, Nothing, Nothing, Nothing, "MiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				' a relation. The first entity type is the one LLBLGenProEntityTypeValue returns.
+				Return New PrefetchPathElement(New MiscellaneousPaymentCollection(), CType(GetRelationsForField("MiscellaneousPayment")(0), IEntityRelation), CInt(EntityType.MiscellaneousPaymentDetailEntity), CInt(EntityType.MiscellaneousPaymentEntity), 0, Nothing, Nothing, Nothing, "MiscellaneousPayment", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -912,7 +912,7 @@ Namespace EntityClasses
 		<Browsable(False), XmlIgnoreAttribute()> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				Return 74
+				Return CInt(EntityType.MiscellaneousPaymentDetailEntity)
 			End Get
 		End Property
 

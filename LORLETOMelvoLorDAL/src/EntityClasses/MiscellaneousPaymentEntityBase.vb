@@ -1444,10 +1444,10 @@ Namespace EntityClasses
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'MiscellaneousPaymentDetail' for this entity.</summary>
 		Public Shared ReadOnly Property PrefetchPathMiscellaneousPaymentDetail() As IPrefetchPathElement
 			Get
-				' Each read builds a new element. 73 is the same value that
+				' Each read builds a new element. The first entity type is the one that
 				' LLBLGenProEntityTypeValue returns. Index (0) takes the single relation that
 				' GetRelationsForField adds for this name.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.MiscellaneousPaymentDetailCollection(), CType(GetRelationsForField("MiscellaneousPaymentDetail")(0), IEntityRelation), 73, 74, 0, Nothing, Nothing, Nothing, "MiscellaneousPaymentDetail", RelationType.OneToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.MiscellaneousPaymentDetailCollection(), CType(GetRelationsForField("MiscellaneousPaymentDetail")(0), IEntityRelation), CInt(EntityType.MiscellaneousPaymentEntity), CInt(EntityType.MiscellaneousPaymentDetailEntity), 0, Nothing, Nothing, Nothing, "MiscellaneousPaymentDetail", RelationType.OneToMany)
 			End Get
 		End Property
 
@@ -1462,7 +1462,7 @@ Namespace EntityClasses
 				intermediateRelation.SetAliases(String.Empty, "MiscellaneousPaymentDetail_")
 				' Unlike the 1:n and m:1 paths, this one passes both the aliased intermediate
 				' relation and the full two-step relation set.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.MiscellaneousExpenseCollection(), intermediateRelation, 73, 71, 0, Nothing, Nothing, GetRelationsForField("MiscellaneousExpenseCollectionViaMiscellaneousPaymentDetail"), "MiscellaneousExpenseCollectionViaMiscellaneousPaymentDetail", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.MiscellaneousExpenseCollection(), intermediateRelation, CInt(EntityType.MiscellaneousPaymentEntity), CInt(EntityType.MiscellaneousExpenseEntity), 0, Nothing, Nothing, GetRelationsForField("MiscellaneousExpenseCollectionViaMiscellaneousPaymentDetail"), "MiscellaneousExpenseCollectionViaMiscellaneousPaymentDetail", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -1471,42 +1471,42 @@ Namespace EntityClasses
 			Get
 				' As with the detail path, the element is new on each read and uses the single
 				' relation registered for "AccountCheque".
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.AccountChequeCollection(), CType(GetRelationsForField("AccountCheque")(0), IEntityRelation), 73, 1, 0, Nothing, Nothing, Nothing, "AccountCheque", RelationType.ManyToOne)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.AccountChequeCollection(), CType(GetRelationsForField("AccountCheque")(0), IEntityRelation), CInt(EntityType.MiscellaneousPaymentEntity), CInt(EntityType.AccountChequeEntity), 0, Nothing, Nothing, Nothing, "AccountCheque", RelationType.ManyToOne)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'BankAccount' for this entity.</summary>
 		Public Shared ReadOnly Property PrefetchPathBankAccount() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.BankAccountCollection(), CType(GetRelationsForField("BankAccount")(0), IEntityRelation), 73, 15, 0, Nothing, Nothing, Nothing, "BankAccount", RelationType.ManyToOne)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.BankAccountCollection(), CType(GetRelationsForField("BankAccount")(0), IEntityRelation), CInt(EntityType.MiscellaneousPaymentEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, Nothing, "BankAccount", RelationType.ManyToOne)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'CashAccount' for this entity.</summary>
 		Public Shared ReadOnly Property PrefetchPathCashAccount() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CashAccountCollection(), CType(GetRelationsForField("CashAccount")(0), IEntityRelation), 73, 20, 0, Nothing, Nothing, Nothing, "CashAccount", RelationType.ManyToOne)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CashAccountCollection(), CType(GetRelationsForField("CashAccount")(0), IEntityRelation), CInt(EntityType.MiscellaneousPaymentEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, Nothing, "CashAccount", RelationType.ManyToOne)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'Currency' for this entity.</summary>
 		Public Shared ReadOnly Property PrefetchPathCurrency() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), CType(GetRelationsForField("Currency")(0), IEntityRelation), 73, 26, 0, Nothing, Nothing, Nothing, "Currency", RelationType.ManyToOne)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), CType(GetRelationsForField("Currency")(0), IEntityRelation), CInt(EntityType.MiscellaneousPaymentEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, Nothing, "Currency", RelationType.ManyToOne)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'Payee' for this entity.</summary>
 		Public Shared ReadOnly Property PrefetchPathPayee() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PayeeCollection(), CType(GetRelationsForField("Payee")(0), IEntityRelation), 73, 77, 0, Nothing, Nothing, Nothing, "Payee", RelationType.ManyToOne)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PayeeCollection(), CType(GetRelationsForField("Payee")(0), IEntityRelation), CInt(EntityType.MiscellaneousPaymentEntity), CInt(EntityType.PayeeEntity), 0, Nothing, Nothing, Nothing, "Payee", RelationType.ManyToOne)
 			End Get
 		End Property
 
 		''' <summary>Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'PaymentType' for this entity.</summary>
 		Public Shared ReadOnly Property PrefetchPathPaymentType() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), CType(GetRelationsForField("PaymentType")(0), IEntityRelation), 73, 78, 0, Nothing, Nothing, Nothing, "PaymentType", RelationType.ManyToOne)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), CType(GetRelationsForField("PaymentType")(0), IEntityRelation), CInt(EntityType.MiscellaneousPaymentEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, Nothing, "PaymentType", RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -2305,8 +2305,8 @@ Namespace EntityClasses
 		<Browsable(False), XmlIgnore()> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				' This must stay equal to the 73 passed first to each PrefetchPath element above.
-				Return 73
+				' This must stay equal to the entity type passed first to each PrefetchPath element above.
+				Return CInt(EntityType.MiscellaneousPaymentEntity)
 			End Get
 		End Property
 #End Region

@@ -748,8 +748,8 @@ Namespace EntityClasses
 			Get
 				' Index (0) relies on GetRelationsForField returning exactly one relation for this
 				' name. An unknown name gives an empty collection, and indexing it would throw.
-				' The first number matches LLBLGenProEntityTypeValue.
-				Return New SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New MiscellaneousIncomeCollection(), CType(GetRelationsForField("MiscellaneousIncome")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), 76, 72, 0, Nothing, Nothing, Nothing, "MiscellaneousIncome", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				' The first entity type is the one LLBLGenProEntityTypeValue returns.
+				Return New SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New MiscellaneousIncomeCollection(), CType(GetRelationsForField("MiscellaneousIncome")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), CInt(EntityType.MiscellaneousRevenueDetailEntity), CInt(EntityType.MiscellaneousIncomeEntity), 0, Nothing, Nothing, Nothing, "MiscellaneousIncome", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -757,8 +757,8 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathMiscellaneousRevenue() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 			Get
 				' Index (0) relies on exactly one relation for "MiscellaneousRevenue"; the first
-				' number matches LLBLGenProEntityTypeValue.
-				Return New SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New MiscellaneousRevenueCollection(), CType(GetRelationsForField("MiscellaneousRevenue")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), 76, 75, 0, Nothing, Nothing, Nothing, "MiscellaneousRevenue", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				' entity type is the one LLBLGenProEntityTypeValue returns.
+				Return New SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New MiscellaneousRevenueCollection(), CType(GetRelationsForField("MiscellaneousRevenue")(0), SD.LLBLGen.Pro.ORMSupportClasses.IEntityRelation), CInt(EntityType.MiscellaneousRevenueDetailEntity), CInt(EntityType.MiscellaneousRevenueEntity), 0, Nothing, Nothing, Nothing, "MiscellaneousRevenue", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -1035,7 +1035,7 @@ Namespace EntityClasses
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
 				' The same value is passed first to both prefetch path elements above.
-				Return CInt(76)
+				Return CInt(EntityType.MiscellaneousRevenueDetailEntity)
 			End Get
 		End Property
 

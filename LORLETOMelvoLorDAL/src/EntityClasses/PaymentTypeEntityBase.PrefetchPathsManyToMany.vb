@@ -26,12 +26,12 @@ Namespace EntityClasses
 				' the voucher table reached here has its own name in the join.
 				relation.SetAliases(String.Empty, "CustomerPaymentVoucher_")
 				' The fetched bank accounts are gathered into the new BankAccountCollection. The
-				' 78 is the same in every path of this class, while the next number follows the
-				' target collection: 15 for every bank account path. Passing 0, Nothing and
-				' Nothing asks for no row limit, no sort and no extra filter. The name string
+				' PaymentTypeEntity is the same in every path of this class, while the next entity type
+				' follows the target collection: BankAccountEntity for every bank account path. Passing 0,
+				' Nothing and Nothing asks for no row limit, no sort and no extra filter. The name string
 				' appears twice and both copies must stay identical, since one picks the relations
 				' and the other names the member that receives the results.
-				Return New PrefetchPathElement(New BankAccountCollection, relation, 78, 15, 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaCustomerPaymentVoucher"), "BankAccountCollectionViaCustomerPaymentVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New BankAccountCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaCustomerPaymentVoucher"), "BankAccountCollectionViaCustomerPaymentVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -42,7 +42,7 @@ Namespace EntityClasses
 				' paths through the same vouchers.
 				Dim relation As IEntityRelation = Relations.EmployeePaymentVoucherEntityUsingIntPaymentTypeId
 				relation.SetAliases(String.Empty, "EmployeePaymentVoucher_")
-				Return New PrefetchPathElement(New BankAccountCollection, relation, 78, 15, 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaEmployeePaymentVoucher"), "BankAccountCollectionViaEmployeePaymentVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New BankAccountCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaEmployeePaymentVoucher"), "BankAccountCollectionViaEmployeePaymentVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -53,7 +53,7 @@ Namespace EntityClasses
 				' account, cash account, currency and employee paths all reuse this hop.
 				Dim relation As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingIntPaymentTypeId
 				relation.SetAliases(String.Empty, "EmployeeSalaryDetail_")
-				Return New PrefetchPathElement(New BankAccountCollection, relation, 78, 15, 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaEmployeeSalaryDetail"), "BankAccountCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New BankAccountCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaEmployeeSalaryDetail"), "BankAccountCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -64,7 +64,7 @@ Namespace EntityClasses
 				' customer paths.
 				Dim relation As IEntityRelation = Relations.CustomerReceiptVoucherEntityUsingIntPaymentTypeId
 				relation.SetAliases(String.Empty, "CustomerReceiptVoucher_")
-				Return New PrefetchPathElement(New BankAccountCollection, relation, 78, 15, 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaCustomerReceiptVoucher"), "BankAccountCollectionViaCustomerReceiptVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New BankAccountCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaCustomerReceiptVoucher"), "BankAccountCollectionViaCustomerReceiptVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -75,7 +75,7 @@ Namespace EntityClasses
 				' vendor receipt vouchers.
 				Dim relation As IEntityRelation = Relations.VendorReceiptVoucherEntityUsingIntPaymentTypeId
 				relation.SetAliases(String.Empty, "VendorReceiptVoucher_")
-				Return New PrefetchPathElement(New BankAccountCollection, relation, 78, 15, 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaVendorReceiptVoucher"), "BankAccountCollectionViaVendorReceiptVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New BankAccountCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaVendorReceiptVoucher"), "BankAccountCollectionViaVendorReceiptVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -86,7 +86,7 @@ Namespace EntityClasses
 				' vendor payment vouchers.
 				Dim relation As IEntityRelation = Relations.VendorPaymentVoucherEntityUsingIntPaymentTypeId
 				relation.SetAliases(String.Empty, "VendorPaymentVoucher_")
-				Return New PrefetchPathElement(New BankAccountCollection, relation, 78, 15, 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaVendorPaymentVoucher"), "BankAccountCollectionViaVendorPaymentVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New BankAccountCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaVendorPaymentVoucher"), "BankAccountCollectionViaVendorPaymentVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -97,9 +97,9 @@ Namespace EntityClasses
 				' this class.
 				Dim relation As IEntityRelation = Relations.BankDepositDetailEntityUsingIntPaymentTypeId
 				relation.SetAliases(String.Empty, "BankDepositDetail_")
-				' The target number 16 belongs to the bank deposit collection and appears nowhere
+				' The target type BankDepositEntity belongs to the bank deposit collection and appears nowhere
 				' else here.
-				Return New PrefetchPathElement(New BankDepositCollection, relation, 78, 16, 0, Nothing, Nothing, GetRelationsForField("BankDepositCollectionViaBankDepositDetail"), "BankDepositCollectionViaBankDepositDetail", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New BankDepositCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.BankDepositEntity), 0, Nothing, Nothing, GetRelationsForField("BankDepositCollectionViaBankDepositDetail"), "BankDepositCollectionViaBankDepositDetail", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -113,9 +113,9 @@ Namespace EntityClasses
 				' The alias carries the withdrawal entity name, in the same way the voucher paths
 				' carry their voucher entity names.
 				relation.SetAliases(String.Empty, "Withdrawal_")
-				' The target number 20 is shared by all cash account paths in this class,
+				' The target type CashAccountEntity is shared by all cash account paths in this class,
 				' whichever linking table they go through.
-				Return New PrefetchPathElement(New CashAccountCollection, relation, 78, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaWithdrawal"), "CashAccountCollectionViaWithdrawal", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CashAccountCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaWithdrawal"), "CashAccountCollectionViaWithdrawal", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -124,7 +124,7 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.VendorPaymentVoucherEntityUsingIntPaymentTypeId
 				relation.SetAliases(String.Empty, "VendorPaymentVoucher_")
-				Return New PrefetchPathElement(New CashAccountCollection, relation, 78, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaVendorPaymentVoucher"), "CashAccountCollectionViaVendorPaymentVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CashAccountCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaVendorPaymentVoucher"), "CashAccountCollectionViaVendorPaymentVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -133,7 +133,7 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.VendorReceiptVoucherEntityUsingIntPaymentTypeId
 				relation.SetAliases(String.Empty, "VendorReceiptVoucher_")
-				Return New PrefetchPathElement(New CashAccountCollection, relation, 78, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaVendorReceiptVoucher"), "CashAccountCollectionViaVendorReceiptVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CashAccountCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaVendorReceiptVoucher"), "CashAccountCollectionViaVendorReceiptVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -144,7 +144,7 @@ Namespace EntityClasses
 				' there is no bank account path through them.
 				Dim relation As IEntityRelation = Relations.MiscellaneousPaymentEntityUsingIntPaymentTypeId
 				relation.SetAliases(String.Empty, "MiscellaneousPayment_")
-				Return New PrefetchPathElement(New CashAccountCollection, relation, 78, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaMiscellaneousPayment"), "CashAccountCollectionViaMiscellaneousPayment", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CashAccountCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaMiscellaneousPayment"), "CashAccountCollectionViaMiscellaneousPayment", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -155,7 +155,7 @@ Namespace EntityClasses
 				' as with miscellaneous payments.
 				Dim relation As IEntityRelation = Relations.MiscellaneousRevenueEntityUsingIntPaymentTypeId
 				relation.SetAliases(String.Empty, "MiscellaneousRevenue_")
-				Return New PrefetchPathElement(New CashAccountCollection, relation, 78, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaMiscellaneousRevenue"), "CashAccountCollectionViaMiscellaneousRevenue", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CashAccountCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaMiscellaneousRevenue"), "CashAccountCollectionViaMiscellaneousRevenue", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -164,7 +164,7 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingIntPaymentTypeId
 				relation.SetAliases(String.Empty, "EmployeeSalaryDetail_")
-				Return New PrefetchPathElement(New CashAccountCollection, relation, 78, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaEmployeeSalaryDetail"), "CashAccountCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CashAccountCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaEmployeeSalaryDetail"), "CashAccountCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -175,7 +175,7 @@ Namespace EntityClasses
 				' have no bank account path.
 				Dim relation As IEntityRelation = Relations.EmployeeReceiptVoucherEntityUsingIntPaymentTypeId
 				relation.SetAliases(String.Empty, "EmployeeReceiptVoucher_")
-				Return New PrefetchPathElement(New CashAccountCollection, relation, 78, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaEmployeeReceiptVoucher"), "CashAccountCollectionViaEmployeeReceiptVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CashAccountCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaEmployeeReceiptVoucher"), "CashAccountCollectionViaEmployeeReceiptVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -184,7 +184,7 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.EmployeePaymentVoucherEntityUsingIntPaymentTypeId
 				relation.SetAliases(String.Empty, "EmployeePaymentVoucher_")
-				Return New PrefetchPathElement(New CashAccountCollection, relation, 78, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaEmployeePaymentVoucher"), "CashAccountCollectionViaEmployeePaymentVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CashAccountCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaEmployeePaymentVoucher"), "CashAccountCollectionViaEmployeePaymentVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -193,7 +193,7 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.CustomerReceiptVoucherEntityUsingIntPaymentTypeId
 				relation.SetAliases(String.Empty, "CustomerReceiptVoucher_")
-				Return New PrefetchPathElement(New CashAccountCollection, relation, 78, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaCustomerReceiptVoucher"), "CashAccountCollectionViaCustomerReceiptVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CashAccountCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaCustomerReceiptVoucher"), "CashAccountCollectionViaCustomerReceiptVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -202,7 +202,7 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.CustomerPaymentVoucherEntityUsingIntPaymentTypeId
 				relation.SetAliases(String.Empty, "CustomerPaymentVoucher_")
-				Return New PrefetchPathElement(New CashAccountCollection, relation, 78, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaCustomerPaymentVoucher"), "CashAccountCollectionViaCustomerPaymentVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CashAccountCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaCustomerPaymentVoucher"), "CashAccountCollectionViaCustomerPaymentVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -211,8 +211,8 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.CustomerReceiptVoucherEntityUsingIntPaymentTypeId
 				relation.SetAliases(String.Empty, "CustomerReceiptVoucher_")
-				' The target number 26 is shared by every currency path in this class.
-				Return New PrefetchPathElement(New CurrencyCollection, relation, 78, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaCustomerReceiptVoucher"), "CurrencyCollectionViaCustomerReceiptVoucher", RelationType.ManyToMany)
+				' The target type CurrencyEntity is shared by every currency path in this class.
+				Return New PrefetchPathElement(New CurrencyCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaCustomerReceiptVoucher"), "CurrencyCollectionViaCustomerReceiptVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -221,7 +221,7 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.MiscellaneousRevenueEntityUsingIntPaymentTypeId
 				relation.SetAliases(String.Empty, "MiscellaneousRevenue_")
-				Return New PrefetchPathElement(New CurrencyCollection, relation, 78, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaMiscellaneousRevenue"), "CurrencyCollectionViaMiscellaneousRevenue", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CurrencyCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaMiscellaneousRevenue"), "CurrencyCollectionViaMiscellaneousRevenue", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -230,7 +230,7 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.EmployeeReceiptVoucherEntityUsingIntPaymentTypeId
 				relation.SetAliases(String.Empty, "EmployeeReceiptVoucher_")
-				Return New PrefetchPathElement(New CurrencyCollection, relation, 78, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeeReceiptVoucher"), "CurrencyCollectionViaEmployeeReceiptVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CurrencyCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeeReceiptVoucher"), "CurrencyCollectionViaEmployeeReceiptVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -239,7 +239,7 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.CustomerPaymentVoucherEntityUsingIntPaymentTypeId
 				relation.SetAliases(String.Empty, "CustomerPaymentVoucher_")
-				Return New PrefetchPathElement(New CurrencyCollection, relation, 78, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaCustomerPaymentVoucher"), "CurrencyCollectionViaCustomerPaymentVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CurrencyCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaCustomerPaymentVoucher"), "CurrencyCollectionViaCustomerPaymentVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -248,7 +248,7 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingIntPaymentTypeId
 				relation.SetAliases(String.Empty, "EmployeeSalaryDetail_")
-				Return New PrefetchPathElement(New CurrencyCollection, relation, 78, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeeSalaryDetail"), "CurrencyCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CurrencyCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeeSalaryDetail"), "CurrencyCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -257,7 +257,7 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.EmployeePaymentVoucherEntityUsingIntPaymentTypeId
 				relation.SetAliases(String.Empty, "EmployeePaymentVoucher_")
-				Return New PrefetchPathElement(New CurrencyCollection, relation, 78, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeePaymentVoucher"), "CurrencyCollectionViaEmployeePaymentVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CurrencyCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaEmployeePaymentVoucher"), "CurrencyCollectionViaEmployeePaymentVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -266,7 +266,7 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.MiscellaneousPaymentEntityUsingIntPaymentTypeId
 				relation.SetAliases(String.Empty, "MiscellaneousPayment_")
-				Return New PrefetchPathElement(New CurrencyCollection, relation, 78, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaMiscellaneousPayment"), "CurrencyCollectionViaMiscellaneousPayment", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CurrencyCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaMiscellaneousPayment"), "CurrencyCollectionViaMiscellaneousPayment", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -275,9 +275,9 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.CustomerPaymentVoucherEntityUsingIntPaymentTypeId
 				relation.SetAliases(String.Empty, "CustomerPaymentVoucher_")
-				' The target number 27 is shared by both customer paths. Only customer payment and
+				' The target type CustomerEntity is shared by both customer paths. Only customer payment and
 				' receipt vouchers lead to customers.
-				Return New PrefetchPathElement(New CustomerCollection, relation, 78, 27, 0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerPaymentVoucher"), "CustomerCollectionViaCustomerPaymentVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CustomerCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.CustomerEntity), 0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerPaymentVoucher"), "CustomerCollectionViaCustomerPaymentVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -286,7 +286,7 @@ Namespace EntityClasses
 			Get
 				Dim relation As IEntityRelation = Relations.CustomerReceiptVoucherEntityUsingIntPaymentTypeId
 				relation.SetAliases(String.Empty, "CustomerReceiptVoucher_")
-				Return New PrefetchPathElement(New CustomerCollection, relation, 78, 27, 0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerReceiptVoucher"), "CustomerCollectionViaCustomerReceiptVoucher", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New CustomerCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.CustomerEntity), 0, Nothing, Nothing, GetRelationsForField("CustomerCollectionViaCustomerReceiptVoucher"), "CustomerCollectionViaCustomerReceiptVoucher", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -297,8 +297,8 @@ Namespace EntityClasses
 				' class.
 				Dim relation As IEntityRelation = Relations.EmployeeSalaryDetailEntityUsingIntPaymentTypeId
 				relation.SetAliases(String.Empty, "EmployeeSalaryDetail_")
-				' The target number 45 appears only here.
-				Return New PrefetchPathElement(New EmployeeCollection, relation, 78, 45, 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeeSalaryDetail"), "EmployeeCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
+				' The target type EmployeeEntity appears only here.
+				Return New PrefetchPathElement(New EmployeeCollection, relation, CInt(EntityType.PaymentTypeEntity), CInt(EntityType.EmployeeEntity), 0, Nothing, Nothing, GetRelationsForField("EmployeeCollectionViaEmployeeSalaryDetail"), "EmployeeCollectionViaEmployeeSalaryDetail", RelationType.ManyToMany)
 			End Get
 		End Property
 

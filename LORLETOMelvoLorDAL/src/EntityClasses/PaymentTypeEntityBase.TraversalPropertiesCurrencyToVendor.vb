@@ -717,7 +717,7 @@ Namespace EntityClasses
             Get
                 ' This is a fixed constant. Every instance reports the same value regardless of
                 ' its field values or fetch state.
-                Return 78
+                Return CInt(EntityType.PaymentTypeEntity)
             End Get
         End Property
 

@@ -63,10 +63,10 @@ Namespace EntityClasses
 		''' <summary>STATIC prefetch path added by LLBLGen Pro. Used for designtime support.</summary>
 		Public Shared ReadOnly Property PrefetchPathPaymentVoucherDetail() As IPrefetchPathElement
 			Get
-				' 79 is this entity's type value, the same number LLBLGenProEntityTypeValue
+				' PaymentVoucherEntity is this entity's type, the same one LLBLGenProEntityTypeValue
 				' returns. The name "PaymentVoucherDetail" must be a key in GetRelationsForField,
 				' whose first relation is used.
-				Return New PrefetchPathElement(New PaymentVoucherDetailCollection(), DirectCast(GetRelationsForField("PaymentVoucherDetail")(0), IEntityRelation), 79, 80, 0, Nothing, Nothing, Nothing, "PaymentVoucherDetail", RelationType.OneToMany)
+				Return New PrefetchPathElement(New PaymentVoucherDetailCollection(), DirectCast(GetRelationsForField("PaymentVoucherDetail")(0), IEntityRelation), CInt(EntityType.PaymentVoucherEntity), CInt(EntityType.PaymentVoucherDetailEntity), 0, Nothing, Nothing, Nothing, "PaymentVoucherDetail", RelationType.OneToMany)
 			End Get
 		End Property
 
@@ -79,7 +79,7 @@ Namespace EntityClasses
 				_relation.SetAliases(String.Empty, "PaymentVoucherDetail_")
 				' The first relation links voucher to detail. The full two-step chain is passed
 				' separately as the relations of the many-to-many path.
-				Return New PrefetchPathElement(New AccountCollection(), _relation, 79, 0, 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaPaymentVoucherDetail"), "AccountCollectionViaPaymentVoucherDetail", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New AccountCollection(), _relation, CInt(EntityType.PaymentVoucherEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, GetRelationsForField("AccountCollectionViaPaymentVoucherDetail"), "AccountCollectionViaPaymentVoucherDetail", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -88,21 +88,21 @@ Namespace EntityClasses
 			Get
 				' The name "Account" must be a key in GetRelationsForField; its first relation is
 				' used.
-				Return New PrefetchPathElement(New AccountCollection(), DirectCast(GetRelationsForField("Account")(0), IEntityRelation), 79, 0, 0, Nothing, Nothing, Nothing, "Account", RelationType.ManyToOne)
+				Return New PrefetchPathElement(New AccountCollection(), DirectCast(GetRelationsForField("Account")(0), IEntityRelation), CInt(EntityType.PaymentVoucherEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, Nothing, "Account", RelationType.ManyToOne)
 			End Get
 		End Property
 
 		''' <summary>STATIC prefetch path added by LLBLGen Pro. Used for designtime support.</summary>
 		Public Shared ReadOnly Property PrefetchPathBank() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New BankCollection(), DirectCast(GetRelationsForField("Bank")(0), IEntityRelation), 79, 14, 0, Nothing, Nothing, Nothing, "Bank", RelationType.ManyToOne)
+				Return New PrefetchPathElement(New BankCollection(), DirectCast(GetRelationsForField("Bank")(0), IEntityRelation), CInt(EntityType.PaymentVoucherEntity), CInt(EntityType.BankEntity), 0, Nothing, Nothing, Nothing, "Bank", RelationType.ManyToOne)
 			End Get
 		End Property
 
 		''' <summary>STATIC prefetch path added by LLBLGen Pro. Used for designtime support.</summary>
 		Public Shared ReadOnly Property PrefetchPathCurrency() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New CurrencyCollection(), DirectCast(GetRelationsForField("Currency")(0), IEntityRelation), 79, 26, 0, Nothing, Nothing, Nothing, "Currency", RelationType.ManyToOne)
+				Return New PrefetchPathElement(New CurrencyCollection(), DirectCast(GetRelationsForField("Currency")(0), IEntityRelation), CInt(EntityType.PaymentVoucherEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, Nothing, "Currency", RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -675,9 +675,9 @@ Namespace EntityClasses
 		<Browsable(False), XmlIgnore()> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				' The same value is passed as the first number to every prefetch path element
+				' The same value is passed as the first entity type to every prefetch path element
 				' above.
-				Return 79
+				Return CInt(EntityType.PaymentVoucherEntity)
 			End Get
 		End Property
 #End Region

@@ -1651,7 +1651,7 @@ Namespace EntityClasses
 		<System.Xml.Serialization.XmlIgnore()> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				Return CInt(85)
+				Return CInt(EntityType.PurchaseCostEntity)
 			End Get
 		End Property
 

@@ -721,7 +721,7 @@ Namespace EntityClasses
 				' "InventoryItem".
 				Return _
 					New PrefetchPathElement(new InventoryItemCollection(), _
-					PurchaseOrderDetailEntity.GetRelationsForField("InventoryItem")(0), 89, 64, 0, Nothing, Nothing, Nothing, "InventoryItem", RelationType.ManyToOne)
+					PurchaseOrderDetailEntity.GetRelationsForField("InventoryItem")(0), CInt(EntityType.PurchaseOrderDetailEntity), CInt(EntityType.InventoryItemEntity), 0, Nothing, Nothing, Nothing, "InventoryItem", RelationType.ManyToOne)
 				
 			End Get
 		End Property
@@ -733,7 +733,7 @@ Namespace EntityClasses
 				' "PurchaseOrder".
 				Return _
 					New PrefetchPathElement(new PurchaseOrderCollection(), _
-					PurchaseOrderDetailEntity.GetRelationsForField("PurchaseOrder")(0), 89, 88, 0, Nothing, Nothing, Nothing, "PurchaseOrder", RelationType.ManyToOne)
+					PurchaseOrderDetailEntity.GetRelationsForField("PurchaseOrder")(0), CInt(EntityType.PurchaseOrderDetailEntity), CInt(EntityType.PurchaseOrderEntity), 0, Nothing, Nothing, Nothing, "PurchaseOrder", RelationType.ManyToOne)
 				
 			End Get
 		End Property

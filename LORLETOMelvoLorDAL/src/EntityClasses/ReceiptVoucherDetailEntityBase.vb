@@ -723,9 +723,9 @@ Namespace EntityClasses
 		''' <returns>Filled PrefetchPathElement instance.</returns>
 		Public Shared ReadOnly Property PrefetchPathAccount As IPrefetchPathElement
 			Get
-				' The first 93 equals LLBLGenProEntityTypeValue of this entity. Index 0 relies on
-				' GetRelationsForField returning exactly one relation for "Account".
-				Return New PrefetchPathElement(CType(New AccountCollection(), IEntityCollection), CType(GetRelationsForField("Account")(0), IEntityRelation), 93, 0, 0, Nothing, Nothing, Nothing, "Account", RelationType.ManyToOne )
+				' The first entity type equals LLBLGenProEntityTypeValue of this entity. Index 0
+				' relies on GetRelationsForField returning exactly one relation for "Account".
+				Return New PrefetchPathElement(CType(New AccountCollection(), IEntityCollection), CType(GetRelationsForField("Account")(0), IEntityRelation), CInt(EntityType.ReceiptVoucherDetailEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, Nothing, "Account", RelationType.ManyToOne )
 			End Get
 		End Property
 		''' <summary>Gets a new PrefetchPathElement instance on which the property "ReceiptVoucher" has to be set accoring to a related collection.</summary>
@@ -734,7 +734,7 @@ Namespace EntityClasses
 			Get
 				' Index 0 relies on GetRelationsForField returning exactly one relation for
 				' "ReceiptVoucher".
-				Return New PrefetchPathElement(CType(New ReceiptVoucherCollection(), IEntityCollection), CType(GetRelationsForField("ReceiptVoucher")(0), IEntityRelation), 93, 92, 0, Nothing, Nothing, Nothing, "ReceiptVoucher", RelationType.ManyToOne )
+				Return New PrefetchPathElement(CType(New ReceiptVoucherCollection(), IEntityCollection), CType(GetRelationsForField("ReceiptVoucher")(0), IEntityRelation), CInt(EntityType.ReceiptVoucherDetailEntity), CInt(EntityType.ReceiptVoucherEntity), 0, Nothing, Nothing, Nothing, "ReceiptVoucher", RelationType.ManyToOne )
 			End Get
 		End Property
 

@@ -553,7 +553,7 @@ Namespace EntityClasses
 		<Browsable(False)> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				Return 94
+				Return CInt(EntityType.RegisterEntity)
 			End Get
 		End Property
 

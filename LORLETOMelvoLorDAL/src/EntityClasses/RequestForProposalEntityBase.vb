@@ -818,7 +818,7 @@ Namespace EntityClasses
         ''' <summary> Gets the prefetch path to the related entity of type 'RequestForProposalDetailEntity'</summary>
         Public Shared ReadOnly Property PrefetchPathRequestForProposalDetail() As IPrefetchPathElement
             Get
-                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.RequestForProposalDetailCollection(), DirectCast(GetRelationsForField("RequestForProposalDetail")(0), IEntityRelation), 95, 96, 0, Nothing, Nothing, Nothing, "RequestForProposalDetail", RelationType.OneToMany)
+                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.RequestForProposalDetailCollection(), DirectCast(GetRelationsForField("RequestForProposalDetail")(0), IEntityRelation), CInt(EntityType.RequestForProposalEntity), CInt(EntityType.RequestForProposalDetailEntity), 0, Nothing, Nothing, Nothing, "RequestForProposalDetail", RelationType.OneToMany)
             End Get
         End Property
 
@@ -833,14 +833,14 @@ Namespace EntityClasses
                 ' For this many-to-many path, the element is given the first hop with its aliases.
                 ' The full two-hop relation set is passed separately as the join path to the
                 ' items.
-                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.InventoryItemCollection(), toReturn, 95, 64, 0, Nothing, Nothing, GetRelationsForField("InventoryItemCollectionViaRequestForProposalDetail"), "InventoryItemCollectionViaRequestForProposalDetail", RelationType.ManyToMany)
+                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.InventoryItemCollection(), toReturn, CInt(EntityType.RequestForProposalEntity), CInt(EntityType.InventoryItemEntity), 0, Nothing, Nothing, GetRelationsForField("InventoryItemCollectionViaRequestForProposalDetail"), "InventoryItemCollectionViaRequestForProposalDetail", RelationType.ManyToMany)
             End Get
         End Property
 
         ''' <summary> Gets the prefetch path to the related entity of type 'VendorEntity'</summary>
         Public Shared ReadOnly Property PrefetchPathVendor() As IPrefetchPathElement
             Get
-                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.VendorCollection(), DirectCast(GetRelationsForField("Vendor")(0), IEntityRelation), 95, 115, 0, Nothing, Nothing, Nothing, "Vendor", RelationType.ManyToOne)
+                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.VendorCollection(), DirectCast(GetRelationsForField("Vendor")(0), IEntityRelation), CInt(EntityType.RequestForProposalEntity), CInt(EntityType.VendorEntity), 0, Nothing, Nothing, Nothing, "Vendor", RelationType.ManyToOne)
             End Get
         End Property
 

@@ -824,9 +824,9 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathCurrency() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement 
 			Get
 				' This indexes (0) and relies on GetRelationsForField("Currency") returning
-				' exactly one relation. 98 is the value LLBLGenProEntityTypeValue returns for this
-				' entity.
-				Return New PrefetchPathElement(New CurrencyCollection(), CType(GetRelationsForField("Currency")(0), IEntityRelation), 98, 26, 0, Nothing, Nothing, Nothing, "Currency", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				' exactly one relation. ServicePurchaseEntity is the entity type
+				' LLBLGenProEntityTypeValue returns for this entity.
+				Return New PrefetchPathElement(New CurrencyCollection(), CType(GetRelationsForField("Currency")(0), IEntityRelation), CInt(EntityType.ServicePurchaseEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, Nothing, "Currency", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -834,7 +834,7 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathVendor() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement 
 			Get
 				' This relies on "Vendor" mapping to one relation in GetRelationsForField.
-				Return New PrefetchPathElement(New VendorCollection(), CType(GetRelationsForField("Vendor")(0), IEntityRelation), 98, 115, 0, Nothing, Nothing, Nothing, "Vendor", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New VendorCollection(), CType(GetRelationsForField("Vendor")(0), IEntityRelation), CInt(EntityType.ServicePurchaseEntity), CInt(EntityType.VendorEntity), 0, Nothing, Nothing, Nothing, "Vendor", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -1260,9 +1260,9 @@ Namespace EntityClasses
 		<XmlIgnore()>
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				' This must stay equal to the first number passed in PrefetchPathCurrency and
+				' This must stay equal to the first entity type passed in PrefetchPathCurrency and
 				' PrefetchPathVendor.
-				Return 98
+				Return CInt(EntityType.ServicePurchaseEntity)
 			End Get
 		End Property
 #End Region

@@ -731,9 +731,9 @@ Namespace EntityClasses
 		''' <returns>Ready to use IPrefetchPathElement implementation.</returns>
 		Public Shared ReadOnly Property PrefetchPathStockAdjustmentDetail() As IPrefetchPathElement
 			Get
-				' 99 is this entity's type value, the same value LLBLGenProEntityTypeValue
-				' returns.
-				Return New PrefetchPathElement(New StockAdjustmentDetailCollection(), CType(GetRelationsForField("StockAdjustmentDetail")(0), IEntityRelation), 99, 100, 0, Nothing, Nothing, Nothing, "StockAdjustmentDetail", RelationType.OneToMany)
+				' StockAdjustmentEntity is this entity's type, the same type
+				' LLBLGenProEntityTypeValue returns.
+				Return New PrefetchPathElement(New StockAdjustmentDetailCollection(), CType(GetRelationsForField("StockAdjustmentDetail")(0), IEntityRelation), CInt(EntityType.StockAdjustmentEntity), CInt(EntityType.StockAdjustmentDetailEntity), 0, Nothing, Nothing, Nothing, "StockAdjustmentDetail", RelationType.OneToMany)
 			End Get
 		End Property
 
@@ -745,7 +745,7 @@ Namespace EntityClasses
 				' Gives the intermediate relation the "StockAdjustmentDetail_" alias that the
 				' relations from GetRelationsForField expect for the detail table.
 				intermediateRelation.SetAliases(String.Empty, "StockAdjustmentDetail_")
-				Return New PrefetchPathElement(New InventoryItemCollection(), intermediateRelation, 99, 64, 0, Nothing, Nothing, GetRelationsForField("InventoryItemCollectionViaStockAdjustmentDetail"), "InventoryItemCollectionViaStockAdjustmentDetail", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New InventoryItemCollection(), intermediateRelation, CInt(EntityType.StockAdjustmentEntity), CInt(EntityType.InventoryItemEntity), 0, Nothing, Nothing, GetRelationsForField("InventoryItemCollectionViaStockAdjustmentDetail"), "InventoryItemCollectionViaStockAdjustmentDetail", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -753,7 +753,7 @@ Namespace EntityClasses
 		''' <returns>Ready to use IPrefetchPathElement implementation.</returns>
 		Public Shared ReadOnly Property PrefetchPathWarehouse() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New WarehouseCollection(), CType(GetRelationsForField("Warehouse")(0), IEntityRelation), 99, 120, 0, Nothing, Nothing, Nothing, "Warehouse", RelationType.ManyToOne)
+				Return New PrefetchPathElement(New WarehouseCollection(), CType(GetRelationsForField("Warehouse")(0), IEntityRelation), CInt(EntityType.StockAdjustmentEntity), CInt(EntityType.WarehouseEntity), 0, Nothing, Nothing, Nothing, "Warehouse", RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -1253,7 +1253,8 @@ Namespace EntityClasses
 		<Browsable(False)>
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue As Integer
 			Get
-				' Must stay equal to the 99 passed to the prefetch path elements above.
+				' Must stay equal to the StockAdjustmentEntity type passed to the prefetch path
+				' elements above.
 				Return 99
 			End Get
 		End Property

@@ -729,8 +729,8 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathInventoryItem() As IPrefetchPathElement
 			Get
 				' Indexes element (0), which exists only because "InventoryItem" is a recognised
-				' name. The first number equals LLBLGenProEntityTypeValue of this class.
-				Return New PrefetchPathElement(CType(New InventoryItemCollection(), IEntityCollection), CType(GetRelationsForField("InventoryItem")(0), IEntityRelation), 102, 64, 0, Nothing, Nothing, Nothing, "InventoryItem", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				' name. The first entity type equals LLBLGenProEntityTypeValue of this class.
+				Return New PrefetchPathElement(CType(New InventoryItemCollection(), IEntityCollection), CType(GetRelationsForField("InventoryItem")(0), IEntityRelation), CInt(EntityType.StockTransferDetailEntity), CInt(EntityType.InventoryItemEntity), 0, Nothing, Nothing, Nothing, "InventoryItem", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -740,7 +740,7 @@ Namespace EntityClasses
 			Get
 				' Indexes element (0), which relies on "StockTransfer" being recognised by
 				' GetRelationsForField.
-				Return New PrefetchPathElement(CType(New StockTransferCollection(), IEntityCollection), CType(GetRelationsForField("StockTransfer")(0), IEntityRelation), 102, 101, 0, Nothing, Nothing, Nothing, "StockTransfer", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(CType(New StockTransferCollection(), IEntityCollection), CType(GetRelationsForField("StockTransfer")(0), IEntityRelation), CInt(EntityType.StockTransferDetailEntity), CInt(EntityType.StockTransferEntity), 0, Nothing, Nothing, Nothing, "StockTransfer", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 

@@ -947,7 +947,7 @@ Namespace EntityClasses
 			Get
 				' The first argument equals LLBLGenProEntityTypeValue below; GetRelationsForField
 				' returns a single relation for this name.
-				Return New PrefetchPathElement(New StockTransferDetailCollection(), CType(GetRelationsForField("StockTransferDetail")(0), IEntityRelation), 101, 102, 0, Nothing, Nothing, Nothing, "StockTransferDetail", RelationType.OneToMany)
+				Return New PrefetchPathElement(New StockTransferDetailCollection(), CType(GetRelationsForField("StockTransferDetail")(0), IEntityRelation), CInt(EntityType.StockTransferEntity), CInt(EntityType.StockTransferDetailEntity), 0, Nothing, Nothing, Nothing, "StockTransferDetail", RelationType.OneToMany)
 			End Get
 		End Property
 
@@ -961,7 +961,7 @@ Namespace EntityClasses
 				intermediateRelation.SetAliases(String.Empty, "StockTransferDetail_")
 				' The m:n element gets the intermediate relation plus the full two-step relation
 				' list used for the join.
-				Return New PrefetchPathElement(New InventoryItemCollection(), intermediateRelation, 101, 64, 0, Nothing, Nothing, GetRelationsForField("InventoryItemCollectionViaStockTransferDetail"), "InventoryItemCollectionViaStockTransferDetail", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New InventoryItemCollection(), intermediateRelation, CInt(EntityType.StockTransferEntity), CInt(EntityType.InventoryItemEntity), 0, Nothing, Nothing, GetRelationsForField("InventoryItemCollectionViaStockTransferDetail"), "InventoryItemCollectionViaStockTransferDetail", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -971,7 +971,7 @@ Namespace EntityClasses
 			Get
 				' The first argument equals LLBLGenProEntityTypeValue below. Both warehouse paths
 				' share the same target collection type and differ only in the relation.
-				Return New PrefetchPathElement(New WarehouseCollection(), CType(GetRelationsForField("WarehouseTo")(0), IEntityRelation), 101, 120, 0, Nothing, Nothing, Nothing, "WarehouseTo", RelationType.ManyToOne)
+				Return New PrefetchPathElement(New WarehouseCollection(), CType(GetRelationsForField("WarehouseTo")(0), IEntityRelation), CInt(EntityType.StockTransferEntity), CInt(EntityType.WarehouseEntity), 0, Nothing, Nothing, Nothing, "WarehouseTo", RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -979,7 +979,7 @@ Namespace EntityClasses
 		''' <returns>Ready to use IPrefetchPathElement implementation.</returns>
 		Public Shared ReadOnly Property PrefetchPathWarehouseFrom() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New WarehouseCollection(), CType(GetRelationsForField("WarehouseFrom")(0), IEntityRelation), 101, 120, 0, Nothing, Nothing, Nothing, "WarehouseFrom", RelationType.ManyToOne)
+				Return New PrefetchPathElement(New WarehouseCollection(), CType(GetRelationsForField("WarehouseFrom")(0), IEntityRelation), CInt(EntityType.StockTransferEntity), CInt(EntityType.WarehouseEntity), 0, Nothing, Nothing, Nothing, "WarehouseFrom", RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -1437,7 +1437,7 @@ Namespace EntityClasses
 			Get
 				' This value is the first argument of every PrefetchPathElement this class
 				' creates.
-				Return 101
+				Return CInt(EntityType.StockTransferEntity)
 			End Get
 		End Property
 #End Region

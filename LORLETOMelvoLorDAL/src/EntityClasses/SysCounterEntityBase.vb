@@ -893,7 +893,7 @@ Namespace EntityClasses
 		<Browsable(false), XmlIgnore()> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				Return CInt(105)
+				Return CInt(EntityType.SysCounterEntity)
 			End Get
 		End Property
 

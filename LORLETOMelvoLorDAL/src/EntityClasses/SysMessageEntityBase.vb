@@ -534,7 +534,7 @@ Namespace EntityClasses
 		<XmlIgnore, Browsable(False)> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				Return 106
+				Return CInt(EntityType.SysMessageEntity)
 			End Get
 		End Property
 

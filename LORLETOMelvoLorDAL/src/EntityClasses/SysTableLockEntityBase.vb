@@ -617,7 +617,7 @@ Namespace EntityClasses
 		XmlIgnore()> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				Return 109
+				Return CInt(EntityType.SysTableLockEntity)
 			End Get
 		End Property
 

@@ -721,7 +721,7 @@ Namespace EntityClasses
 		<Browsable(False), XmlIgnore()> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				Return 110
+				Return CInt(EntityType.SystemOptionsEntity)
 			End Get
 		End Property
 

@@ -793,11 +793,11 @@ Namespace EntityClasses
 		''' <remarks>It is the Caller's responsibility to set the correct settings and if desired, filter and sorting.</remarks>
 		Public Shared ReadOnly Property PrefetchPathInventoryItem() As IPrefetchPathElement
 			Get
-				' The first numeric argument, 113, equals LLBLGenProEntityTypeValue and must
+				' The first entity type argument, UnitOfMeasurementEntity, equals LLBLGenProEntityTypeValue and must
 				' change with it.
 				Dim toReturn As IPrefetchPathElement = new PrefetchPathElement(CType(new InventoryItemCollection(), IEntityCollection), _
 					CType(GetRelationsForField("InventoryItem")(0), IEntityRelation), _
-					113, 64, 0, nothing, nothing, nothing, "InventoryItem", RelationType.OneToMany)
+					CInt(EntityType.UnitOfMeasurementEntity), CInt(EntityType.InventoryItemEntity), 0, nothing, nothing, nothing, "InventoryItem", RelationType.OneToMany)
 				Return toReturn
 			End Get
 		End Property
@@ -814,7 +814,7 @@ Namespace EntityClasses
 				relation.SetAliases(String.Empty, "InventoryItem_")
 				Dim toReturn As IPrefetchPathElement = new PrefetchPathElement(CType(new CategoryCollection(), IEntityCollection), _
 					relation, _
-					113, 21, 0, nothing, nothing, GetRelationsForField("CategoryCollectionViaInventoryItem"), "CategoryCollectionViaInventoryItem", RelationType.ManyToMany)
+					CInt(EntityType.UnitOfMeasurementEntity), CInt(EntityType.CategoryEntity), 0, nothing, nothing, GetRelationsForField("CategoryCollectionViaInventoryItem"), "CategoryCollectionViaInventoryItem", RelationType.ManyToMany)
 				Return toReturn
 			End Get
 		End Property
@@ -831,7 +831,7 @@ Namespace EntityClasses
 				relation.SetAliases(String.Empty, "InventoryItem_")
 				Dim toReturn As IPrefetchPathElement = new PrefetchPathElement(CType(new ManufacturerCollection(), IEntityCollection), _
 					relation, _
-					113, 70, 0, nothing, nothing, GetRelationsForField("ManufacturerCollectionViaInventoryItem"), "ManufacturerCollectionViaInventoryItem", RelationType.ManyToMany)
+					CInt(EntityType.UnitOfMeasurementEntity), CInt(EntityType.ManufacturerEntity), 0, nothing, nothing, GetRelationsForField("ManufacturerCollectionViaInventoryItem"), "ManufacturerCollectionViaInventoryItem", RelationType.ManyToMany)
 				Return toReturn
 			End Get
 		End Property
@@ -1106,9 +1106,9 @@ Namespace EntityClasses
 		<Browsable(False)> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				' This value must match the 113 passed to the prefetch path elements in this
+				' This value must match the UnitOfMeasurementEntity passed to the prefetch path elements in this
 				' class.
-				Return CInt(113)
+				Return CInt(EntityType.UnitOfMeasurementEntity)
 			End Get
 		End Property
 

@@ -705,7 +705,7 @@ Public MustInherit Class UserEntityBase
     <XmlIgnore(), Browsable(False)> _
     Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
         Get
-            Return 114
+            Return CInt(EntityType.UserEntity)
         End Get
     End Property
 

@@ -671,9 +671,9 @@ Namespace EntityClasses
 		Public Shared ReadOnly Property PrefetchPathDebitMemoPurpose() As IPrefetchPathElement
 			Get
 				' GetRelationsForField("DebitMemoPurpose")(0) relies on the name matching a case
-				' above; a mismatch would hit an empty collection. 117 is also the value
-				' LLBLGenProEntityTypeValue returns.
-				Return New PrefetchPathElement(New DebitMemoPurposeCollection(), CType(GetRelationsForField("DebitMemoPurpose")(0), IEntityRelation), 117, 43, 0, CType(Nothing, ISortExpression), CType(Nothing, IPredicateExpression), CType(Nothing, IRelationCollection), "DebitMemoPurpose", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				' above; a mismatch would hit an empty collection. VendorDebitMemoEntity is also
+				' the entity type LLBLGenProEntityTypeValue returns.
+				Return New PrefetchPathElement(New DebitMemoPurposeCollection(), CType(GetRelationsForField("DebitMemoPurpose")(0), IEntityRelation), CInt(EntityType.VendorDebitMemoEntity), CInt(EntityType.DebitMemoPurposeEntity), 0, CType(Nothing, ISortExpression), CType(Nothing, IPredicateExpression), CType(Nothing, IRelationCollection), "DebitMemoPurpose", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -682,7 +682,7 @@ Namespace EntityClasses
 			Get
 				' Depends on "Vendor" matching a case in GetRelationsForField; otherwise indexing
 				' element 0 of an empty collection fails.
-				Return New PrefetchPathElement(New VendorCollection(), CType(GetRelationsForField("Vendor")(0), IEntityRelation), 117, 115, 0, CType(Nothing, ISortExpression), CType(Nothing, IPredicateExpression), CType(Nothing, IRelationCollection), "Vendor", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New VendorCollection(), CType(GetRelationsForField("Vendor")(0), IEntityRelation), CInt(EntityType.VendorDebitMemoEntity), CInt(EntityType.VendorEntity), 0, CType(Nothing, ISortExpression), CType(Nothing, IPredicateExpression), CType(Nothing, IRelationCollection), "Vendor", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -1161,7 +1161,7 @@ Namespace EntityClasses
 		<XmlIgnore()> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				Return 117
+				Return CInt(EntityType.VendorDebitMemoEntity)
 			End Get
 		End Property
 

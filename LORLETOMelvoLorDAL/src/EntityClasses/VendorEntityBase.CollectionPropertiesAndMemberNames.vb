@@ -466,7 +466,7 @@ Namespace EntityClasses
         <XmlIgnore(), Browsable(False)> _
         Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
             Get
-                Return 115
+                Return CInt(EntityType.VendorEntity)
             End Get
         End Property
 #End Region

@@ -20,14 +20,15 @@ Namespace EntityClasses
                 ' The vendor side keeps an empty alias and the intermediate table is aliased
                 ' "VendorCreditMemo_", so the join through it has a name of its own.
                 relation.SetAliases(String.Empty, "VendorCreditMemo_")
-                ' 115 is the same in every path of this class. The next number matches for all
-                ' paths that fill the same collection type, for example 26 for CurrencyCollection
-                ' and 120 for WarehouseCollection, so a new path should copy those values from an
+                ' VendorEntity is the same in every path of this class. The next entity type
+                ' matches for all paths that fill the same collection type, for example
+                ' CurrencyEntity for CurrencyCollection and WarehouseEntity for
+                ' WarehouseCollection, so a new path should copy those values from an
                 ' existing path with the same target. The field name string appears twice, once
                 ' for GetRelationsForField and once as the element name; keep both equal to the
                 ' property name. The two Nothing arguments attach no sorter or filter. Each read
                 ' builds a new element and a new empty collection.
-                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CreditMemoPurposeCollection(), relation, 115, 25, 0, Nothing, Nothing, GetRelationsForField("CreditMemoPurposeCollectionViaVendorCreditMemo"), "CreditMemoPurposeCollectionViaVendorCreditMemo", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CreditMemoPurposeCollection(), relation, CInt(EntityType.VendorEntity), CInt(EntityType.CreditMemoPurposeEntity), 0, Nothing, Nothing, GetRelationsForField("CreditMemoPurposeCollectionViaVendorCreditMemo"), "CreditMemoPurposeCollectionViaVendorCreditMemo", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -39,7 +40,7 @@ Namespace EntityClasses
                 ' "PurchaseReturn_" is also the alias in the warehouse path through the same
                 ' table.
                 relation.SetAliases(String.Empty, "PurchaseReturn_")
-                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relation, 115, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaPurchaseReturn"), "CurrencyCollectionViaPurchaseReturn", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relation, CInt(EntityType.VendorEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaPurchaseReturn"), "CurrencyCollectionViaPurchaseReturn", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -48,7 +49,7 @@ Namespace EntityClasses
                 ' Same pattern as the purchase return path, through ServicePurchase.
                 Dim relation As IEntityRelation = Relations.ServicePurchaseEntityUsingStrVendorId
                 relation.SetAliases(String.Empty, "ServicePurchase_")
-                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relation, 115, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaServicePurchase"), "CurrencyCollectionViaServicePurchase", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relation, CInt(EntityType.VendorEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaServicePurchase"), "CurrencyCollectionViaServicePurchase", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -58,17 +59,17 @@ Namespace EntityClasses
                 ' the warehouse path through Purchase.
                 Dim relation As IEntityRelation = Relations.PurchaseEntityUsingStrVendorId
                 relation.SetAliases(String.Empty, "Purchase_")
-                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relation, 115, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaPurchase"), "CurrencyCollectionViaPurchase", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relation, CInt(EntityType.VendorEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaPurchase"), "CurrencyCollectionViaPurchase", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
 		Public Shared ReadOnly Property PrefetchPathCurrencyCollectionViaPurchaseCost() As IPrefetchPathElement
 			Get
                 ' One of three paths through PurchaseCost. All three use the alias "PurchaseCost_"
-                ' and differ only in the target collection and its number.
+                ' and differ only in the target collection and its entity type.
                 Dim relation As IEntityRelation = Relations.PurchaseCostEntityUsingStrVendorId
                 relation.SetAliases(String.Empty, "PurchaseCost_")
-                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relation, 115, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaPurchaseCost"), "CurrencyCollectionViaPurchaseCost", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relation, CInt(EntityType.VendorEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaPurchaseCost"), "CurrencyCollectionViaPurchaseCost", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -78,7 +79,7 @@ Namespace EntityClasses
                 ' AssetPurchase.
                 Dim relation As IEntityRelation = Relations.AssetPurchaseEntityUsingStrVendorId
                 relation.SetAliases(String.Empty, "AssetPurchase_")
-                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relation, 115, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaAssetPurchase"), "CurrencyCollectionViaAssetPurchase", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relation, CInt(EntityType.VendorEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaAssetPurchase"), "CurrencyCollectionViaAssetPurchase", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -88,7 +89,7 @@ Namespace EntityClasses
                 ' alias.
                 Dim relation As IEntityRelation = Relations.PurchaseOrderEntityUsingStrVendorId
                 relation.SetAliases(String.Empty, "PurchaseOrder_")
-                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relation, 115, 26, 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaPurchaseOrder"), "CurrencyCollectionViaPurchaseOrder", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), relation, CInt(EntityType.VendorEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, GetRelationsForField("CurrencyCollectionViaPurchaseOrder"), "CurrencyCollectionViaPurchaseOrder", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -97,8 +98,8 @@ Namespace EntityClasses
                 Dim relation As IEntityRelation = Relations.VendorDebitMemoEntityUsingStrVendorId
                 relation.SetAliases(String.Empty, "VendorDebitMemo_")
                 ' Debit memo purposes through VendorDebitMemo. This mirrors the credit memo path
-                ' but has its own target number, 43.
-                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.DebitMemoPurposeCollection(), relation, 115, 43, 0, Nothing, Nothing, GetRelationsForField("DebitMemoPurposeCollectionViaVendorDebitMemo"), "DebitMemoPurposeCollectionViaVendorDebitMemo", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+                ' but has its own target entity type, DebitMemoPurposeEntity.
+                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.DebitMemoPurposeCollection(), relation, CInt(EntityType.VendorEntity), CInt(EntityType.DebitMemoPurposeEntity), 0, Nothing, Nothing, GetRelationsForField("DebitMemoPurposeCollectionViaVendorDebitMemo"), "DebitMemoPurposeCollectionViaVendorDebitMemo", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -108,27 +109,27 @@ Namespace EntityClasses
                 ' the same Asset table with the same "Asset_" alias.
                 Dim relation As IEntityRelation = Relations.AssetEntityUsingStrVendorId
                 relation.SetAliases(String.Empty, "Asset_")
-                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.LocationCollection(), relation, 115, 68, 0, Nothing, Nothing, GetRelationsForField("LocationCollectionViaAsset"), "LocationCollectionViaAsset", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.LocationCollection(), relation, CInt(EntityType.VendorEntity), CInt(EntityType.LocationEntity), 0, Nothing, Nothing, GetRelationsForField("LocationCollectionViaAsset"), "LocationCollectionViaAsset", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
 		Public Shared ReadOnly Property PrefetchPathManufacturerCollectionViaAsset() As IPrefetchPathElement
 			Get
                 ' Same intermediate and alias as the location path. Only the target collection and
-                ' number 70 differ.
+                ' entity type ManufacturerEntity differ.
                 Dim relation As IEntityRelation = Relations.AssetEntityUsingStrVendorId
                 relation.SetAliases(String.Empty, "Asset_")
-                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.ManufacturerCollection(), relation, 115, 70, 0, Nothing, Nothing, GetRelationsForField("ManufacturerCollectionViaAsset"), "ManufacturerCollectionViaAsset", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.ManufacturerCollection(), relation, CInt(EntityType.VendorEntity), CInt(EntityType.ManufacturerEntity), 0, Nothing, Nothing, GetRelationsForField("ManufacturerCollectionViaAsset"), "ManufacturerCollectionViaAsset", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
 		Public Shared ReadOnly Property PrefetchPathPaymentTypeCollectionViaVendorReceiptVoucher() As IPrefetchPathElement
 			Get
-                ' Receipt and payment vouchers both lead to PaymentTypeCollection with number 78.
-                ' They differ only in the intermediate table and its alias.
+                ' Receipt and payment vouchers both lead to PaymentTypeCollection with entity type
+                ' PaymentTypeEntity. They differ only in the intermediate table and its alias.
                 Dim relation As IEntityRelation = Relations.VendorReceiptVoucherEntityUsingStrVendorId
                 relation.SetAliases(String.Empty, "VendorReceiptVoucher_")
-                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), relation, 115, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaVendorReceiptVoucher"), "PaymentTypeCollectionViaVendorReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), relation, CInt(EntityType.VendorEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaVendorReceiptVoucher"), "PaymentTypeCollectionViaVendorReceiptVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -136,7 +137,7 @@ Namespace EntityClasses
 			Get
                 Dim relation As IEntityRelation = Relations.VendorPaymentVoucherEntityUsingStrVendorId
                 relation.SetAliases(String.Empty, "VendorPaymentVoucher_")
-                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), relation, 115, 78, 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaVendorPaymentVoucher"), "PaymentTypeCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PaymentTypeCollection(), relation, CInt(EntityType.VendorEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PaymentTypeCollectionViaVendorPaymentVoucher"), "PaymentTypeCollectionViaVendorPaymentVoucher", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -146,7 +147,7 @@ Namespace EntityClasses
                 relation.SetAliases(String.Empty, "PurchaseCost_")
                 ' Purchases reached through PurchaseCost rows, not through the Purchase table
                 ' directly.
-                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PurchaseCollection(), relation, 115, 84, 0, Nothing, Nothing, GetRelationsForField("PurchaseCollectionViaPurchaseCost"), "PurchaseCollectionViaPurchaseCost", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PurchaseCollection(), relation, CInt(EntityType.VendorEntity), CInt(EntityType.PurchaseEntity), 0, Nothing, Nothing, GetRelationsForField("PurchaseCollectionViaPurchaseCost"), "PurchaseCollectionViaPurchaseCost", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -154,7 +155,7 @@ Namespace EntityClasses
 			Get
                 Dim relation As IEntityRelation = Relations.PurchaseCostEntityUsingStrVendorId
                 relation.SetAliases(String.Empty, "PurchaseCost_")
-                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PurchaseCostTypeCollection(), relation, 115, 86, 0, Nothing, Nothing, GetRelationsForField("PurchaseCostTypeCollectionViaPurchaseCost"), "PurchaseCostTypeCollectionViaPurchaseCost", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.PurchaseCostTypeCollection(), relation, CInt(EntityType.VendorEntity), CInt(EntityType.PurchaseCostTypeEntity), 0, Nothing, Nothing, GetRelationsForField("PurchaseCostTypeCollectionViaPurchaseCost"), "PurchaseCostTypeCollectionViaPurchaseCost", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -162,9 +163,9 @@ Namespace EntityClasses
 			Get
                 Dim relation As IEntityRelation = Relations.PurchaseOrderEntityUsingStrVendorId
                 relation.SetAliases(String.Empty, "PurchaseOrder_")
-                ' Warehouse paths use number 120 throughout and differ only in the intermediate
-                ' table: PurchaseOrder, PurchaseReturn, Purchase or AssetPurchase.
-                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.WarehouseCollection(), relation, 115, 120, 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaPurchaseOrder"), "WarehouseCollectionViaPurchaseOrder", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+                ' Warehouse paths use WarehouseEntity throughout and differ only in the
+                ' intermediate table: PurchaseOrder, PurchaseReturn, Purchase or AssetPurchase.
+                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.WarehouseCollection(), relation, CInt(EntityType.VendorEntity), CInt(EntityType.WarehouseEntity), 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaPurchaseOrder"), "WarehouseCollectionViaPurchaseOrder", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -172,7 +173,7 @@ Namespace EntityClasses
 			Get
                 Dim relation As IEntityRelation = Relations.PurchaseReturnEntityUsingStrVendorId
                 relation.SetAliases(String.Empty, "PurchaseReturn_")
-                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.WarehouseCollection(), relation, 115, 120, 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaPurchaseReturn"), "WarehouseCollectionViaPurchaseReturn", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.WarehouseCollection(), relation, CInt(EntityType.VendorEntity), CInt(EntityType.WarehouseEntity), 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaPurchaseReturn"), "WarehouseCollectionViaPurchaseReturn", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -180,7 +181,7 @@ Namespace EntityClasses
 			Get
                 Dim relation As IEntityRelation = Relations.PurchaseEntityUsingStrVendorId
                 relation.SetAliases(String.Empty, "Purchase_")
-                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.WarehouseCollection(), relation, 115, 120, 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaPurchase"), "WarehouseCollectionViaPurchase", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.WarehouseCollection(), relation, CInt(EntityType.VendorEntity), CInt(EntityType.WarehouseEntity), 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaPurchase"), "WarehouseCollectionViaPurchase", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -188,7 +189,7 @@ Namespace EntityClasses
 			Get
                 Dim relation As IEntityRelation = Relations.AssetPurchaseEntityUsingStrVendorId
                 relation.SetAliases(String.Empty, "AssetPurchase_")
-                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.WarehouseCollection(), relation, 115, 120, 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaAssetPurchase"), "WarehouseCollectionViaAssetPurchase", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.WarehouseCollection(), relation, CInt(EntityType.VendorEntity), CInt(EntityType.WarehouseEntity), 0, Nothing, Nothing, GetRelationsForField("WarehouseCollectionViaAssetPurchase"), "WarehouseCollectionViaAssetPurchase", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -197,15 +198,15 @@ Namespace EntityClasses
                 ' A many-to-one path has no intermediate table, so there is no alias. It takes
                 ' only the first relation registered for "Account" and passes Nothing in place of
                 ' the relation list the many-to-many paths use.
-                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.AccountCollection(), CType(GetRelationsForField("Account")(0), IEntityRelation), 115, 0, 0, Nothing, Nothing, Nothing, "Account", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.AccountCollection(), CType(GetRelationsForField("Account")(0), IEntityRelation), CInt(EntityType.VendorEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, Nothing, "Account", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
 		Public Shared ReadOnly Property PrefetchPathCurrency() As IPrefetchPathElement
 			Get
-                ' Direct vendor-to-currency path. It uses 26, the same number as every currency
+                ' Direct vendor-to-currency path. It uses CurrencyEntity, as does every currency
                 ' path above, but is ManyToOne and uses only the first relation for "Currency".
-                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), CType(GetRelationsForField("Currency")(0), IEntityRelation), 115, 26, 0, Nothing, Nothing, Nothing, "Currency", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+                Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.CurrencyCollection(), CType(GetRelationsForField("Currency")(0), IEntityRelation), CInt(EntityType.VendorEntity), CInt(EntityType.CurrencyEntity), 0, Nothing, Nothing, Nothing, "Currency", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 

@@ -274,7 +274,7 @@ Partial Public MustInherit Class VendorEntityBase
         Get
             ' GetRelationsForField must return at least one relation for "Asset", or the (0) index
             ' throws. The first entry is used as the one-to-many link from Vendor.
-            Return New PrefetchPathElement(New AssetCollection(), CType(GetRelationsForField("Asset")(0), IEntityRelation), 115, 2, 0, Nothing, Nothing, Nothing, "Asset", RelationType.OneToMany)
+            Return New PrefetchPathElement(New AssetCollection(), CType(GetRelationsForField("Asset")(0), IEntityRelation), CInt(EntityType.VendorEntity), CInt(EntityType.AssetEntity), 0, Nothing, Nothing, Nothing, "Asset", RelationType.OneToMany)
         End Get
     End Property
 
@@ -283,49 +283,49 @@ Partial Public MustInherit Class VendorEntityBase
         Get
             ' The third argument is the same in every path of this class, while the fourth changes
             ' with the target collection. Keep that pattern when adding a path.
-            Return New PrefetchPathElement(New AssetPurchaseCollection(), CType(GetRelationsForField("AssetPurchase")(0), IEntityRelation), 115, 4, 0, Nothing, Nothing, Nothing, "AssetPurchase", RelationType.OneToMany)
+            Return New PrefetchPathElement(New AssetPurchaseCollection(), CType(GetRelationsForField("AssetPurchase")(0), IEntityRelation), CInt(EntityType.VendorEntity), CInt(EntityType.AssetPurchaseEntity), 0, Nothing, Nothing, Nothing, "AssetPurchase", RelationType.OneToMany)
         End Get
     End Property
 
     ''' <summary> Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'Purchase'</summary>
     Public Shared ReadOnly Property PrefetchPathPurchase() As IPrefetchPathElement
         Get
-            Return New PrefetchPathElement(New PurchaseCollection(), CType(GetRelationsForField("Purchase")(0), IEntityRelation), 115, 84, 0, Nothing, Nothing, Nothing, "Purchase", RelationType.OneToMany)
+            Return New PrefetchPathElement(New PurchaseCollection(), CType(GetRelationsForField("Purchase")(0), IEntityRelation), CInt(EntityType.VendorEntity), CInt(EntityType.PurchaseEntity), 0, Nothing, Nothing, Nothing, "Purchase", RelationType.OneToMany)
         End Get
     End Property
 
     ''' <summary> Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'PurchaseCost'</summary>
     Public Shared ReadOnly Property PrefetchPathPurchaseCost() As IPrefetchPathElement
         Get
-            Return New PrefetchPathElement(New PurchaseCostCollection(), CType(GetRelationsForField("PurchaseCost")(0), IEntityRelation), 115, 85, 0, Nothing, Nothing, Nothing, "PurchaseCost", RelationType.OneToMany)
+            Return New PrefetchPathElement(New PurchaseCostCollection(), CType(GetRelationsForField("PurchaseCost")(0), IEntityRelation), CInt(EntityType.VendorEntity), CInt(EntityType.PurchaseCostEntity), 0, Nothing, Nothing, Nothing, "PurchaseCost", RelationType.OneToMany)
         End Get
     End Property
 
     ''' <summary> Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'PurchaseOrder'</summary>
     Public Shared ReadOnly Property PrefetchPathPurchaseOrder() As IPrefetchPathElement
         Get
-            Return New PrefetchPathElement(New PurchaseOrderCollection(), CType(GetRelationsForField("PurchaseOrder")(0), IEntityRelation), 115, 88, 0, Nothing, Nothing, Nothing, "PurchaseOrder", RelationType.OneToMany)
+            Return New PrefetchPathElement(New PurchaseOrderCollection(), CType(GetRelationsForField("PurchaseOrder")(0), IEntityRelation), CInt(EntityType.VendorEntity), CInt(EntityType.PurchaseOrderEntity), 0, Nothing, Nothing, Nothing, "PurchaseOrder", RelationType.OneToMany)
         End Get
     End Property
 
     ''' <summary> Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'PurchaseReturn'</summary>
     Public Shared ReadOnly Property PrefetchPathPurchaseReturn() As IPrefetchPathElement
         Get
-            Return New PrefetchPathElement(New PurchaseReturnCollection(), CType(GetRelationsForField("PurchaseReturn")(0), IEntityRelation), 115, 90, 0, Nothing, Nothing, Nothing, "PurchaseReturn", RelationType.OneToMany)
+            Return New PrefetchPathElement(New PurchaseReturnCollection(), CType(GetRelationsForField("PurchaseReturn")(0), IEntityRelation), CInt(EntityType.VendorEntity), CInt(EntityType.PurchaseReturnEntity), 0, Nothing, Nothing, Nothing, "PurchaseReturn", RelationType.OneToMany)
         End Get
     End Property
 
     ''' <summary> Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'RequestForProposal'</summary>
     Public Shared ReadOnly Property PrefetchPathRequestForProposal() As IPrefetchPathElement
         Get
-            Return New PrefetchPathElement(New RequestForProposalCollection(), CType(GetRelationsForField("RequestForProposal")(0), IEntityRelation), 115, 95, 0, Nothing, Nothing, Nothing, "RequestForProposal", RelationType.OneToMany)
+            Return New PrefetchPathElement(New RequestForProposalCollection(), CType(GetRelationsForField("RequestForProposal")(0), IEntityRelation), CInt(EntityType.VendorEntity), CInt(EntityType.RequestForProposalEntity), 0, Nothing, Nothing, Nothing, "RequestForProposal", RelationType.OneToMany)
         End Get
     End Property
 
     ''' <summary> Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'ServicePurchase'</summary>
     Public Shared ReadOnly Property PrefetchPathServicePurchase() As IPrefetchPathElement
         Get
-            Return New PrefetchPathElement(New ServicePurchaseCollection(), CType(GetRelationsForField("ServicePurchase")(0), IEntityRelation), 115, 98, 0, Nothing, Nothing, Nothing, "ServicePurchase", RelationType.OneToMany)
+            Return New PrefetchPathElement(New ServicePurchaseCollection(), CType(GetRelationsForField("ServicePurchase")(0), IEntityRelation), CInt(EntityType.VendorEntity), CInt(EntityType.ServicePurchaseEntity), 0, Nothing, Nothing, Nothing, "ServicePurchase", RelationType.OneToMany)
         End Get
     End Property
 
@@ -334,28 +334,28 @@ Partial Public MustInherit Class VendorEntityBase
         Get
             ' Credit memos, debit memos and both voucher kinds each have their own path. To load
             ' several of them, add each element to the prefetch path.
-            Return New PrefetchPathElement(New VendorCreditMemoCollection(), CType(GetRelationsForField("VendorCreditMemo")(0), IEntityRelation), 115, 116, 0, Nothing, Nothing, Nothing, "VendorCreditMemo", RelationType.OneToMany)
+            Return New PrefetchPathElement(New VendorCreditMemoCollection(), CType(GetRelationsForField("VendorCreditMemo")(0), IEntityRelation), CInt(EntityType.VendorEntity), CInt(EntityType.VendorCreditMemoEntity), 0, Nothing, Nothing, Nothing, "VendorCreditMemo", RelationType.OneToMany)
         End Get
     End Property
 
     ''' <summary> Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'VendorDebitMemo'</summary>
     Public Shared ReadOnly Property PrefetchPathVendorDebitMemo() As IPrefetchPathElement
         Get
-            Return New PrefetchPathElement(New VendorDebitMemoCollection(), CType(GetRelationsForField("VendorDebitMemo")(0), IEntityRelation), 115, 117, 0, Nothing, Nothing, Nothing, "VendorDebitMemo", RelationType.OneToMany)
+            Return New PrefetchPathElement(New VendorDebitMemoCollection(), CType(GetRelationsForField("VendorDebitMemo")(0), IEntityRelation), CInt(EntityType.VendorEntity), CInt(EntityType.VendorDebitMemoEntity), 0, Nothing, Nothing, Nothing, "VendorDebitMemo", RelationType.OneToMany)
         End Get
     End Property
 
     ''' <summary> Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'VendorPaymentVoucher'</summary>
     Public Shared ReadOnly Property PrefetchPathVendorPaymentVoucher() As IPrefetchPathElement
         Get
-            Return New PrefetchPathElement(New VendorPaymentVoucherCollection(), CType(GetRelationsForField("VendorPaymentVoucher")(0), IEntityRelation), 115, 118, 0, Nothing, Nothing, Nothing, "VendorPaymentVoucher", RelationType.OneToMany)
+            Return New PrefetchPathElement(New VendorPaymentVoucherCollection(), CType(GetRelationsForField("VendorPaymentVoucher")(0), IEntityRelation), CInt(EntityType.VendorEntity), CInt(EntityType.VendorPaymentVoucherEntity), 0, Nothing, Nothing, Nothing, "VendorPaymentVoucher", RelationType.OneToMany)
         End Get
     End Property
 
     ''' <summary> Creates a new PrefetchPathElement object which contains all the information to prefetch the related entities of type 'VendorReceiptVoucher'</summary>
     Public Shared ReadOnly Property PrefetchPathVendorReceiptVoucher() As IPrefetchPathElement
         Get
-            Return New PrefetchPathElement(New VendorReceiptVoucherCollection(), CType(GetRelationsForField("VendorReceiptVoucher")(0), IEntityRelation), 115, 119, 0, Nothing, Nothing, Nothing, "VendorReceiptVoucher", RelationType.OneToMany)
+            Return New PrefetchPathElement(New VendorReceiptVoucherCollection(), CType(GetRelationsForField("VendorReceiptVoucher")(0), IEntityRelation), CInt(EntityType.VendorEntity), CInt(EntityType.VendorReceiptVoucherEntity), 0, Nothing, Nothing, Nothing, "VendorReceiptVoucher", RelationType.OneToMany)
         End Get
     End Property
 
@@ -368,7 +368,7 @@ Partial Public MustInherit Class VendorEntityBase
             ' The vendor side keeps no alias, and the voucher side is aliased. The alias string
             ' must stay consistent across every path that goes through VendorPaymentVoucher.
             intermediateRelation.SetAliases(String.Empty, "VendorPaymentVoucher_")
-            Return New PrefetchPathElement(New AccountChequeCollection(), intermediateRelation, 115, 1, 0, Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaVendorPaymentVoucher"), "AccountChequeCollectionViaVendorPaymentVoucher", RelationType.ManyToMany)
+            Return New PrefetchPathElement(New AccountChequeCollection(), intermediateRelation, CInt(EntityType.VendorEntity), CInt(EntityType.AccountChequeEntity), 0, Nothing, Nothing, GetRelationsForField("AccountChequeCollectionViaVendorPaymentVoucher"), "AccountChequeCollectionViaVendorPaymentVoucher", RelationType.ManyToMany)
         End Get
     End Property
 
@@ -378,7 +378,7 @@ Partial Public MustInherit Class VendorEntityBase
             ' AssetStatus and AssetType both route through Asset and use the same Asset_ alias.
             Dim intermediateRelation As IEntityRelation = Relations.AssetEntityUsingStrVendorId
             intermediateRelation.SetAliases(String.Empty, "Asset_")
-            Return New PrefetchPathElement(New AssetStatusCollection(), intermediateRelation, 115, 6, 0, Nothing, Nothing, GetRelationsForField("AssetStatusCollectionViaAsset"), "AssetStatusCollectionViaAsset", RelationType.ManyToMany)
+            Return New PrefetchPathElement(New AssetStatusCollection(), intermediateRelation, CInt(EntityType.VendorEntity), CInt(EntityType.AssetStatusEntity), 0, Nothing, Nothing, GetRelationsForField("AssetStatusCollectionViaAsset"), "AssetStatusCollectionViaAsset", RelationType.ManyToMany)
         End Get
     End Property
 
@@ -387,7 +387,7 @@ Partial Public MustInherit Class VendorEntityBase
         Get
             Dim intermediateRelation As IEntityRelation = Relations.AssetEntityUsingStrVendorId
             intermediateRelation.SetAliases(String.Empty, "Asset_")
-            Return New PrefetchPathElement(New AssetTypeCollection(), intermediateRelation, 115, 7, 0, Nothing, Nothing, GetRelationsForField("AssetTypeCollectionViaAsset"), "AssetTypeCollectionViaAsset", RelationType.ManyToMany)
+            Return New PrefetchPathElement(New AssetTypeCollection(), intermediateRelation, CInt(EntityType.VendorEntity), CInt(EntityType.AssetTypeEntity), 0, Nothing, Nothing, GetRelationsForField("AssetTypeCollectionViaAsset"), "AssetTypeCollectionViaAsset", RelationType.ManyToMany)
         End Get
     End Property
 
@@ -397,10 +397,10 @@ Partial Public MustInherit Class VendorEntityBase
             Dim intermediateRelation As IEntityRelation = Relations.VendorReceiptVoucherEntityUsingStrVendorId
             intermediateRelation.SetAliases(String.Empty, "VendorReceiptVoucher_")
             ' Two paths reach BankCollection, one through receipt vouchers and one through payment
-            ' vouchers. They pass the same fourth argument, 14, because that value follows the
-            ' target collection and not the route. Only the name and the joined relations tell
-            ' them apart.
-            Return New PrefetchPathElement(New BankCollection(), intermediateRelation, 115, 14, 0, Nothing, Nothing, GetRelationsForField("BankCollectionViaVendorReceiptVoucher"), "BankCollectionViaVendorReceiptVoucher", RelationType.ManyToMany)
+            ' vouchers. They pass the same fourth argument, BankEntity, because that value
+            ' follows the target collection and not the route. Only the name and the joined
+            ' relations tell them apart.
+            Return New PrefetchPathElement(New BankCollection(), intermediateRelation, CInt(EntityType.VendorEntity), CInt(EntityType.BankEntity), 0, Nothing, Nothing, GetRelationsForField("BankCollectionViaVendorReceiptVoucher"), "BankCollectionViaVendorReceiptVoucher", RelationType.ManyToMany)
         End Get
     End Property
 
@@ -409,7 +409,7 @@ Partial Public MustInherit Class VendorEntityBase
         Get
             Dim intermediateRelation As IEntityRelation = Relations.VendorPaymentVoucherEntityUsingStrVendorId
             intermediateRelation.SetAliases(String.Empty, "VendorPaymentVoucher_")
-            Return New PrefetchPathElement(New BankCollection(), intermediateRelation, 115, 14, 0, Nothing, Nothing, GetRelationsForField("BankCollectionViaVendorPaymentVoucher"), "BankCollectionViaVendorPaymentVoucher", RelationType.ManyToMany)
+            Return New PrefetchPathElement(New BankCollection(), intermediateRelation, CInt(EntityType.VendorEntity), CInt(EntityType.BankEntity), 0, Nothing, Nothing, GetRelationsForField("BankCollectionViaVendorPaymentVoucher"), "BankCollectionViaVendorPaymentVoucher", RelationType.ManyToMany)
         End Get
     End Property
 
@@ -418,9 +418,9 @@ Partial Public MustInherit Class VendorEntityBase
         Get
             Dim intermediateRelation As IEntityRelation = Relations.VendorPaymentVoucherEntityUsingStrVendorId
             intermediateRelation.SetAliases(String.Empty, "VendorPaymentVoucher_")
-            ' The same rule applies here: both BankAccount paths pass 15 and differ only by
-            ' voucher route and name.
-            Return New PrefetchPathElement(New BankAccountCollection(), intermediateRelation, 115, 15, 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaVendorPaymentVoucher"), "BankAccountCollectionViaVendorPaymentVoucher", RelationType.ManyToMany)
+            ' The same rule applies here: both BankAccount paths pass BankAccountEntity and
+            ' differ only by voucher route and name.
+            Return New PrefetchPathElement(New BankAccountCollection(), intermediateRelation, CInt(EntityType.VendorEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaVendorPaymentVoucher"), "BankAccountCollectionViaVendorPaymentVoucher", RelationType.ManyToMany)
         End Get
     End Property
 
@@ -429,7 +429,7 @@ Partial Public MustInherit Class VendorEntityBase
         Get
             Dim intermediateRelation As IEntityRelation = Relations.VendorReceiptVoucherEntityUsingStrVendorId
             intermediateRelation.SetAliases(String.Empty, "VendorReceiptVoucher_")
-            Return New PrefetchPathElement(New BankAccountCollection(), intermediateRelation, 115, 15, 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaVendorReceiptVoucher"), "BankAccountCollectionViaVendorReceiptVoucher", RelationType.ManyToMany)
+            Return New PrefetchPathElement(New BankAccountCollection(), intermediateRelation, CInt(EntityType.VendorEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, GetRelationsForField("BankAccountCollectionViaVendorReceiptVoucher"), "BankAccountCollectionViaVendorReceiptVoucher", RelationType.ManyToMany)
         End Get
     End Property
 
@@ -438,9 +438,9 @@ Partial Public MustInherit Class VendorEntityBase
         Get
             Dim intermediateRelation As IEntityRelation = Relations.VendorReceiptVoucherEntityUsingStrVendorId
             intermediateRelation.SetAliases(String.Empty, "VendorReceiptVoucher_")
-            ' Both CashAccount paths pass 20. The receipt and payment routes are told apart by
-            ' name alone.
-            Return New PrefetchPathElement(New CashAccountCollection(), intermediateRelation, 115, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaVendorReceiptVoucher"), "CashAccountCollectionViaVendorReceiptVoucher", RelationType.ManyToMany)
+            ' Both CashAccount paths pass CashAccountEntity. The receipt and payment routes are
+            ' told apart by name alone.
+            Return New PrefetchPathElement(New CashAccountCollection(), intermediateRelation, CInt(EntityType.VendorEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaVendorReceiptVoucher"), "CashAccountCollectionViaVendorReceiptVoucher", RelationType.ManyToMany)
         End Get
     End Property
 
@@ -449,7 +449,7 @@ Partial Public MustInherit Class VendorEntityBase
         Get
             Dim intermediateRelation As IEntityRelation = Relations.VendorPaymentVoucherEntityUsingStrVendorId
             intermediateRelation.SetAliases(String.Empty, "VendorPaymentVoucher_")
-            Return New PrefetchPathElement(New CashAccountCollection(), intermediateRelation, 115, 20, 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaVendorPaymentVoucher"), "CashAccountCollectionViaVendorPaymentVoucher", RelationType.ManyToMany)
+            Return New PrefetchPathElement(New CashAccountCollection(), intermediateRelation, CInt(EntityType.VendorEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, GetRelationsForField("CashAccountCollectionViaVendorPaymentVoucher"), "CashAccountCollectionViaVendorPaymentVoucher", RelationType.ManyToMany)
         End Get
     End Property
 

@@ -1313,8 +1313,9 @@ Namespace EntityClasses
 			Get
 				' GetRelationsForField("AccountCheque")(0) needs the name to match a Case in
 				' GetRelationsForField. Any other name yields an empty collection with no element
-				' 0. 118 is the value LLBLGenProEntityTypeValue returns for this entity.
-				Return New PrefetchPathElement(New AccountChequeCollection(), CType(GetRelationsForField("AccountCheque")(0), IEntityRelation), 118, 1, 0, Nothing, Nothing, Nothing, "AccountCheque", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				' 0. VendorPaymentVoucherEntity is the entity type LLBLGenProEntityTypeValue
+				' returns for this entity.
+				Return New PrefetchPathElement(New AccountChequeCollection(), CType(GetRelationsForField("AccountCheque")(0), IEntityRelation), CInt(EntityType.VendorPaymentVoucherEntity), CInt(EntityType.AccountChequeEntity), 0, Nothing, Nothing, Nothing, "AccountCheque", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -1324,7 +1325,7 @@ Namespace EntityClasses
 			Get
 				' Built like PrefetchPathAccountCheque; "Bank" must match a Case in
 				' GetRelationsForField.
-				Return New PrefetchPathElement(New BankCollection(), CType(GetRelationsForField("Bank")(0), IEntityRelation), 118, 14, 0, Nothing, Nothing, Nothing, "Bank", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New BankCollection(), CType(GetRelationsForField("Bank")(0), IEntityRelation), CInt(EntityType.VendorPaymentVoucherEntity), CInt(EntityType.BankEntity), 0, Nothing, Nothing, Nothing, "Bank", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -1334,7 +1335,7 @@ Namespace EntityClasses
 			Get
 				' Built like PrefetchPathAccountCheque; "BankAccount" must match a Case in
 				' GetRelationsForField.
-				Return New PrefetchPathElement(New BankAccountCollection(), CType(GetRelationsForField("BankAccount")(0), IEntityRelation), 118, 15, 0, Nothing, Nothing, Nothing, "BankAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New BankAccountCollection(), CType(GetRelationsForField("BankAccount")(0), IEntityRelation), CInt(EntityType.VendorPaymentVoucherEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, Nothing, "BankAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -1344,7 +1345,7 @@ Namespace EntityClasses
 			Get
 				' Built like PrefetchPathAccountCheque; "CashAccount" must match a Case in
 				' GetRelationsForField.
-				Return New PrefetchPathElement(New CashAccountCollection(), CType(GetRelationsForField("CashAccount")(0), IEntityRelation), 118, 20, 0, Nothing, Nothing, Nothing, "CashAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New CashAccountCollection(), CType(GetRelationsForField("CashAccount")(0), IEntityRelation), CInt(EntityType.VendorPaymentVoucherEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, Nothing, "CashAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -1354,7 +1355,7 @@ Namespace EntityClasses
 			Get
 				' Built like PrefetchPathAccountCheque; "PaymentType" must match a Case in
 				' GetRelationsForField.
-				Return New PrefetchPathElement(New PaymentTypeCollection(), CType(GetRelationsForField("PaymentType")(0), IEntityRelation), 118, 78, 0, Nothing, Nothing, Nothing, "PaymentType", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New PaymentTypeCollection(), CType(GetRelationsForField("PaymentType")(0), IEntityRelation), CInt(EntityType.VendorPaymentVoucherEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, Nothing, "PaymentType", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -1364,7 +1365,7 @@ Namespace EntityClasses
 			Get
 				' Built like PrefetchPathAccountCheque; "Vendor" must match a Case in
 				' GetRelationsForField.
-				Return New PrefetchPathElement(New VendorCollection(), CType(GetRelationsForField("Vendor")(0), IEntityRelation), 118, 115, 0, Nothing, Nothing, Nothing, "Vendor", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New VendorCollection(), CType(GetRelationsForField("Vendor")(0), IEntityRelation), CInt(EntityType.VendorPaymentVoucherEntity), CInt(EntityType.VendorEntity), 0, Nothing, Nothing, Nothing, "Vendor", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -2084,8 +2085,9 @@ Namespace EntityClasses
 		<XmlIgnore()>
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				' Must match the 118 passed to the PrefetchPath elements of this entity.
-				Return 118
+				' Must match the VendorPaymentVoucherEntity type passed to the PrefetchPath
+				' elements of this entity.
+				Return CInt(EntityType.VendorPaymentVoucherEntity)
 			End Get
 		End Property
 #End Region

@@ -1133,35 +1133,35 @@ Namespace EntityClasses
 			Get
 				' Indexing with (0) assumes "Bank" is matched in GetRelationsForField. A name that
 				' does not match gives an empty collection, and the index then throws.
-				Return New PrefetchPathElement(New BankCollection(), CType(GetRelationsForField("Bank")(0), IEntityRelation), CInt(LORLETO.MelvoLor.DAL.EntityType.VendorReceiptVoucherEntity), 14, 0, Nothing, Nothing, Nothing, "Bank", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New BankCollection(), CType(GetRelationsForField("Bank")(0), IEntityRelation), CInt(LORLETO.MelvoLor.DAL.EntityType.VendorReceiptVoucherEntity), CInt(EntityType.BankEntity), 0, Nothing, Nothing, Nothing, "Bank", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
 		''' <summary>Returns a new IPrefetchPathElement instance which contains the information to prefetch the BankAccount entity related to this entity.</summary>
 		Public Shared ReadOnly Property PrefetchPathBankAccount() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New BankAccountCollection(), CType(GetRelationsForField("BankAccount")(0), IEntityRelation), CInt(LORLETO.MelvoLor.DAL.EntityType.VendorReceiptVoucherEntity), 15, 0, Nothing, Nothing, Nothing, "BankAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New BankAccountCollection(), CType(GetRelationsForField("BankAccount")(0), IEntityRelation), CInt(LORLETO.MelvoLor.DAL.EntityType.VendorReceiptVoucherEntity), CInt(EntityType.BankAccountEntity), 0, Nothing, Nothing, Nothing, "BankAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
 		''' <summary>Returns a new IPrefetchPathElement instance which contains the information to prefetch the CashAccount entity related to this entity.</summary>
 		Public Shared ReadOnly Property PrefetchPathCashAccount() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New CashAccountCollection(), CType(GetRelationsForField("CashAccount")(0), IEntityRelation), CInt(LORLETO.MelvoLor.DAL.EntityType.VendorReceiptVoucherEntity), 20, 0, Nothing, Nothing, Nothing, "CashAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New CashAccountCollection(), CType(GetRelationsForField("CashAccount")(0), IEntityRelation), CInt(LORLETO.MelvoLor.DAL.EntityType.VendorReceiptVoucherEntity), CInt(EntityType.CashAccountEntity), 0, Nothing, Nothing, Nothing, "CashAccount", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
 		''' <summary>Returns a new IPrefetchPathElement instance which contains the information to prefetch the PaymentType entity related to this entity.</summary>
 		Public Shared ReadOnly Property PrefetchPathPaymentType() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New PaymentTypeCollection(), CType(GetRelationsForField("PaymentType")(0), IEntityRelation), CInt(LORLETO.MelvoLor.DAL.EntityType.VendorReceiptVoucherEntity), 78, 0, Nothing, Nothing, Nothing, "PaymentType", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New PaymentTypeCollection(), CType(GetRelationsForField("PaymentType")(0), IEntityRelation), CInt(LORLETO.MelvoLor.DAL.EntityType.VendorReceiptVoucherEntity), CInt(EntityType.PaymentTypeEntity), 0, Nothing, Nothing, Nothing, "PaymentType", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 
 		''' <summary>Returns a new IPrefetchPathElement instance which contains the information to prefetch the Vendor entity related to this entity.</summary>
 		Public Shared ReadOnly Property PrefetchPathVendor() As IPrefetchPathElement
 			Get
-				Return New PrefetchPathElement(New VendorCollection(), CType(GetRelationsForField("Vendor")(0), IEntityRelation), CInt(LORLETO.MelvoLor.DAL.EntityType.VendorReceiptVoucherEntity), 115, 0, Nothing, Nothing, Nothing, "Vendor", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
+				Return New PrefetchPathElement(New VendorCollection(), CType(GetRelationsForField("Vendor")(0), IEntityRelation), CInt(LORLETO.MelvoLor.DAL.EntityType.VendorReceiptVoucherEntity), CInt(EntityType.VendorEntity), 0, Nothing, Nothing, Nothing, "Vendor", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToOne)
 			End Get
 		End Property
 

@@ -29,7 +29,7 @@ Namespace EntityClasses
 				relator.SetAliases(String.Empty, "AssetPurchase_")
 				' The name string must match the property name exactly, because it is also the key
 				' given to GetRelationsForField.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.VendorCollection(), relator, 120, 115, 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaAssetPurchase"), "VendorCollectionViaAssetPurchase", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.VendorCollection(), relator, CInt(EntityType.WarehouseEntity), CInt(EntityType.VendorEntity), 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaAssetPurchase"), "VendorCollectionViaAssetPurchase", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -39,7 +39,7 @@ Namespace EntityClasses
 				' Same shape as the AssetPurchase path. Only the intermediate entity and its alias
 				' prefix change.
 				relator.SetAliases(String.Empty, "PurchaseReturn_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.VendorCollection(), relator, 120, 115, 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaPurchaseReturn"), "VendorCollectionViaPurchaseReturn", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.VendorCollection(), relator, CInt(EntityType.WarehouseEntity), CInt(EntityType.VendorEntity), 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaPurchaseReturn"), "VendorCollectionViaPurchaseReturn", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -49,7 +49,7 @@ Namespace EntityClasses
 				' Same shape as the AssetPurchase path. Only the intermediate entity and its alias
 				' prefix change.
 				relator.SetAliases(String.Empty, "Purchase_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.VendorCollection(), relator, 120, 115, 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaPurchase"), "VendorCollectionViaPurchase", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.VendorCollection(), relator, CInt(EntityType.WarehouseEntity), CInt(EntityType.VendorEntity), 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaPurchase"), "VendorCollectionViaPurchase", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -59,7 +59,7 @@ Namespace EntityClasses
 				' Same shape as the AssetPurchase path. Only the intermediate entity and its alias
 				' prefix change.
 				relator.SetAliases(String.Empty, "PurchaseOrder_")
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.VendorCollection(), relator, 120, 115, 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaPurchaseOrder"), "VendorCollectionViaPurchaseOrder", RelationType.ManyToMany)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.VendorCollection(), relator, CInt(EntityType.WarehouseEntity), CInt(EntityType.VendorEntity), 0, Nothing, Nothing, GetRelationsForField("VendorCollectionViaPurchaseOrder"), "VendorCollectionViaPurchaseOrder", RelationType.ManyToMany)
 			End Get
 		End Property
 
@@ -71,21 +71,21 @@ Namespace EntityClasses
 			Get
 				' Only the first relation returned for the field name is used. The name must
 				' resolve to at least one relation or the index will fail.
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountSalesIncome")(0), IEntityRelation), 120, 0, 0, Nothing, Nothing, Nothing, "AccountSalesIncome", RelationType.ManyToOne)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountSalesIncome")(0), IEntityRelation), CInt(EntityType.WarehouseEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, Nothing, "AccountSalesIncome", RelationType.ManyToOne)
 			End Get
 		End Property
 
 		Public Shared ReadOnly Property PrefetchPathAccount() As IPrefetchPathElement
 			Get
 				' Same shape as AccountSalesIncome, keyed on the field name "Account".
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.AccountCollection(), CType(GetRelationsForField("Account")(0), IEntityRelation), 120, 0, 0, Nothing, Nothing, Nothing, "Account", RelationType.ManyToOne)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.AccountCollection(), CType(GetRelationsForField("Account")(0), IEntityRelation), CInt(EntityType.WarehouseEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, Nothing, "Account", RelationType.ManyToOne)
 			End Get
 		End Property
 
 		Public Shared ReadOnly Property PrefetchPathAccountCostOfSales() As IPrefetchPathElement
 			Get
 				' Same shape as AccountSalesIncome, keyed on the field name "AccountCostOfSales".
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountCostOfSales")(0), IEntityRelation), 120, 0, 0, Nothing, Nothing, Nothing, "AccountCostOfSales", RelationType.ManyToOne)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountCostOfSales")(0), IEntityRelation), CInt(EntityType.WarehouseEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, Nothing, "AccountCostOfSales", RelationType.ManyToOne)
 			End Get
 		End Property
 
@@ -93,7 +93,7 @@ Namespace EntityClasses
 			Get
 				' Same shape as AccountSalesIncome, keyed on the field name
 				' "AccountInventoryAssets".
-				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountInventoryAssets")(0), IEntityRelation), 120, 0, 0, Nothing, Nothing, Nothing, "AccountInventoryAssets", RelationType.ManyToOne)
+				Return New PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.AccountCollection(), CType(GetRelationsForField("AccountInventoryAssets")(0), IEntityRelation), CInt(EntityType.WarehouseEntity), CInt(EntityType.AccountEntity), 0, Nothing, Nothing, Nothing, "AccountInventoryAssets", RelationType.ManyToOne)
 			End Get
 		End Property
 

@@ -428,7 +428,7 @@ Namespace EntityClasses
 				' Creates a new element on each call, so adding sub-paths to one does not affect
 				' another. It uses the first relation registered for the "AssetPurchase" field, as
 				' a one-to-many link from warehouse to asset purchases.
-				Return New PrefetchPathElement(New AssetPurchaseCollection(), CType(GetRelationsForField("AssetPurchase")(0), IEntityRelation), 120, 4, 0, Nothing, Nothing, Nothing, "AssetPurchase", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
+				Return New PrefetchPathElement(New AssetPurchaseCollection(), CType(GetRelationsForField("AssetPurchase")(0), IEntityRelation), CInt(EntityType.WarehouseEntity), CInt(EntityType.AssetPurchaseEntity), 0, Nothing, Nothing, Nothing, "AssetPurchase", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
 			End Get
 		End Property
 

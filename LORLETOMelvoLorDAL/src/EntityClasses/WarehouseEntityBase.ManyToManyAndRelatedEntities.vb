@@ -918,7 +918,7 @@ Namespace EntityClasses
 			Get
 				' This is a fixed type value, the same for every warehouse instance. It is not
 				' stored data and does not change at run time.
-				Return 120
+				Return CInt(EntityType.WarehouseEntity)
 			End Get
 		End Property
 
