@@ -642,7 +642,7 @@ Namespace EntityClasses
 			Get
 				' Constant for the entity type: every instance reports the same value, whatever
 				' its state.
-				Return 1
+				Return CInt(EntityType.AccountChequeEntity)
 			End Get
 		End Property
 #End Region

@@ -190,8 +190,8 @@ Namespace EntityClasses
 #End Region
         Public Shared ReadOnly Property PrefetchPathAccountCheque() As IPrefetchPathElement
             Get
-                ' By argument position, 15 is this entity's type value and the next number is the
-                ' type value of the entity being fetched. The 0 that follows is the maximum row
+                ' By argument position, BankAccountEntity is this entity's type and the next one is the
+                ' type of the entity being fetched. The 0 that follows is the maximum row
                 ' count, meaning no limit. The three Nothing values are the sorter, filter and
                 ' filter relations. Only the first relation for the field is used, which is enough
                 ' for a direct one-to-many link.
@@ -322,7 +322,7 @@ Namespace EntityClasses
                 ' The intermediate entity gets its own alias, so this join has a distinct name
                 ' when other paths in the same query reach a similar table.
                 relation.SetAliases(String.Empty, "EmployeeSalaryDetail_")
-                ' The destination type 15 and cheque type 1 match the direct cheque path. Only the
+                ' The types BankAccountEntity and AccountChequeEntity match the direct cheque path. Only the
                 ' route differs.
                 Return New PrefetchPathElement(New AccountChequeCollection(), relation, _
                                                CInt(EntityType.BankAccountEntity), _
@@ -389,7 +389,7 @@ Namespace EntityClasses
         Public Shared ReadOnly Property PrefetchPathBankCollectionViaMiscellaneousRevenue() As IPrefetchPathElement
             Get
                 ' The banks are reached through miscellaneous revenue rows of this account. The
-                ' fetched type value 14 recurs in every bank path.
+                ' fetched type BankEntity recurs in every bank path.
                 Dim relation As IEntityRelation = Relations.MiscellaneousRevenueEntityUsingStrBankAccountId
                 ' Each bank path uses its own alias, so two of these paths can be combined in one
                 ' fetch without clashing names.

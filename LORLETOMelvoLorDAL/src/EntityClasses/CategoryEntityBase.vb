@@ -653,10 +653,10 @@ Namespace EntityClasses
 		''' <summary> Creates a new Prefetch Path Element, to prefetch the related entity collection mapped on this relation. Is reversed if mapped on a PK field. When fetching related entities using a prefetch path, the nested type hierarchy is followed.</summary>
 		Public Shared ReadOnly Property PrefetchPathInventoryItem() As SD.LLBLGen.Pro.ORMSupportClasses.IPrefetchPathElement
 			get 
-				' 21 is the same value LLBLGenProEntityTypeValue returns for this entity. The
+				' CategoryEntity is the same value LLBLGenProEntityTypeValue returns for this entity. The
 				' relation passed in is the first one from GetRelationsForField("InventoryItem").
 				return new SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.InventoryItemCollection(), _
-					CategoryEntityBase.GetRelationsForField("InventoryItem")(0), CInt(Fix(21)), CInt(Fix(64)), 0, Nothing, Nothing, Nothing, "InventoryItem", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
+					CategoryEntityBase.GetRelationsForField("InventoryItem")(0), CInt(EntityType.CategoryEntity), CInt(EntityType.InventoryItemEntity), 0, Nothing, Nothing, Nothing, "InventoryItem", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.OneToMany)
 			end get
 		End Property
 
@@ -669,7 +669,7 @@ Namespace EntityClasses
 				relationToUse.SetAliases(String.Empty, "InventoryItem_")
 			
 				return new SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.ManufacturerCollection(), _
-					relationToUse, CInt(Fix(21)), CInt(Fix(70)), 0, Nothing, Nothing, GetRelationsForField("ManufacturerCollectionViaInventoryItem"), "ManufacturerCollectionViaInventoryItem", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+					relationToUse, CInt(EntityType.CategoryEntity), CInt(EntityType.ManufacturerEntity), 0, Nothing, Nothing, GetRelationsForField("ManufacturerCollectionViaInventoryItem"), "ManufacturerCollectionViaInventoryItem", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			end get
 		End Property
 
@@ -682,7 +682,7 @@ Namespace EntityClasses
 				relationToUse.SetAliases(String.Empty, "InventoryItem_")
 			
 				return new SD.LLBLGen.Pro.ORMSupportClasses.PrefetchPathElement(New LORLETO.MelvoLor.DAL.CollectionClasses.UnitOfMeasurementCollection(), _
-					relationToUse, CInt(Fix(21)), CInt(Fix(113)), 0, Nothing, Nothing, GetRelationsForField("UnitOfMeasurementCollectionViaInventoryItem"), "UnitOfMeasurementCollectionViaInventoryItem", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
+					relationToUse, CInt(EntityType.CategoryEntity), CInt(EntityType.UnitOfMeasurementEntity), 0, Nothing, Nothing, GetRelationsForField("UnitOfMeasurementCollectionViaInventoryItem"), "UnitOfMeasurementCollectionViaInventoryItem", SD.LLBLGen.Pro.ORMSupportClasses.RelationType.ManyToMany)
 			end get
 		End Property
 
@@ -923,8 +923,8 @@ Namespace EntityClasses
 		<Browsable(False), XmlIgnore()> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Integer
 			Get
-				' 21 is the value also passed to the prefetch path elements above.
-				Return CInt(Fix(21))
+				' CategoryEntity is the value also passed to the prefetch path elements above.
+				Return CInt(EntityType.CategoryEntity)
 			End Get
 		End Property
 #End Region

@@ -115,7 +115,7 @@ Namespace EntityClasses
 		End Property
 		<Browsable(False),XmlIgnore()> Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() as Integer
 			Get
-				Return 27
+				Return CInt(EntityType.CustomerEntity)
 			End Get
 		End Property
 

@@ -659,7 +659,7 @@ Namespace EntityClasses
 		<Browsable(False), XmlIgnore()> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As Int32
 			Get
-				Return 62
+				Return CInt(EntityType.FiscalYearCloseEntity)
 			End Get
 		End Property
 #End Region

@@ -998,7 +998,7 @@ Namespace EntityClasses
 		<Browsable(False), XmlIgnoreAttribute()>
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue As Integer
 			Get
-				Return 93
+				Return CInt(EntityType.ReceiptVoucherDetailEntity)
 			End Get
 		End Property
 

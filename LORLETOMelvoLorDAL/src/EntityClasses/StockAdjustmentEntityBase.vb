@@ -1255,7 +1255,7 @@ Namespace EntityClasses
 			Get
 				' Must stay equal to the StockAdjustmentEntity type passed to the prefetch path
 				' elements above.
-				Return 99
+				Return CInt(EntityType.StockAdjustmentEntity)
 			End Get
 		End Property
 

@@ -1015,7 +1015,7 @@ Namespace EntityClasses
 		<Browsable(False)> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As System.Int32
 			Get
-				Return 102
+				Return CInt(EntityType.StockTransferDetailEntity)
 			End Get
 		End Property
 

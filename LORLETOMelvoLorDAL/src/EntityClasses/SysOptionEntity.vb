@@ -689,7 +689,7 @@ Namespace EntityClasses
 		<XmlIgnore()> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue As Integer
 			Get
-				Return 107
+				Return CInt(EntityType.SysOptionEntity)
 			End Get
 		End Property
 

@@ -723,7 +723,7 @@ Namespace EntityClasses
 		<Browsable(False), XmlIgnore()> _
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue() As System.Int32
 			Get
-				Return 111
+				Return CInt(EntityType.TransactionEntity)
 			End Get
 		End Property
 

@@ -586,7 +586,7 @@ Namespace EntityClasses
 		<Browsable(False), XmlIgnoreAttribute()>
 		Public Overrides ReadOnly Property LLBLGenProEntityTypeValue As Int32
 			Get
-				Return 112
+				Return CInt(EntityType.TransactionTypeEntity)
 			End Get
 		End Property
 
